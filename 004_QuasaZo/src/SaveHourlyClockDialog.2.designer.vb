@@ -1,0 +1,53 @@
+Partial Class SaveHourlyClockDialog
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CheckBoxMon0900 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxTue0900 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxWed0900 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxThu0900 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxFri0900 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxSat0900 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxSun0900 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxMon1000 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxTue1000 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxWed1000 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxThu1000 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxFri1000 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxSat1000 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxSun1000 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxMon1100 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxTue1100 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxWed1100 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxThu1100 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxFri1100 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxSat1100 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxSun1100 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxWeekday0000 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxWeekend0000 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxAll0000 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxWeekday0100 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxWeekend0100 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxAll0100 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxWeekday0200 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxWeekend0200 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxAll0200 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxWeekday0300 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxWeekend0300 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxAll0300 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxWeekday0400 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxWeekend0400 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxAll0400 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxWeekday0500 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxWeekend0500 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxAll0500 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxWeekday0600 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxWeekend0600 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxAll0600 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxWeekday0700 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxWeekend0700 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxAll0700 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxWeekday0800 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxWeekend0800 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxAll0800 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxWeekday0900 As System.Windows.Forms.CheckBox
+End Class

@@ -1,0 +1,916 @@
+Partial Class SaveHourlyClockDialog
+
+    Inherits System.Windows.Forms.Form
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponentPart4()
+        '
+        'CheckBoxFri1200
+        '
+        Me.CheckBoxFri1200.Location = New System.Drawing.Point(427, 47)
+        Me.CheckBoxFri1200.Name = "CheckBoxFri1200"
+        Me.CheckBoxFri1200.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxFri1200.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxFri1200.TabIndex = 249
+        Me.CheckBoxFri1200.TabStop = False
+        Me.CheckBoxFri1200.Text = "12:00"
+        Me.CheckBoxFri1200.UseVisualStyleBackColor = False
+        '
+        'CheckBoxSat1200
+        '
+        Me.CheckBoxSat1200.BackColor = System.Drawing.Color.Transparent
+        Me.CheckBoxSat1200.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxSat1200.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxSat1200.ForeColor = System.Drawing.Color.Blue
+        Me.CheckBoxSat1200.Location = New System.Drawing.Point(483, 47)
+        Me.CheckBoxSat1200.Name = "CheckBoxSat1200"
+        Me.CheckBoxSat1200.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxSat1200.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxSat1200.TabIndex = 248
+        Me.CheckBoxSat1200.TabStop = False
+        Me.CheckBoxSat1200.Text = "12:00"
+        Me.CheckBoxSat1200.UseVisualStyleBackColor = False
+        '
+        'CheckBoxSun1200
+        '
+        Me.CheckBoxSun1200.BackColor = System.Drawing.Color.Transparent
+        Me.CheckBoxSun1200.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxSun1200.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxSun1200.ForeColor = System.Drawing.Color.Black
+        Me.CheckBoxSun1200.Location = New System.Drawing.Point(539, 47)
+        Me.CheckBoxSun1200.Name = "CheckBoxSun1200"
+        Me.CheckBoxSun1200.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxSun1200.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxSun1200.TabIndex = 247
+        Me.CheckBoxSun1200.TabStop = False
+        Me.CheckBoxSun1200.Text = "12:00"
+        Me.CheckBoxSun1200.UseVisualStyleBackColor = False
+        '
+        'CheckBoxMon1300
+        '
+        Me.CheckBoxMon1300.BackColor = System.Drawing.Color.Gainsboro
+        Me.CheckBoxMon1300.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxMon1300.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxMon1300.ForeColor = System.Drawing.Color.Black
+        Me.CheckBoxMon1300.Location = New System.Drawing.Point(203, 71)
+        Me.CheckBoxMon1300.Name = "CheckBoxMon1300"
+        Me.CheckBoxMon1300.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxMon1300.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxMon1300.TabIndex = 246
+        Me.CheckBoxMon1300.TabStop = False
+        Me.CheckBoxMon1300.Text = "13:00"
+        Me.CheckBoxMon1300.UseVisualStyleBackColor = False
+        '
+        'CheckBoxTue1300
+        '
+        Me.CheckBoxTue1300.BackColor = System.Drawing.Color.Gainsboro
+        Me.CheckBoxTue1300.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxTue1300.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxTue1300.ForeColor = System.Drawing.Color.Blue
+        Me.CheckBoxTue1300.Location = New System.Drawing.Point(259, 71)
+        Me.CheckBoxTue1300.Name = "CheckBoxTue1300"
+        Me.CheckBoxTue1300.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxTue1300.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxTue1300.TabIndex = 245
+        Me.CheckBoxTue1300.TabStop = False
+        Me.CheckBoxTue1300.Text = "13:00"
+        Me.CheckBoxTue1300.UseVisualStyleBackColor = False
+        '
+        'CheckBoxWed1300
+        '
+        Me.CheckBoxWed1300.BackColor = System.Drawing.Color.Gainsboro
+        Me.CheckBoxWed1300.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxWed1300.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxWed1300.ForeColor = System.Drawing.Color.Black
+        Me.CheckBoxWed1300.Location = New System.Drawing.Point(315, 71)
+        Me.CheckBoxWed1300.Name = "CheckBoxWed1300"
+        Me.CheckBoxWed1300.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxWed1300.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxWed1300.TabIndex = 244
+        Me.CheckBoxWed1300.TabStop = False
+        Me.CheckBoxWed1300.Text = "13:00"
+        Me.CheckBoxWed1300.UseVisualStyleBackColor = False
+        '
+        'CheckBoxThu1300
+        '
+        Me.CheckBoxThu1300.BackColor = System.Drawing.Color.Gainsboro
+        Me.CheckBoxThu1300.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxThu1300.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxThu1300.ForeColor = System.Drawing.Color.Blue
+        Me.CheckBoxThu1300.Location = New System.Drawing.Point(371, 71)
+        Me.CheckBoxThu1300.Name = "CheckBoxThu1300"
+        Me.CheckBoxThu1300.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxThu1300.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxThu1300.TabIndex = 243
+        Me.CheckBoxThu1300.TabStop = False
+        Me.CheckBoxThu1300.Text = "13:00"
+        Me.CheckBoxThu1300.UseVisualStyleBackColor = False
+        '
+        'CheckBoxFri1300
+        '
+        Me.CheckBoxFri1300.BackColor = System.Drawing.Color.Gainsboro
+        Me.CheckBoxFri1300.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxFri1300.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxFri1300.ForeColor = System.Drawing.Color.Black
+        Me.CheckBoxFri1300.Location = New System.Drawing.Point(427, 71)
+        Me.CheckBoxFri1300.Name = "CheckBoxFri1300"
+        Me.CheckBoxFri1300.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxFri1300.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxFri1300.TabIndex = 242
+        Me.CheckBoxFri1300.TabStop = False
+        Me.CheckBoxFri1300.Text = "13:00"
+        Me.CheckBoxFri1300.UseVisualStyleBackColor = False
+        '
+        'CheckBoxSat1300
+        '
+        Me.CheckBoxSat1300.BackColor = System.Drawing.Color.Gainsboro
+        Me.CheckBoxSat1300.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxSat1300.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxSat1300.ForeColor = System.Drawing.Color.Blue
+        Me.CheckBoxSat1300.Location = New System.Drawing.Point(483, 71)
+        Me.CheckBoxSat1300.Name = "CheckBoxSat1300"
+        Me.CheckBoxSat1300.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxSat1300.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxSat1300.TabIndex = 241
+        Me.CheckBoxSat1300.TabStop = False
+        Me.CheckBoxSat1300.Text = "13:00"
+        Me.CheckBoxSat1300.UseVisualStyleBackColor = False
+        '
+        'CheckBoxSun1300
+        '
+        Me.CheckBoxSun1300.BackColor = System.Drawing.Color.Gainsboro
+        Me.CheckBoxSun1300.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxSun1300.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxSun1300.ForeColor = System.Drawing.Color.Black
+        Me.CheckBoxSun1300.Location = New System.Drawing.Point(539, 71)
+        Me.CheckBoxSun1300.Name = "CheckBoxSun1300"
+        Me.CheckBoxSun1300.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxSun1300.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxSun1300.TabIndex = 240
+        Me.CheckBoxSun1300.TabStop = False
+        Me.CheckBoxSun1300.Text = "13:00"
+        Me.CheckBoxSun1300.UseVisualStyleBackColor = False
+        '
+        'CheckBoxMon1400
+        '
+        Me.CheckBoxMon1400.BackColor = System.Drawing.Color.Transparent
+        Me.CheckBoxMon1400.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxMon1400.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxMon1400.ForeColor = System.Drawing.Color.Black
+        Me.CheckBoxMon1400.Location = New System.Drawing.Point(203, 95)
+        Me.CheckBoxMon1400.Name = "CheckBoxMon1400"
+        Me.CheckBoxMon1400.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxMon1400.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxMon1400.TabIndex = 239
+        Me.CheckBoxMon1400.TabStop = False
+        Me.CheckBoxMon1400.Text = "14:00"
+        Me.CheckBoxMon1400.UseVisualStyleBackColor = False
+        '
+        'CheckBoxTue1400
+        '
+        Me.CheckBoxTue1400.BackColor = System.Drawing.Color.Transparent
+        Me.CheckBoxTue1400.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxTue1400.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxTue1400.ForeColor = System.Drawing.Color.Blue
+        Me.CheckBoxTue1400.Location = New System.Drawing.Point(259, 95)
+        Me.CheckBoxTue1400.Name = "CheckBoxTue1400"
+        Me.CheckBoxTue1400.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxTue1400.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxTue1400.TabIndex = 238
+        Me.CheckBoxTue1400.TabStop = False
+        Me.CheckBoxTue1400.Text = "14:00"
+        Me.CheckBoxTue1400.UseVisualStyleBackColor = False
+        '
+        'CheckBoxWed1400
+        '
+        Me.CheckBoxWed1400.BackColor = System.Drawing.Color.Transparent
+        Me.CheckBoxWed1400.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxWed1400.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxWed1400.ForeColor = System.Drawing.Color.Black
+        Me.CheckBoxWed1400.Location = New System.Drawing.Point(315, 95)
+        Me.CheckBoxWed1400.Name = "CheckBoxWed1400"
+        Me.CheckBoxWed1400.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxWed1400.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxWed1400.TabIndex = 237
+        Me.CheckBoxWed1400.TabStop = False
+        Me.CheckBoxWed1400.Text = "14:00"
+        Me.CheckBoxWed1400.UseVisualStyleBackColor = False
+        '
+        'CheckBoxThu1400
+        '
+        Me.CheckBoxThu1400.BackColor = System.Drawing.Color.Transparent
+        Me.CheckBoxThu1400.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxThu1400.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxThu1400.ForeColor = System.Drawing.Color.Blue
+        Me.CheckBoxThu1400.Location = New System.Drawing.Point(371, 95)
+        Me.CheckBoxThu1400.Name = "CheckBoxThu1400"
+        Me.CheckBoxThu1400.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxThu1400.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxThu1400.TabIndex = 236
+        Me.CheckBoxThu1400.TabStop = False
+        Me.CheckBoxThu1400.Text = "14:00"
+        Me.CheckBoxThu1400.UseVisualStyleBackColor = False
+        '
+        'CheckBoxFri1400
+        '
+        Me.CheckBoxFri1400.BackColor = System.Drawing.Color.Transparent
+        Me.CheckBoxFri1400.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxFri1400.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxFri1400.ForeColor = System.Drawing.Color.Black
+        Me.CheckBoxFri1400.Location = New System.Drawing.Point(427, 95)
+        Me.CheckBoxFri1400.Name = "CheckBoxFri1400"
+        Me.CheckBoxFri1400.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxFri1400.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxFri1400.TabIndex = 235
+        Me.CheckBoxFri1400.TabStop = False
+        Me.CheckBoxFri1400.Text = "14:00"
+        Me.CheckBoxFri1400.UseVisualStyleBackColor = False
+        '
+        'CheckBoxSat1400
+        '
+        Me.CheckBoxSat1400.BackColor = System.Drawing.Color.Transparent
+        Me.CheckBoxSat1400.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxSat1400.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxSat1400.ForeColor = System.Drawing.Color.Blue
+        Me.CheckBoxSat1400.Location = New System.Drawing.Point(483, 95)
+        Me.CheckBoxSat1400.Name = "CheckBoxSat1400"
+        Me.CheckBoxSat1400.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxSat1400.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxSat1400.TabIndex = 234
+        Me.CheckBoxSat1400.TabStop = False
+        Me.CheckBoxSat1400.Text = "14:00"
+        Me.CheckBoxSat1400.UseVisualStyleBackColor = False
+        '
+        'CheckBoxSun1400
+        '
+        Me.CheckBoxSun1400.BackColor = System.Drawing.Color.Transparent
+        Me.CheckBoxSun1400.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxSun1400.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxSun1400.ForeColor = System.Drawing.Color.Black
+        Me.CheckBoxSun1400.Location = New System.Drawing.Point(539, 95)
+        Me.CheckBoxSun1400.Name = "CheckBoxSun1400"
+        Me.CheckBoxSun1400.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxSun1400.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxSun1400.TabIndex = 233
+        Me.CheckBoxSun1400.TabStop = False
+        Me.CheckBoxSun1400.Text = "14:00"
+        Me.CheckBoxSun1400.UseVisualStyleBackColor = False
+        '
+        'CheckBoxMon1500
+        '
+        Me.CheckBoxMon1500.BackColor = System.Drawing.Color.Gainsboro
+        Me.CheckBoxMon1500.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxMon1500.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxMon1500.ForeColor = System.Drawing.Color.Black
+        Me.CheckBoxMon1500.Location = New System.Drawing.Point(203, 119)
+        Me.CheckBoxMon1500.Name = "CheckBoxMon1500"
+        Me.CheckBoxMon1500.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxMon1500.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxMon1500.TabIndex = 232
+        Me.CheckBoxMon1500.TabStop = False
+        Me.CheckBoxMon1500.Text = "15:00"
+        Me.CheckBoxMon1500.UseVisualStyleBackColor = False
+        '
+        'CheckBoxTue1500
+        '
+        Me.CheckBoxTue1500.BackColor = System.Drawing.Color.Gainsboro
+        Me.CheckBoxTue1500.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxTue1500.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxTue1500.ForeColor = System.Drawing.Color.Blue
+        Me.CheckBoxTue1500.Location = New System.Drawing.Point(259, 119)
+        Me.CheckBoxTue1500.Name = "CheckBoxTue1500"
+        Me.CheckBoxTue1500.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxTue1500.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxTue1500.TabIndex = 231
+        Me.CheckBoxTue1500.TabStop = False
+        Me.CheckBoxTue1500.Text = "15:00"
+        Me.CheckBoxTue1500.UseVisualStyleBackColor = False
+        '
+        'CheckBoxWed1500
+        '
+        Me.CheckBoxWed1500.BackColor = System.Drawing.Color.Gainsboro
+        Me.CheckBoxWed1500.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxWed1500.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxWed1500.ForeColor = System.Drawing.Color.Black
+        Me.CheckBoxWed1500.Location = New System.Drawing.Point(315, 119)
+        Me.CheckBoxWed1500.Name = "CheckBoxWed1500"
+        Me.CheckBoxWed1500.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxWed1500.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxWed1500.TabIndex = 230
+        Me.CheckBoxWed1500.TabStop = False
+        Me.CheckBoxWed1500.Text = "15:00"
+        Me.CheckBoxWed1500.UseVisualStyleBackColor = False
+        '
+        'CheckBoxThu1500
+        '
+        Me.CheckBoxThu1500.BackColor = System.Drawing.Color.Gainsboro
+        Me.CheckBoxThu1500.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxThu1500.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxThu1500.ForeColor = System.Drawing.Color.Blue
+        Me.CheckBoxThu1500.Location = New System.Drawing.Point(371, 119)
+        Me.CheckBoxThu1500.Name = "CheckBoxThu1500"
+        Me.CheckBoxThu1500.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxThu1500.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxThu1500.TabIndex = 229
+        Me.CheckBoxThu1500.TabStop = False
+        Me.CheckBoxThu1500.Text = "15:00"
+        Me.CheckBoxThu1500.UseVisualStyleBackColor = False
+        '
+        'CheckBoxFri1500
+        '
+        Me.CheckBoxFri1500.BackColor = System.Drawing.Color.Gainsboro
+        Me.CheckBoxFri1500.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxFri1500.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxFri1500.ForeColor = System.Drawing.Color.Black
+        Me.CheckBoxFri1500.Location = New System.Drawing.Point(427, 119)
+        Me.CheckBoxFri1500.Name = "CheckBoxFri1500"
+        Me.CheckBoxFri1500.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxFri1500.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxFri1500.TabIndex = 228
+        Me.CheckBoxFri1500.TabStop = False
+        Me.CheckBoxFri1500.Text = "15:00"
+        Me.CheckBoxFri1500.UseVisualStyleBackColor = False
+        '
+        'CheckBoxSat1500
+        '
+        Me.CheckBoxSat1500.BackColor = System.Drawing.Color.Gainsboro
+        Me.CheckBoxSat1500.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxSat1500.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxSat1500.ForeColor = System.Drawing.Color.Blue
+        Me.CheckBoxSat1500.Location = New System.Drawing.Point(483, 119)
+        Me.CheckBoxSat1500.Name = "CheckBoxSat1500"
+        Me.CheckBoxSat1500.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxSat1500.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxSat1500.TabIndex = 227
+        Me.CheckBoxSat1500.TabStop = False
+        Me.CheckBoxSat1500.Text = "15:00"
+        Me.CheckBoxSat1500.UseVisualStyleBackColor = False
+        '
+        'CheckBoxSun1500
+        '
+        Me.CheckBoxSun1500.BackColor = System.Drawing.Color.Gainsboro
+        Me.CheckBoxSun1500.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxSun1500.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxSun1500.ForeColor = System.Drawing.Color.Black
+        Me.CheckBoxSun1500.Location = New System.Drawing.Point(539, 119)
+        Me.CheckBoxSun1500.Name = "CheckBoxSun1500"
+        Me.CheckBoxSun1500.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxSun1500.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxSun1500.TabIndex = 226
+        Me.CheckBoxSun1500.TabStop = False
+        Me.CheckBoxSun1500.Text = "15:00"
+        Me.CheckBoxSun1500.UseVisualStyleBackColor = False
+        '
+        'CheckBoxMon1600
+        '
+        Me.CheckBoxMon1600.BackColor = System.Drawing.Color.Transparent
+        Me.CheckBoxMon1600.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxMon1600.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxMon1600.ForeColor = System.Drawing.Color.Black
+        Me.CheckBoxMon1600.Location = New System.Drawing.Point(203, 143)
+        Me.CheckBoxMon1600.Name = "CheckBoxMon1600"
+        Me.CheckBoxMon1600.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxMon1600.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxMon1600.TabIndex = 225
+        Me.CheckBoxMon1600.TabStop = False
+        Me.CheckBoxMon1600.Text = "16:00"
+        Me.CheckBoxMon1600.UseVisualStyleBackColor = False
+        '
+        'CheckBoxTue1600
+        '
+        Me.CheckBoxTue1600.BackColor = System.Drawing.Color.Transparent
+        Me.CheckBoxTue1600.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxTue1600.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxTue1600.ForeColor = System.Drawing.Color.Blue
+        Me.CheckBoxTue1600.Location = New System.Drawing.Point(259, 143)
+        Me.CheckBoxTue1600.Name = "CheckBoxTue1600"
+        Me.CheckBoxTue1600.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxTue1600.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxTue1600.TabIndex = 224
+        Me.CheckBoxTue1600.TabStop = False
+        Me.CheckBoxTue1600.Text = "16:00"
+        Me.CheckBoxTue1600.UseVisualStyleBackColor = False
+        '
+        'CheckBoxWed1600
+        '
+        Me.CheckBoxWed1600.BackColor = System.Drawing.Color.Transparent
+        Me.CheckBoxWed1600.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxWed1600.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxWed1600.ForeColor = System.Drawing.Color.Black
+        Me.CheckBoxWed1600.Location = New System.Drawing.Point(315, 143)
+        Me.CheckBoxWed1600.Name = "CheckBoxWed1600"
+        Me.CheckBoxWed1600.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxWed1600.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxWed1600.TabIndex = 223
+        Me.CheckBoxWed1600.TabStop = False
+        Me.CheckBoxWed1600.Text = "16:00"
+        Me.CheckBoxWed1600.UseVisualStyleBackColor = False
+        '
+        'CheckBoxThu1600
+        '
+        Me.CheckBoxThu1600.BackColor = System.Drawing.Color.Transparent
+        Me.CheckBoxThu1600.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxThu1600.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxThu1600.ForeColor = System.Drawing.Color.Blue
+        Me.CheckBoxThu1600.Location = New System.Drawing.Point(371, 143)
+        Me.CheckBoxThu1600.Name = "CheckBoxThu1600"
+        Me.CheckBoxThu1600.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxThu1600.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxThu1600.TabIndex = 222
+        Me.CheckBoxThu1600.TabStop = False
+        Me.CheckBoxThu1600.Text = "16:00"
+        Me.CheckBoxThu1600.UseVisualStyleBackColor = False
+        '
+        'CheckBoxFri1600
+        '
+        Me.CheckBoxFri1600.BackColor = System.Drawing.Color.Transparent
+        Me.CheckBoxFri1600.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxFri1600.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxFri1600.ForeColor = System.Drawing.Color.Black
+        Me.CheckBoxFri1600.Location = New System.Drawing.Point(427, 143)
+        Me.CheckBoxFri1600.Name = "CheckBoxFri1600"
+        Me.CheckBoxFri1600.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxFri1600.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxFri1600.TabIndex = 221
+        Me.CheckBoxFri1600.TabStop = False
+        Me.CheckBoxFri1600.Text = "16:00"
+        Me.CheckBoxFri1600.UseVisualStyleBackColor = False
+        '
+        'CheckBoxSat1600
+        '
+        Me.CheckBoxSat1600.BackColor = System.Drawing.Color.Transparent
+        Me.CheckBoxSat1600.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxSat1600.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxSat1600.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.CheckBoxSat1600.Location = New System.Drawing.Point(483, 143)
+        Me.CheckBoxSat1600.Name = "CheckBoxSat1600"
+        Me.CheckBoxSat1600.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxSat1600.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxSat1600.TabIndex = 220
+        Me.CheckBoxSat1600.TabStop = False
+        Me.CheckBoxSat1600.Text = "16:00"
+        Me.CheckBoxSat1600.UseVisualStyleBackColor = False
+        '
+        'CheckBoxSun1600
+        '
+        Me.CheckBoxSun1600.BackColor = System.Drawing.Color.Transparent
+        Me.CheckBoxSun1600.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxSun1600.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxSun1600.ForeColor = System.Drawing.Color.Black
+        Me.CheckBoxSun1600.Location = New System.Drawing.Point(539, 143)
+        Me.CheckBoxSun1600.Name = "CheckBoxSun1600"
+        Me.CheckBoxSun1600.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxSun1600.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxSun1600.TabIndex = 219
+        Me.CheckBoxSun1600.TabStop = False
+        Me.CheckBoxSun1600.Text = "16:00"
+        Me.CheckBoxSun1600.UseVisualStyleBackColor = False
+        '
+        'CheckBoxMon1700
+        '
+        Me.CheckBoxMon1700.BackColor = System.Drawing.Color.Gainsboro
+        Me.CheckBoxMon1700.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxMon1700.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxMon1700.ForeColor = System.Drawing.Color.Black
+        Me.CheckBoxMon1700.Location = New System.Drawing.Point(203, 167)
+        Me.CheckBoxMon1700.Name = "CheckBoxMon1700"
+        Me.CheckBoxMon1700.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxMon1700.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxMon1700.TabIndex = 218
+        Me.CheckBoxMon1700.TabStop = False
+        Me.CheckBoxMon1700.Text = "17:00"
+        Me.CheckBoxMon1700.UseVisualStyleBackColor = False
+        '
+        'CheckBoxTue1700
+        '
+        Me.CheckBoxTue1700.BackColor = System.Drawing.Color.Gainsboro
+        Me.CheckBoxTue1700.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxTue1700.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxTue1700.ForeColor = System.Drawing.Color.Blue
+        Me.CheckBoxTue1700.Location = New System.Drawing.Point(259, 167)
+        Me.CheckBoxTue1700.Name = "CheckBoxTue1700"
+        Me.CheckBoxTue1700.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxTue1700.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxTue1700.TabIndex = 217
+        Me.CheckBoxTue1700.TabStop = False
+        Me.CheckBoxTue1700.Text = "17:00"
+        Me.CheckBoxTue1700.UseVisualStyleBackColor = False
+        '
+        'CheckBoxWed1700
+        '
+        Me.CheckBoxWed1700.BackColor = System.Drawing.Color.Gainsboro
+        Me.CheckBoxWed1700.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxWed1700.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxWed1700.ForeColor = System.Drawing.Color.Black
+        Me.CheckBoxWed1700.Location = New System.Drawing.Point(315, 167)
+        Me.CheckBoxWed1700.Name = "CheckBoxWed1700"
+        Me.CheckBoxWed1700.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxWed1700.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxWed1700.TabIndex = 216
+        Me.CheckBoxWed1700.TabStop = False
+        Me.CheckBoxWed1700.Text = "17:00"
+        Me.CheckBoxWed1700.UseVisualStyleBackColor = False
+        '
+        'CheckBoxThu1700
+        '
+        Me.CheckBoxThu1700.BackColor = System.Drawing.Color.Gainsboro
+        Me.CheckBoxThu1700.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxThu1700.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxThu1700.ForeColor = System.Drawing.Color.Blue
+        Me.CheckBoxThu1700.Location = New System.Drawing.Point(371, 167)
+        Me.CheckBoxThu1700.Name = "CheckBoxThu1700"
+        Me.CheckBoxThu1700.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxThu1700.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxThu1700.TabIndex = 215
+        Me.CheckBoxThu1700.TabStop = False
+        Me.CheckBoxThu1700.Text = "17:00"
+        Me.CheckBoxThu1700.UseVisualStyleBackColor = False
+        '
+        'CheckBoxFri1700
+        '
+        Me.CheckBoxFri1700.BackColor = System.Drawing.Color.Gainsboro
+        Me.CheckBoxFri1700.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxFri1700.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxFri1700.ForeColor = System.Drawing.Color.Black
+        Me.CheckBoxFri1700.Location = New System.Drawing.Point(427, 167)
+        Me.CheckBoxFri1700.Name = "CheckBoxFri1700"
+        Me.CheckBoxFri1700.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxFri1700.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxFri1700.TabIndex = 214
+        Me.CheckBoxFri1700.TabStop = False
+        Me.CheckBoxFri1700.Text = "17:00"
+        Me.CheckBoxFri1700.UseVisualStyleBackColor = False
+        '
+        'CheckBoxSat1700
+        '
+        Me.CheckBoxSat1700.BackColor = System.Drawing.Color.Gainsboro
+        Me.CheckBoxSat1700.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxSat1700.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxSat1700.ForeColor = System.Drawing.Color.Blue
+        Me.CheckBoxSat1700.Location = New System.Drawing.Point(483, 167)
+        Me.CheckBoxSat1700.Name = "CheckBoxSat1700"
+        Me.CheckBoxSat1700.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxSat1700.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxSat1700.TabIndex = 213
+        Me.CheckBoxSat1700.TabStop = False
+        Me.CheckBoxSat1700.Text = "17:00"
+        Me.CheckBoxSat1700.UseVisualStyleBackColor = False
+        '
+        'CheckBoxSun1700
+        '
+        Me.CheckBoxSun1700.BackColor = System.Drawing.Color.Gainsboro
+        Me.CheckBoxSun1700.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxSun1700.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxSun1700.ForeColor = System.Drawing.Color.Black
+        Me.CheckBoxSun1700.Location = New System.Drawing.Point(539, 167)
+        Me.CheckBoxSun1700.Name = "CheckBoxSun1700"
+        Me.CheckBoxSun1700.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxSun1700.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxSun1700.TabIndex = 212
+        Me.CheckBoxSun1700.TabStop = False
+        Me.CheckBoxSun1700.Text = "17:00"
+        Me.CheckBoxSun1700.UseVisualStyleBackColor = False
+        '
+        'CheckBoxMon1800
+        '
+        Me.CheckBoxMon1800.BackColor = System.Drawing.Color.Transparent
+        Me.CheckBoxMon1800.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxMon1800.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxMon1800.ForeColor = System.Drawing.Color.Black
+        Me.CheckBoxMon1800.Location = New System.Drawing.Point(203, 191)
+        Me.CheckBoxMon1800.Name = "CheckBoxMon1800"
+        Me.CheckBoxMon1800.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxMon1800.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxMon1800.TabIndex = 211
+        Me.CheckBoxMon1800.TabStop = False
+        Me.CheckBoxMon1800.Text = "18:00"
+        Me.CheckBoxMon1800.UseVisualStyleBackColor = False
+        '
+        'CheckBoxTue1800
+        '
+        Me.CheckBoxTue1800.BackColor = System.Drawing.Color.Transparent
+        Me.CheckBoxTue1800.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxTue1800.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxTue1800.ForeColor = System.Drawing.Color.Blue
+        Me.CheckBoxTue1800.Location = New System.Drawing.Point(259, 191)
+        Me.CheckBoxTue1800.Name = "CheckBoxTue1800"
+        Me.CheckBoxTue1800.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxTue1800.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxTue1800.TabIndex = 210
+        Me.CheckBoxTue1800.TabStop = False
+        Me.CheckBoxTue1800.Text = "18:00"
+        Me.CheckBoxTue1800.UseVisualStyleBackColor = False
+        '
+        'CheckBoxWed1800
+        '
+        Me.CheckBoxWed1800.BackColor = System.Drawing.Color.Transparent
+        Me.CheckBoxWed1800.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxWed1800.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxWed1800.ForeColor = System.Drawing.Color.Black
+        Me.CheckBoxWed1800.Location = New System.Drawing.Point(315, 191)
+        Me.CheckBoxWed1800.Name = "CheckBoxWed1800"
+        Me.CheckBoxWed1800.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxWed1800.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxWed1800.TabIndex = 209
+        Me.CheckBoxWed1800.TabStop = False
+        Me.CheckBoxWed1800.Text = "18:00"
+        Me.CheckBoxWed1800.UseVisualStyleBackColor = False
+        '
+        'CheckBoxThu1800
+        '
+        Me.CheckBoxThu1800.BackColor = System.Drawing.Color.Transparent
+        Me.CheckBoxThu1800.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxThu1800.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxThu1800.ForeColor = System.Drawing.Color.Blue
+        Me.CheckBoxThu1800.Location = New System.Drawing.Point(371, 191)
+        Me.CheckBoxThu1800.Name = "CheckBoxThu1800"
+        Me.CheckBoxThu1800.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxThu1800.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxThu1800.TabIndex = 208
+        Me.CheckBoxThu1800.TabStop = False
+        Me.CheckBoxThu1800.Text = "18:00"
+        Me.CheckBoxThu1800.UseVisualStyleBackColor = False
+        '
+        'CheckBoxFri1800
+        '
+        Me.CheckBoxFri1800.BackColor = System.Drawing.Color.Transparent
+        Me.CheckBoxFri1800.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxFri1800.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxFri1800.ForeColor = System.Drawing.Color.Black
+        Me.CheckBoxFri1800.Location = New System.Drawing.Point(427, 191)
+        Me.CheckBoxFri1800.Name = "CheckBoxFri1800"
+        Me.CheckBoxFri1800.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxFri1800.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxFri1800.TabIndex = 207
+        Me.CheckBoxFri1800.TabStop = False
+        Me.CheckBoxFri1800.Text = "18:00"
+        Me.CheckBoxFri1800.UseVisualStyleBackColor = False
+        '
+        'CheckBoxSat1800
+        '
+        Me.CheckBoxSat1800.BackColor = System.Drawing.Color.Transparent
+        Me.CheckBoxSat1800.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxSat1800.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxSat1800.ForeColor = System.Drawing.Color.Blue
+        Me.CheckBoxSat1800.Location = New System.Drawing.Point(483, 191)
+        Me.CheckBoxSat1800.Name = "CheckBoxSat1800"
+        Me.CheckBoxSat1800.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxSat1800.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxSat1800.TabIndex = 206
+        Me.CheckBoxSat1800.TabStop = False
+        Me.CheckBoxSat1800.Text = "18:00"
+        Me.CheckBoxSat1800.UseVisualStyleBackColor = False
+        '
+        'CheckBoxSun1800
+        '
+        Me.CheckBoxSun1800.BackColor = System.Drawing.Color.Transparent
+        Me.CheckBoxSun1800.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxSun1800.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxSun1800.ForeColor = System.Drawing.Color.Black
+        Me.CheckBoxSun1800.Location = New System.Drawing.Point(539, 191)
+        Me.CheckBoxSun1800.Name = "CheckBoxSun1800"
+        Me.CheckBoxSun1800.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxSun1800.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxSun1800.TabIndex = 205
+        Me.CheckBoxSun1800.TabStop = False
+        Me.CheckBoxSun1800.Text = "18:00"
+        Me.CheckBoxSun1800.UseVisualStyleBackColor = False
+        '
+        'CheckBoxMon1900
+        '
+        Me.CheckBoxMon1900.BackColor = System.Drawing.Color.Gainsboro
+        Me.CheckBoxMon1900.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxMon1900.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxMon1900.ForeColor = System.Drawing.Color.Black
+        Me.CheckBoxMon1900.Location = New System.Drawing.Point(203, 215)
+        Me.CheckBoxMon1900.Name = "CheckBoxMon1900"
+        Me.CheckBoxMon1900.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxMon1900.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxMon1900.TabIndex = 204
+        Me.CheckBoxMon1900.TabStop = False
+        Me.CheckBoxMon1900.Text = "19:00"
+        Me.CheckBoxMon1900.UseVisualStyleBackColor = False
+        '
+        'CheckBoxTue1900
+        '
+        Me.CheckBoxTue1900.BackColor = System.Drawing.Color.Gainsboro
+        Me.CheckBoxTue1900.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxTue1900.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxTue1900.ForeColor = System.Drawing.Color.Blue
+        Me.CheckBoxTue1900.Location = New System.Drawing.Point(259, 215)
+        Me.CheckBoxTue1900.Name = "CheckBoxTue1900"
+        Me.CheckBoxTue1900.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxTue1900.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxTue1900.TabIndex = 203
+        Me.CheckBoxTue1900.TabStop = False
+        Me.CheckBoxTue1900.Text = "19:00"
+        Me.CheckBoxTue1900.UseVisualStyleBackColor = False
+        '
+        'CheckBoxWed1900
+        '
+        Me.CheckBoxWed1900.BackColor = System.Drawing.Color.Gainsboro
+        Me.CheckBoxWed1900.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxWed1900.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxWed1900.ForeColor = System.Drawing.Color.Black
+        Me.CheckBoxWed1900.Location = New System.Drawing.Point(315, 215)
+        Me.CheckBoxWed1900.Name = "CheckBoxWed1900"
+        Me.CheckBoxWed1900.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxWed1900.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxWed1900.TabIndex = 202
+        Me.CheckBoxWed1900.TabStop = False
+        Me.CheckBoxWed1900.Text = "19:00"
+        Me.CheckBoxWed1900.UseVisualStyleBackColor = False
+        '
+        'CheckBoxThu1900
+        '
+        Me.CheckBoxThu1900.BackColor = System.Drawing.Color.Gainsboro
+        Me.CheckBoxThu1900.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxThu1900.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxThu1900.ForeColor = System.Drawing.Color.Blue
+        Me.CheckBoxThu1900.Location = New System.Drawing.Point(371, 215)
+        Me.CheckBoxThu1900.Name = "CheckBoxThu1900"
+        Me.CheckBoxThu1900.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxThu1900.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxThu1900.TabIndex = 201
+        Me.CheckBoxThu1900.TabStop = False
+        Me.CheckBoxThu1900.Text = "19:00"
+        Me.CheckBoxThu1900.UseVisualStyleBackColor = False
+        '
+        'CheckBoxFri1900
+        '
+        Me.CheckBoxFri1900.BackColor = System.Drawing.Color.Gainsboro
+        Me.CheckBoxFri1900.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxFri1900.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxFri1900.ForeColor = System.Drawing.Color.Black
+        Me.CheckBoxFri1900.Location = New System.Drawing.Point(427, 215)
+        Me.CheckBoxFri1900.Name = "CheckBoxFri1900"
+        Me.CheckBoxFri1900.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxFri1900.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxFri1900.TabIndex = 200
+        Me.CheckBoxFri1900.TabStop = False
+        Me.CheckBoxFri1900.Text = "19:00"
+        Me.CheckBoxFri1900.UseVisualStyleBackColor = False
+        '
+        'CheckBoxSat1900
+        '
+        Me.CheckBoxSat1900.BackColor = System.Drawing.Color.Gainsboro
+        Me.CheckBoxSat1900.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxSat1900.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxSat1900.ForeColor = System.Drawing.Color.Blue
+        Me.CheckBoxSat1900.Location = New System.Drawing.Point(483, 215)
+        Me.CheckBoxSat1900.Name = "CheckBoxSat1900"
+        Me.CheckBoxSat1900.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxSat1900.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxSat1900.TabIndex = 199
+        Me.CheckBoxSat1900.TabStop = False
+        Me.CheckBoxSat1900.Text = "19:00"
+        Me.CheckBoxSat1900.UseVisualStyleBackColor = False
+        '
+        'CheckBoxSun1900
+        '
+        Me.CheckBoxSun1900.BackColor = System.Drawing.Color.Gainsboro
+        Me.CheckBoxSun1900.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxSun1900.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxSun1900.ForeColor = System.Drawing.Color.Black
+        Me.CheckBoxSun1900.Location = New System.Drawing.Point(539, 215)
+        Me.CheckBoxSun1900.Name = "CheckBoxSun1900"
+        Me.CheckBoxSun1900.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxSun1900.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxSun1900.TabIndex = 198
+        Me.CheckBoxSun1900.TabStop = False
+        Me.CheckBoxSun1900.Text = "19:00"
+        Me.CheckBoxSun1900.UseVisualStyleBackColor = False
+        '
+        'CheckBoxMon2000
+        '
+        Me.CheckBoxMon2000.BackColor = System.Drawing.Color.Transparent
+        Me.CheckBoxMon2000.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxMon2000.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxMon2000.ForeColor = System.Drawing.Color.Black
+        Me.CheckBoxMon2000.Location = New System.Drawing.Point(203, 239)
+        Me.CheckBoxMon2000.Name = "CheckBoxMon2000"
+        Me.CheckBoxMon2000.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxMon2000.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxMon2000.TabIndex = 197
+        Me.CheckBoxMon2000.TabStop = False
+        Me.CheckBoxMon2000.Text = "20:00"
+        Me.CheckBoxMon2000.UseVisualStyleBackColor = False
+        '
+        'CheckBoxTue2000
+        '
+        Me.CheckBoxTue2000.BackColor = System.Drawing.Color.Transparent
+        Me.CheckBoxTue2000.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxTue2000.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxTue2000.ForeColor = System.Drawing.Color.Blue
+        Me.CheckBoxTue2000.Location = New System.Drawing.Point(259, 239)
+        Me.CheckBoxTue2000.Name = "CheckBoxTue2000"
+        Me.CheckBoxTue2000.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxTue2000.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxTue2000.TabIndex = 196
+        Me.CheckBoxTue2000.TabStop = False
+        Me.CheckBoxTue2000.Text = "20:00"
+        Me.CheckBoxTue2000.UseVisualStyleBackColor = False
+        '
+        'CheckBoxWed2000
+        '
+        Me.CheckBoxWed2000.BackColor = System.Drawing.Color.Transparent
+        Me.CheckBoxWed2000.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxWed2000.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxWed2000.ForeColor = System.Drawing.Color.Black
+        Me.CheckBoxWed2000.Location = New System.Drawing.Point(315, 239)
+        Me.CheckBoxWed2000.Name = "CheckBoxWed2000"
+        Me.CheckBoxWed2000.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxWed2000.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxWed2000.TabIndex = 195
+        Me.CheckBoxWed2000.TabStop = False
+        Me.CheckBoxWed2000.Text = "20:00"
+        Me.CheckBoxWed2000.UseVisualStyleBackColor = False
+        '
+        'CheckBoxThu2000
+        '
+        Me.CheckBoxThu2000.BackColor = System.Drawing.Color.Transparent
+        Me.CheckBoxThu2000.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxThu2000.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxThu2000.ForeColor = System.Drawing.Color.Blue
+        Me.CheckBoxThu2000.Location = New System.Drawing.Point(371, 239)
+        Me.CheckBoxThu2000.Name = "CheckBoxThu2000"
+        Me.CheckBoxThu2000.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxThu2000.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxThu2000.TabIndex = 194
+        Me.CheckBoxThu2000.TabStop = False
+        Me.CheckBoxThu2000.Text = "20:00"
+        Me.CheckBoxThu2000.UseVisualStyleBackColor = False
+        '
+        'CheckBoxFri2000
+        '
+        Me.CheckBoxFri2000.BackColor = System.Drawing.Color.Transparent
+        Me.CheckBoxFri2000.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxFri2000.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxFri2000.ForeColor = System.Drawing.Color.Black
+        Me.CheckBoxFri2000.Location = New System.Drawing.Point(427, 239)
+        Me.CheckBoxFri2000.Name = "CheckBoxFri2000"
+        Me.CheckBoxFri2000.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxFri2000.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxFri2000.TabIndex = 193
+        Me.CheckBoxFri2000.TabStop = False
+        Me.CheckBoxFri2000.Text = "20:00"
+        Me.CheckBoxFri2000.UseVisualStyleBackColor = False
+        '
+        'CheckBoxSat2000
+        '
+        Me.CheckBoxSat2000.BackColor = System.Drawing.Color.Transparent
+        Me.CheckBoxSat2000.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxSat2000.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxSat2000.ForeColor = System.Drawing.Color.Blue
+        Me.CheckBoxSat2000.Location = New System.Drawing.Point(483, 239)
+        Me.CheckBoxSat2000.Name = "CheckBoxSat2000"
+        Me.CheckBoxSat2000.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxSat2000.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxSat2000.TabIndex = 192
+        Me.CheckBoxSat2000.TabStop = False
+        Me.CheckBoxSat2000.Text = "20:00"
+        Me.CheckBoxSat2000.UseVisualStyleBackColor = False
+        '
+        'CheckBoxSun2000
+        '
+        Me.CheckBoxSun2000.BackColor = System.Drawing.Color.Transparent
+        Me.CheckBoxSun2000.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxSun2000.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxSun2000.ForeColor = System.Drawing.Color.Black
+        Me.CheckBoxSun2000.Location = New System.Drawing.Point(539, 239)
+        Me.CheckBoxSun2000.Name = "CheckBoxSun2000"
+        Me.CheckBoxSun2000.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxSun2000.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxSun2000.TabIndex = 191
+        Me.CheckBoxSun2000.TabStop = False
+        Me.CheckBoxSun2000.Text = "20:00"
+        Me.CheckBoxSun2000.UseVisualStyleBackColor = False
+        '
+        'CheckBoxMon2100
+        '
+        Me.CheckBoxMon2100.BackColor = System.Drawing.Color.Gainsboro
+        Me.CheckBoxMon2100.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxMon2100.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxMon2100.ForeColor = System.Drawing.Color.Black
+        Me.CheckBoxMon2100.Location = New System.Drawing.Point(203, 263)
+        Me.CheckBoxMon2100.Name = "CheckBoxMon2100"
+        Me.CheckBoxMon2100.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CheckBoxMon2100.Size = New System.Drawing.Size(54, 17)
+        Me.CheckBoxMon2100.TabIndex = 190
+        Me.CheckBoxMon2100.TabStop = False
+        Me.CheckBoxMon2100.Text = "21:00"
+        Me.CheckBoxMon2100.UseVisualStyleBackColor = False
+        '
+        'CheckBoxTue2100
+        '
+        Me.CheckBoxTue2100.BackColor = System.Drawing.Color.Gainsboro
+        Me.CheckBoxTue2100.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CheckBoxTue2100.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBoxTue2100.ForeColor = System.Drawing.Color.Blue
+        Me.CheckBoxTue2100.Location = New System.Drawing.Point(259, 263)
+    End Sub
+
+End Class

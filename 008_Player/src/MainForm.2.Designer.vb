@@ -1,0 +1,49 @@
+Partial Class MainForm
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents ToolStripButtonManager As System.Windows.Forms.ToolStripButton
+    Public WithEvents ToolStripButtonSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents ToolStripButtonOptions As System.Windows.Forms.ToolStripDropDownButton
+    Public WithEvents ToolStripButtonMenuGeneralOptions As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents ToolStripButtonMenuOverlapAdjust As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents ToolStripButtonMenuAdvanced As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents ToolStripButtonSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents ToolStripButtonAbout As System.Windows.Forms.ToolStripButton
+    Public WithEvents ToolStripButtonSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents ToolStripButtonHelp As System.Windows.Forms.ToolStripButton
+    Public WithEvents ToolStripButtonSeparatorStart As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents ToolStripButtonStart As System.Windows.Forms.ToolStripButton
+    Public WithEvents LabelDate As System.Windows.Forms.Label
+    Public WithEvents LabelTemperature As System.Windows.Forms.Label
+    Public WithEvents LabelTime As System.Windows.Forms.Label
+    Public WithEvents LabelTimePanelHeader As System.Windows.Forms.Label
+    Public WithEvents LabelPlaylistHeader As System.Windows.Forms.Label
+    Public WithEvents LabelElapsedTime As System.Windows.Forms.Label
+    Public WithEvents LabelPlaylistTimeRemaining As System.Windows.Forms.Label
+    Public WithEvents LabelTotalPlaylist As System.Windows.Forms.Label
+    Public WithEvents LabelPlaylistTime As System.Windows.Forms.Label
+    Public WithEvents LabelElapsed As System.Windows.Forms.Label
+    Public WithEvents LabelRemainingPlaylist As System.Windows.Forms.Label
+    Public WithEvents LabelPlayer1Header As System.Windows.Forms.Label
+    Public WithEvents LabelArtistPlayer1 As System.Windows.Forms.Label
+    Public WithEvents LabelChannelsPlayer1 As System.Windows.Forms.Label
+    Public WithEvents LabelFormatPlayer1 As System.Windows.Forms.Label
+    Public WithEvents LabelBitRatePlayer1 As System.Windows.Forms.Label
+    Public WithEvents LabelRemainingPlayer1 As System.Windows.Forms.Label
+    Public WithEvents LabelTotalPlayer1 As System.Windows.Forms.Label
+    Public WithEvents LabelSampleRatePlayer1 As System.Windows.Forms.Label
+    Public WithEvents LabelTimeRemainingPlayer1 As System.Windows.Forms.Label
+    Public WithEvents LabelTimePlayer1 As System.Windows.Forms.Label
+    Public WithEvents LabelPlayer2Header As System.Windows.Forms.Label
+    Public WithEvents LabelArtistPlayer2 As System.Windows.Forms.Label
+    Public WithEvents LabelTotalPlayer2 As System.Windows.Forms.Label
+    Public WithEvents LabelRemainingPlayer2 As System.Windows.Forms.Label
+    Public WithEvents LabelFormatPlayer2 As System.Windows.Forms.Label
+    Public WithEvents LabelTimeRemainingPlayer2 As System.Windows.Forms.Label
+    Public WithEvents LabelChannelsPlayer2 As System.Windows.Forms.Label
+    Public WithEvents LabelTimePlayer2 As System.Windows.Forms.Label
+    Public WithEvents LabelSampleRatePlayer2 As System.Windows.Forms.Label
+    Public WithEvents LabelBitRatePlayer2 As System.Windows.Forms.Label
+    Public WithEvents LabelTitlePlayer1 As System.Windows.Forms.Label
+    Public WithEvents LabelTitlePlayer2 As System.Windows.Forms.Label
+End Class
