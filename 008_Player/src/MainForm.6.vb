@@ -342,7 +342,7 @@ Partial Class MainForm
     ''' Callers get an image they own and should dispose. Image.FromFile keeps CoverArt.jpg locked
     ''' until that image is disposed.
     ''' </summary>
-    Private Shared Function ReturnAlbumArtImage(ByVal fileName As String) As Image
+    Friend Shared Function ReturnAlbumArtImage(ByVal fileName As String) As Image
         If (System.IO.File.Exists(fileName)) Then
             ' The analysis call sits outside the Try, so an exception from it or from the Short
             ' conversion reaches the caller instead of returning Nothing.

@@ -36,6 +36,13 @@ Partial Friend Class MainForm
         OverlapAdjust
         Advanced
     End Enum
+    ''' <summary>
+    ''' Indexes the two-slot player arrays: One is slot 0, Two is slot 1.
+    ''' </summary>
+    Private Enum PlayerNo
+        One = 0
+        Two = 1
+    End Enum
 #End Region
 
 #Region "Methods"
