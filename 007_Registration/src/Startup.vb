@@ -15,14 +15,14 @@ Module Startup
         Try
             SetCompany()
 
+            'Locate the Registration key or build one if nothing exists
+            Call CheckRegistration()
+
             'Record that the application is loading
             Call RecordLoadedStatus(True)
 
             'Make the application look good in XP
             Application.EnableVisualStyles()
-
-            'Locate the Registration key or build one if nothing exists
-            Call CheckRegistration()
 
             If g_Registered = False Then
                 Call RegistrationHandler()

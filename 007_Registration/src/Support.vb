@@ -81,6 +81,55 @@ Module Support
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Locate the Registration key or build one if nothing exists. Registered when the stored
+    ''' "Registered" value equals the system drive's volume serial; otherwise the trial runs
+    ''' g_TrialDays from the installation date kept with the key when it was first seen, and the
+    ''' days left are written to "Trial Days Remaining" for the programs that started this one.
+    ''' </summary>
+    Friend Sub CheckRegistration()
+        Dim AppKey As RegistryKey = Nothing
+        Dim sMessage As String = ""
+
+        Try
+            AppKey = Registry.CurrentUser.CreateSubKey(g_RegistrationKey)
+            g_Registered = (CStr(AppKey.GetValue("Registered", "")) = _
+                            GetVolumeSerialNumber(Environment.ExpandEnvironmentVariables("%SystemDrive%")))
+            If Not g_Registered Then
+                Dim installed As String = CStr(AppKey.GetValue("Installation Date", ""))
+                g_FirstRun = String.IsNullOrEmpty(installed)
+                If g_FirstRun Then
+                    g_InstallationDate = Date.Today
+                    AppKey.SetValue("Installation Date", g_InstallationDate.ToString("yyyy-MM-dd"))
+                Else
+                    g_InstallationDate = Date.ParseExact(installed, "yyyy-MM-dd", Globalization.CultureInfo.InvariantCulture)
+                End If
+                g_TrialDaysRemaining = g_TrialDays - (Date.Today - g_InstallationDate).Days
+                AppKey.SetValue("Trial Days Remaining", g_TrialDaysRemaining.ToString())
+            End If
+
+        Catch ioEx As System.IO.IOException
+            sMessage = ioEx.Message
+        Catch fEx As FormatException
+            sMessage = fEx.Message
+        Catch woEx As Win32Exception
+            sMessage = woEx.Message
+        Catch uaEx As UnauthorizedAccessException
+            sMessage = uaEx.Message
+        Catch seEx As SecurityException
+            sMessage = seEx.Message
+        Finally
+            If AppKey IsNot Nothing Then
+                AppKey.Close()
+            End If
+            If Not String.IsNullOrEmpty(sMessage) Then
+                'We have a problem...
+                MessageBox.Show("An error occurred reading or writing the the System Registry. The system returned the following information:" & Constants.vbNewLine & _
+                                sMessage, g_DisplayProductTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End If
+        End Try
+    End Sub
+
 #End Region
 
 #Region "Utilities"
