@@ -24,8 +24,14 @@ Namespace WMPLib
         Public ReadOnly Property controls As WMPControls
         Public ReadOnly Property currentMedia As New WMPMedia()
 
+        ''' <summary>Every player made, so that the CoreAudioApi stand-in's meter can follow what plays.</summary>
+        Friend Shared ReadOnly Players As New List(Of WeakReference)
+
         Public Sub New()
             controls = New WMPControls(Me)
+            SyncLock Players
+                Players.Add(New WeakReference(Me))
+            End SyncLock
         End Sub
 
         Public Property URL As String
