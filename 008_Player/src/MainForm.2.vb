@@ -170,7 +170,20 @@ Partial Friend Class MainForm
             ' playlist loads.
             DisablePlayerDisplay(PlayerNo.One)
             DisablePlayerDisplay(PlayerNo.Two)
+        Catch ex As Exception
+            ' Startup errors are only logged. The form still appears, possibly part-initialised.
+            ErrorLog.LogError(CompanyInfo.g_ProgramName, "Form_Load", ex.Message)
+        End Try
 
+    End Sub
+
+    ''' <summary>
+    ''' Playback starts once the window is shown: MainLoop keeps running here, pumping messages, so
+    ''' the window is visible and responsive while it plays (Load runs before the window is mapped).
+    ''' </summary>
+    Private Sub MainForm_Shown(sender As Object, e As System.EventArgs) Handles Me.Shown
+
+        Try
             ' Load the current Start playlist.
             If g_SoundPlayer.LoadNoStart = False Then
                 ' MainLoop only runs when LoadNoStart is off and the load reports success.
@@ -184,8 +197,7 @@ Partial Friend Class MainForm
                 End If
             End If
         Catch ex As Exception
-            ' Startup errors are only logged. The form still appears, possibly part-initialised.
-            ErrorLog.LogError(CompanyInfo.g_ProgramName, "Form_Load", ex.Message)
+            ErrorLog.LogError(CompanyInfo.g_ProgramName, "Form_Shown", ex.Message)
         End Try
 
     End Sub

@@ -1116,17 +1116,13 @@ WaitToEnd:
             ' Select start music
             If LoadCurrentPlaylist() Then
 
-                If LoadCurrentPlaylist() Then
+                LabelPlaylistHeader.Text = "       Current Playlist: " & _
+                                            FormatPlayListName(_PlayerPlaylist, True)
 
-                    LabelPlaylistHeader.Text = "       Current Playlist: " & _
-                                                FormatPlayListName(_PlayerPlaylist, True)
-
-                    ' MainLoop does not return while _Started is True. This handler therefore
-                    ' stays on the stack for the whole session, and the two lines that hide the
-                    ' Start button run only after the loop ends.
-                    MainLoop()
-
-                End If
+                ' MainLoop does not return while _Started is True. This handler therefore
+                ' stays on the stack for the whole session, and the two lines that hide the
+                ' Start button run only after the loop ends.
+                MainLoop()
 
             End If
 

@@ -652,8 +652,8 @@ Partial Friend Class MainForm
           IndexLast = IndexCur - 1
         End If
         ' For each row, Rolling grows by the previous row's seconds from column 7; the first row
-        ' has no predecessor, so IndexLast stays 0 and it adds its own seconds.
-        SecondsLast = CInt(ListViewPlaylist.Items(IndexLast).SubItems(7).Text)
+        ' has no predecessor and starts at the playlist start.
+        If IndexCur > 0 Then SecondsLast = CInt(ListViewPlaylist.Items(IndexLast).SubItems(7).Text)
         SecondsCur = CInt(ListViewPlaylist.Items(IndexCur).SubItems(7).Text)
         Rolling = Rolling + SecondsLast
         ' Column 0 gets the row's clock time, _PlaylistStartTime plus Rolling, and column 8 keeps

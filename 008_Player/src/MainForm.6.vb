@@ -71,6 +71,7 @@ Partial Class MainForm
     End Sub
     Private Sub Initialize()
         Try
+            _Volume = 1000
             ' The icon library is expected under the company and product folders in Program Files.
             Dim imageFolder As String = PublicStructures.g_Location.ProgramFiles & "\" & InitializeApp.g_Company & "\" & InitializeApp.g_Product & "\CategoryIcons.dll"
             'Load category icons from file
@@ -79,8 +80,6 @@ Partial Class MainForm
                 ' Loading continues without icons after this message.
                 MessageBox.Show("Failed to load icons from " & imageFolder, CompanyInfo.g_DisplayProductTitle & " Player", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
-
-            _Volume = 1000
         Catch a_exception As Exception
             ErrorLog.LogError(CompanyInfo.g_ProgramName, "Initialize", a_exception.Message)
         End Try

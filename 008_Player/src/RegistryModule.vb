@@ -6,7 +6,7 @@ Module RegistryModule
     ''' apart from g_Company and g_Product, which ReadRegistry and WriteRegistry use for the
     ''' location values.
     ''' </summary>
-    Private _CompanyName As String = "Northwind Audio"
+    Private _CompanyName As String = "QuasaZo"
     Private _ProductName As String = "DJPro"
 
     ''' <summary>
