@@ -1,0 +1,57 @@
+Imports System.Threading
+
+''' <summary>Issue 10, job 1: the start behind the licence check.</summary>
+<TestFixture, Apartment(ApartmentState.STA)>
+Public Class StartTests
+
+    <Test>
+    Public Sub StartsInATrialAndWithNoPlaylistSaysSoAndStartsTheManager()
+        Dim current = Process.GetCurrentProcess()
+        ' Program.Main exits at once when another process has its name (other test runs here).
+        Assume.That(Process.GetProcessesByName(current.ProcessName).Length, [Is].EqualTo(1))
+        Station.Build(weatherValid:=False)
+        Dim licence = "Software\System Software\Quartz\DJP3"
+        ' Act as the user at the Registration window: once it has loaded, press Continue (Loaded
+        ' goes back to False) and close it.
+        Dim user As New Thread(Sub()
+                                   Dim deadline = Date.Now.AddSeconds(40)
+                                   Do Until Date.Now > deadline
+                                       Using key = Registry.CurrentUser.OpenSubKey(licence)
+                                           If key IsNot Nothing AndAlso CStr(key.GetValue("Loaded")) = "True" AndAlso key.GetValue("Trial Days Remaining") IsNot Nothing Then Exit Do
+                                       End Using
+                                       Thread.Sleep(200)
+                                   Loop
+                                   Thread.Sleep(1500)
+                                   Registry.CurrentUser.CreateSubKey(licence).SetValue("Loaded", "False")
+                                   Children(current.Id, "Registration").ForEach(Sub(p) p.Kill())
+                               End Sub)
+        user.Start()
+        ' The message that there is no playlist is answered as the user would.
+        Dim messages As New List(Of String)
+        Dim timer As New System.Windows.Forms.Timer() With {.Interval = 200}
+        AddHandler timer.Tick, Sub()
+                                   For Each form As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                                       messages.Add(form.Text)
+                                       form.Close()
+                                   Next
+                               End Sub
+        timer.Start()
+
+        Global.Player.Program.Main()
+
+        timer.Dispose()
+        user.Join()
+        Assert.That(g_TrialDaysRemaining, [Is].EqualTo(30))
+        Assert.That(messages, Has.Member(g_DisplayProductTitle & " Player"))
+        If File.Exists(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Manager.exe")) Then
+            Dim manager = Children(current.Id, "Manager")
+            Assert.That(manager, [Is].Not.Empty, "Manager.exe was started")
+            manager.ForEach(Sub(p) p.Kill())
+        End If
+    End Sub
+
+    ''' <summary>Processes of that name started by the given one (Linux /proc).</summary>
+    Private Shared Function Children(parent As Integer, name As String) As List(Of Process)
+        Return Process.GetProcessesByName(name).Where(Function(p) File.ReadAllLines("/proc/" & p.Id & "/status").Contains("PPid:" & vbTab & parent)).ToList()
+    End Function
+End Class

@@ -1,0 +1,118 @@
+Imports System.Threading
+
+''' <summary>
+''' A station for the player's tests: the Locations, weather and settings a run reads, folders under
+''' a fresh temporary root, short WAV files, this hour's playlist in the Manager's format, and a way
+''' to run the main window until a condition holds.
+''' </summary>
+Friend Module Station
+    Friend Root As String
+
+    ''' <summary>Writes the registry the player reads and loads it the way Program.Main does.</summary>
+    Friend Sub Build(weatherValid As Boolean, Optional temperature As String = "72")
+        Root = Path.Combine(Path.GetTempPath(), "PlayerTests-" & Guid.NewGuid().ToString("N"))
+        Dim folders As New Dictionary(Of String, String) From {
+            {"Playlist Folder", "Playlists"}, {"Logs Folder", "Logs"}, {"RDS Folder", "RDS"},
+            {"Time 12 Folder", "Time12"}, {"Time 24 Folder", "Time24"}, {"Celsius Folder", "Celsius"},
+            {"Fahrenheit Folder", "Fahrenheit"}, {"Application Data Folder", "AppData"},
+            {"Common Application Data Folder", "Common"}, {"Program Files Folder", "Programs"}}
+        Using key = Registry.CurrentUser.CreateSubKey("Software\QuasaZo\DJPro\Locations")
+            For Each folder In folders
+                Directory.CreateDirectory(Path.Combine(Root, folder.Value))
+                key.SetValue(folder.Key, Path.Combine(Root, folder.Value))
+            Next
+            key.SetValue("Program Log", Path.Combine(Root, "Logs", "Program.log"))
+            key.SetValue("Product Error Log", Path.Combine(Root, "Logs", "Error.log"))
+        End Using
+        Directory.CreateDirectory(Path.Combine(Root, "Music"))
+        Registry.CurrentUser.CreateSubKey("Software\QuasaZo\DJPro\Weather Valid").SetValue("TWC Weather Valid", weatherValid.ToString())
+        Registry.CurrentUser.CreateSubKey("Software\QuasaZo\DJPro\TWC Current Conditions").SetValue("Temperature", temperature)
+        SetRegistryDescriptions()
+        SetCompany()
+        InitApp()
+        ReadRegistry()
+        SetPlayerDefaultSettings()
+        g_SoundPlayer.Time12HrExt = ".wav"
+        g_SoundPlayer.Time24HrExt = ".wav"
+        g_SoundPlayer.FahrenheitExt = ".wav"
+        g_SoundPlayer.CelsiusExt = ".wav"
+    End Sub
+
+    ''' <summary>A silent 8 kHz mono 16-bit WAV file of the given length.</summary>
+    Friend Function Wav(file As String, seconds As Double) As String
+        Dim data As Integer = CInt(seconds * 8000) * 2
+        Using writer As New BinaryWriter(IO.File.Create(file))
+            writer.Write("RIFF".ToCharArray()) : writer.Write(36 + data) : writer.Write("WAVEfmt ".ToCharArray())
+            writer.Write(16) : writer.Write(CShort(1)) : writer.Write(CShort(1)) : writer.Write(8000) : writer.Write(16000)
+            writer.Write(CShort(2)) : writer.Write(CShort(16)) : writer.Write("data".ToCharArray()) : writer.Write(data)
+            writer.Write(New Byte(data - 1) {})
+        End Using
+        Return file
+    End Function
+
+    ''' <summary>A song in Music\, a row for the playlist.</summary>
+    Friend Function Song(name As String, seconds As Integer) As String()
+        Return {Wav(Path.Combine(Root, "Music", name & ".wav"), seconds), seconds.ToString(), "Artist " & name, name, "Rock"}
+    End Function
+
+    ''' <summary>A special row such as ":Time12".</summary>
+    Friend Function Special(token As String) As String()
+        Return {token, "1", "", token.TrimStart(":"c), token}
+    End Function
+
+    ''' <summary>The Time12 files of this minute and the next two (the player rounds to the nearest minute).</summary>
+    Friend Sub TimeFiles()
+        For minute As Integer = 0 To 2
+            Wav(Path.Combine(Root, "Time12", Date.Now.AddMinutes(minute).ToString("HHmm") & ".wav"), 1)
+        Next
+    End Sub
+
+    ''' <summary>Writes the playlist of this hour and the next (a run may cross the hour).</summary>
+    Friend Sub Playlist(ParamArray rows As String()())
+        Dim doc As New XElement("Playlist")
+        For index As Integer = 0 To rows.Length - 1
+            Dim row = rows(index)
+            doc.Add(New XElement("Selection",
+                New XElement("Number", index + 1), New XElement("Special", row(0).StartsWith(":")),
+                New XElement("IconIndex", 0), New XElement("Seconds", row(1)), New XElement("Artist", row(2)),
+                New XElement("Title", row(3)), New XElement("Category", row(4)), New XElement("Path", row(0))))
+        Next
+        For hour As Integer = 0 To 1
+            doc.Save(Path.Combine(Root, "Playlists", "E" & Date.Now.AddHours(hour).ToString("yyyyMMddHH") & "00.xml"))
+        Next
+    End Sub
+
+    Friend Function ProgramLog() As String()
+        Dim log = Path.Combine(Root, "Logs", "Program.log")
+        If Not IO.File.Exists(log) Then Return New String() {}
+        Return IO.File.ReadAllLines(log).Select(Function(line) line.Substring(line.IndexOf("  ") + 2)).ToArray()
+    End Function
+
+    ''' <summary>
+    ''' Shows the window (its Shown event starts playback and keeps pumping messages) and, every
+    ''' 100 ms, calls watch until it returns True or the time is up; then playback is ended through
+    ''' the window's own SetPlayListNotLoaded. Returns whether watch was satisfied.
+    ''' </summary>
+    Friend Function Run(form As MainForm, seconds As Double, watch As Func(Of Boolean)) As Boolean
+        Dim satisfied As Boolean = False, finished As Boolean = False
+        Dim deadline As Date = Date.Now.AddSeconds(seconds)
+        Dim timer As New System.Windows.Forms.Timer() With {.Interval = 100}
+        AddHandler timer.Tick, Sub()
+                                   If finished Then Return
+                                   satisfied = watch()
+                                   If satisfied OrElse Date.Now > deadline Then
+                                       finished = True
+                                       timer.Stop()
+                                       form.SetPlayListNotLoaded()
+                                   End If
+                               End Sub
+        timer.Start()
+        If Not form.Visible Then form.Show()
+        Do Until finished OrElse Date.Now > deadline.AddSeconds(5)
+            Application.DoEvents()
+            Thread.Sleep(20)
+        Loop
+        timer.Dispose()
+        Return satisfied
+    End Function
+End Module
