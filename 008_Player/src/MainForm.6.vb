@@ -653,6 +653,8 @@ Partial Class MainForm
                 ' resumes.
                 If _MediaPlayer1.playState = WMPPlayState.wmppsPaused Then
                     _MediaPlayer1.controls.play()
+                    ' Playing again from now, so MainLoop's next pass does not take it for stopped.
+                    _Player1Playing = True
                     _MediaPlayer1.settings.volume = _Volume
                     PublicMethods.LogProgram("Playlist Resumed")
                 End If
@@ -660,6 +662,8 @@ Partial Class MainForm
             If (_MediaPlayer2 IsNot Nothing) Then
                 If _MediaPlayer2.playState = WMPPlayState.wmppsPaused Then
                     _MediaPlayer2.controls.play()
+                    ' Playing again from now, so MainLoop's next pass does not take it for stopped.
+                    _Player2Playing = True
                     _MediaPlayer2.settings.volume = _Volume
                     PublicMethods.LogProgram("Playlist Resumed")
                 End If

@@ -115,4 +115,30 @@ Friend Module Station
         timer.Dispose()
         Return satisfied
     End Function
+
+    ''' <summary>
+    ''' Runs the window through steps: each waits for its condition, then does its action (posted to
+    ''' the window, as a click would be). Returns how many steps were done.
+    ''' </summary>
+    Friend Function Script(form As MainForm, seconds As Double, ParamArray steps As Tuple(Of Func(Of Boolean), Action)()) As Integer
+        Dim done As Integer = 0
+        Run(form, seconds, Function()
+                               If done < steps.Length AndAlso steps(done).Item1.Invoke() Then
+                                   Dim action = steps(done).Item2
+                                   done += 1
+                                   If action IsNot Nothing Then form.BeginInvoke(action)
+                               End If
+                               Return done = steps.Length
+                           End Function)
+        Return done
+    End Function
+
+    Friend Function [Step](condition As Func(Of Boolean), Optional action As Action = Nothing) As Tuple(Of Func(Of Boolean), Action)
+        Return Tuple.Create(condition, action)
+    End Function
+
+    ''' <summary>How many times the program log holds the line.</summary>
+    Friend Function Logged(line As String) As Integer
+        Return ProgramLog().Count(Function(entry) entry = line)
+    End Function
 End Module
