@@ -1,0 +1,51 @@
+''' <summary>Issue 10, jobs 5 and 6: RDS files, the notification area.</summary>
+<TestFixture, Apartment(Threading.ApartmentState.STA)>
+Public Class RdsTrayTests
+
+    <Test>
+    Public Sub RdsSupportWritesTheCurrentTrackAndItsArt()
+        Station.Build(weatherValid:=False)
+        g_SoundPlayer.EnableRDSSupport = True
+        Dim cover = Path.Combine(Station.Root, "cover.jpg")
+        Using art As New Drawing.Bitmap(8, 8)
+            art.Save(cover, Drawing.Imaging.ImageFormat.Jpeg)
+        End Using
+        Dim mp3 = Path.Combine(Station.Root, "Music", "Two.mp3")
+        Using lame = Process.Start(New ProcessStartInfo("lame", String.Format("--quiet --ta ""Artist Two"" --tt ""Title Two"" --tl ""Album Two"" --tn 7 --ti ""{0}"" ""{1}"" ""{2}""",
+                                                                               cover, Wav(Path.Combine(Station.Root, "two.wav"), 3), mp3)) With {.UseShellExecute = False})
+            lame.WaitForExit()
+        End Using
+        Station.Playlist(Song("One", 2), {mp3, "3", "Artist Two", "Title Two", "Rock"}, Song("Three", 2))
+        Dim rds = Path.Combine(Station.Root, "RDS", "RDS.txt")
+        Dim fields As String() = Nothing
+        Using form As New MainForm()
+            Station.Run(form, 10, Function()
+                                      If Logged("Two") = 1 AndAlso File.Exists(rds) Then fields = File.ReadAllText(rds).Trim().Trim(""""c).Split({""","""}, StringSplitOptions.None)
+                                      Return fields IsNot Nothing
+                                  End Function)
+        End Using
+        Assert.That(fields, [Is].Not.Null, "RDS.txt was not written")
+        Dim albumArt = Path.Combine(Station.Root, "RDS") & "\AlbumArt.jpg"
+        Assert.That(fields.Take(5), [Is].EqualTo({"Artist Two", "Title Two", "", "Album Two", "7"}))
+        Assert.That(fields.Skip(6).Take(5), [Is].EqualTo({"E" & Date.Now.ToString("yyyyMMddHH") & "00", fields(7), "2", "2", albumArt}))
+        Assert.That(fields.Length, [Is].EqualTo(12))
+        Using image = Drawing.Image.FromFile(Path.Combine(Station.Root, "RDS", "AlbumArt.jpg"))
+            Assert.That(image.Width, [Is].EqualTo(8))
+        End Using
+    End Sub
+
+    <Test>
+    Public Sub CloseGoesToTheNotificationAreaAndBack()
+        Station.Build(weatherValid:=False)
+        g_SoundPlayer.MinToNotifyArea = True
+        g_SoundPlayer.CloseToNotifyArea = True
+        Station.Playlist(Song("One", 30), Song("Two", 30))
+        Using form As New MainForm()
+            Dim steps = Station.Script(form, 10,
+                [Step](Function() Logged("One") = 1, Sub() form.Close()),
+                [Step](Function() form.NotifyIconTray.Visible AndAlso Not form.ShowInTaskbar, Sub() form.ContextMenuTrayShow.PerformClick()),
+                [Step](Function() form.ShowInTaskbar AndAlso form.WindowState = FormWindowState.Normal))
+            Assert.That(steps, [Is].EqualTo(3))
+        End Using
+    End Sub
+End Class
