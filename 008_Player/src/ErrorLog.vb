@@ -30,7 +30,7 @@ Module ErrorLog
                 ' must end with a separator.
                 My.Computer.FileSystem.CopyFile( _
                   g_Location.ProductErrorLog, _
-                  g_Location.LogsFolder & "Error.bak", _
+                  g_Location.LogsFolder & "\Error.bak", _
                   True)
             End If
             Try

@@ -292,8 +292,9 @@ Partial Class MainForm
         playListitem.SubItems.Add(itemText)
         playListitem.SubItems.Add(itemName)
         playListitem.SubItems.Add(playListName)
-        ' The filename argument is stored as given; this overload never reads its tags.
-        playListitem.SubItems.Add(filename)
+        ' The path column holds the special token (":Time12"...), which LoadSelection plays; this
+        ' overload never reads tags.
+        playListitem.SubItems.Add(playListName)
         playListitem.SubItems.Add(cueArrow.ToString)
         playListitem.SubItems.Add(fileLength.ToString)
         playListitem.SubItems.Add(totalseconds.ToString)

@@ -155,9 +155,9 @@ Partial Class MainForm
         Dim fTemp As Integer
         ' Empty or non-numeric temperature text displays as 0.
         If ((Not String.IsNullOrEmpty(PublicStructures.g_TWCCurrentConditions.Temperature)) AndAlso IsNumeric(PublicStructures.g_TWCCurrentConditions.Temperature)) Then
-            ' CInt rounds half to even, so "21.5" gives 22 and "22.5" gives 22. Both values come
-            ' from the same field; only the suffix differs.
-            cTemp = CInt(PublicStructures.g_TWCCurrentConditions.Temperature)
+            ' CInt rounds half to even, so "21.5" gives 22 and "22.5" gives 22. The stored value is
+            ' Fahrenheit; Celsius is converted from it.
+            cTemp = CInt((CDbl(PublicStructures.g_TWCCurrentConditions.Temperature) - 32) * 5 / 9)
             fTemp = CInt(PublicStructures.g_TWCCurrentConditions.Temperature)
         Else
             cTemp = 0
@@ -398,13 +398,13 @@ Partial Class MainForm
     End Function
     Private Sub CheckLogs()
         Try
-            If (System.IO.File.Exists(PublicStructures.g_Location.LogsFolder & "\error.log")) Then
+            If (System.IO.File.Exists(PublicStructures.g_Location.ProductErrorLog)) Then
                 MenuErrorLog.Enabled = True
             End If
             ' The program-log menu is enabled only when logging is on and the file exists. The
             ' error-log menu is never disabled here.
             If (PublicStructures.g_SoundPlayer.EnableProgramLog) Then
-                If (System.IO.File.Exists(PublicStructures.g_Location.LogsFolder & "\program.log")) Then
+                If (System.IO.File.Exists(PublicStructures.g_Location.ProgramLog)) Then
                     MenuProgramLog.Enabled = True
                 Else
                     MenuProgramLog.Enabled = False

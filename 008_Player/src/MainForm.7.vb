@@ -200,11 +200,11 @@ Partial Friend Class MainForm
 
     Private Shared Function ReturnCelsiusFilename() As String
         Try
-            ' The temperature text goes into the name as it stands, for example "21" plus the
-            ' extension. When the weather is not valid, or an error occurs, the fixed "00" file is
-            ' used instead.
+            ' The stored Fahrenheit temperature goes into the name in whole Celsius degrees, for
+            ' example 72 gives "22" plus the extension. When the weather is not valid, or an error
+            ' occurs, the fixed "00" file is used instead.
             If g_TwcWeatherValid.TWCWeatherValid = True Then
-                Return g_Location.CelsiusFolder & "\" & g_TWCCurrentConditions.Temperature & g_SoundPlayer.CelsiusExt
+                Return g_Location.CelsiusFolder & "\" & CInt((CDbl(g_TWCCurrentConditions.Temperature) - 32) * 5 / 9).ToString() & g_SoundPlayer.CelsiusExt
             Else
                 Return g_Location.CelsiusFolder & "\00" & g_SoundPlayer.CelsiusExt
             End If

@@ -76,7 +76,7 @@ Partial Friend Class OptionsDialog
 			_TempColdOverlapTime = g_SoundPlayer.OverlapCold
 			Me.TrackBarColdOverlapFine.Value = 0
 
-			_Temp12HourFileTime = g_SoundPlayer.Time24FileTime
+			_Temp12HourFileTime = g_SoundPlayer.Time12FileTime
 			_Temp24HourFileTime = g_SoundPlayer.Time24FileTime
 			_TempCelsiusFileTime = g_SoundPlayer.CelsiusFileTime
 			_TempFahrenheitFileTime = g_SoundPlayer.FahrenheitFileTime
@@ -176,7 +176,7 @@ Partial Friend Class OptionsDialog
 	''' enable Apply. An Indeterminate state changes nothing.
 	''' </summary>
 	Private Sub CheckBoxCloseToNotifyArea_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
-	 Handles CheckBoxCloseToNotifyArea.Click
+	 Handles CheckBoxCloseToNotifyArea.CheckStateChanged
 
 		If Me.CheckBoxCloseToNotifyArea.CheckState = CheckState.Unchecked Then
 			_SetCloseToNotifyArea = False

@@ -35,7 +35,7 @@ Partial Friend Class OptionsDialog
   ''' </summary>
   Private Sub CheckBoxDisplayDecimalDegree_CheckStateChanged(ByVal sender As Object, _
                                                 ByVal e As EventArgs) _
-                                                Handles CheckBoxDisplayDecimalDegree.Click
+                                                Handles CheckBoxDisplayDecimalDegree.CheckStateChanged
 
     ' Indeterminate matches neither branch, so a three-state box in that state leaves both the
     ' field and Apply unchanged. The same holds for every check box handler in this region.

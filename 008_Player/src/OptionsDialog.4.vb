@@ -22,7 +22,6 @@ Partial Friend Class OptionsDialog
             MainForm.ToolStripLabelWeatherStatus.Image = My.Resources.WeatherBad
             MainForm.ToolStripButtonSeparatorWeather.Visible = True
             g_SoundPlayer.DisplayTemperature = True
-            CheckBoxDisplayTemp.CheckState = CheckState.Checked
 
             ' This branch sets the final LabelTemperature visibility and DisplayTemperature value,
             ' replacing what the lines above assigned. The label is only shown when g_WeatherValid

@@ -6,16 +6,7 @@ Public Class RdsTrayTests
     Public Sub RdsSupportWritesTheCurrentTrackAndItsArt()
         Station.Build(weatherValid:=False)
         g_SoundPlayer.EnableRDSSupport = True
-        Dim cover = Path.Combine(Station.Root, "cover.jpg")
-        Using art As New Drawing.Bitmap(8, 8)
-            art.Save(cover, Drawing.Imaging.ImageFormat.Jpeg)
-        End Using
-        Dim mp3 = Path.Combine(Station.Root, "Music", "Two.mp3")
-        Using lame = Process.Start(New ProcessStartInfo("lame", String.Format("--quiet --ta ""Artist Two"" --tt ""Title Two"" --tl ""Album Two"" --tn 7 --ti ""{0}"" ""{1}"" ""{2}""",
-                                                                               cover, Wav(Path.Combine(Station.Root, "two.wav"), 3), mp3)) With {.UseShellExecute = False})
-            lame.WaitForExit()
-        End Using
-        Station.Playlist(Song("One", 2), {mp3, "3", "Artist Two", "Title Two", "Rock"}, Song("Three", 2))
+        Station.Playlist(Song("One", 2), Mp3("Two", 3), Song("Three", 2))
         Dim rds = Path.Combine(Station.Root, "RDS", "RDS.txt")
         Dim fields As String() = Nothing
         Using form As New MainForm()

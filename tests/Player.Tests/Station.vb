@@ -50,6 +50,20 @@ Friend Module Station
         Return file
     End Function
 
+    ''' <summary>A tagged MP3 song in Music\ with its cover art (encoded by lame), a row for the playlist.</summary>
+    Friend Function Mp3(name As String, seconds As Integer) As String()
+        Dim cover = Path.Combine(Root, name & ".jpg"), file = Path.Combine(Root, "Music", name & ".mp3")
+        Using art As New Drawing.Bitmap(8, 8)
+            art.Save(cover, Drawing.Imaging.ImageFormat.Jpeg)
+        End Using
+        Dim arguments = String.Format("--quiet --ta ""Artist {0}"" --tt ""Title {0}"" --tl ""Album {0}"" --tn 7 --ti ""{1}"" ""{2}"" ""{3}""",
+                                      name, cover, Wav(Path.Combine(Root, name & ".wav"), seconds), file)
+        Using lame = Process.Start(New ProcessStartInfo("lame", arguments) With {.UseShellExecute = False})
+            lame.WaitForExit()
+        End Using
+        Return {file, seconds.ToString(), "Artist " & name, "Title " & name, "Rock"}
+    End Function
+
     ''' <summary>A song in Music\, a row for the playlist.</summary>
     Friend Function Song(name As String, seconds As Integer) As String()
         Return {Wav(Path.Combine(Root, "Music", name & ".wav"), seconds), seconds.ToString(), "Artist " & name, name, "Rock"}
@@ -103,6 +117,10 @@ Friend Module Station
                                    If satisfied OrElse Date.Now > deadline Then
                                        finished = True
                                        timer.Stop()
+                                       ' Dialogs still open (a failed step) are closed, so the window's loops unwind.
+                                       For Each dialog In Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot form).ToArray()
+                                           dialog.Close()
+                                       Next
                                        form.SetPlayListNotLoaded()
                                    End If
                                End Sub
@@ -135,6 +153,15 @@ Friend Module Station
 
     Friend Function [Step](condition As Func(Of Boolean), Optional action As Action = Nothing) As Tuple(Of Func(Of Boolean), Action)
         Return Tuple.Create(condition, action)
+    End Function
+
+    ''' <summary>Closes the open dialog of that type once one is shown, handing it to look first.</summary>
+    Friend Function Answer(Of T As Form)(look As Action(Of T)) As Boolean
+        Dim dialog = Application.OpenForms.OfType(Of T)().FirstOrDefault()
+        If dialog Is Nothing OrElse Not dialog.Visible Then Return False
+        look(dialog)
+        dialog.Close()
+        Return True
     End Function
 
     ''' <summary>How many times the program log holds the line.</summary>
