@@ -120,15 +120,15 @@ Public Class MainForm
             If String.IsNullOrEmpty(_Temp) Then
                 ' With no stored temp folder, the Temp environment variable is used and the folder
                 ' is created if missing.
-                _Temp = Environment.GetEnvironmentVariable("Temp")
-                System.Configuration.ConfigurationManager.AppSettings("Temp") = _Temp
+                _Temp = If(Environment.GetEnvironmentVariable("Temp"), Path.GetTempPath())
+                My.Settings.Temp = _Temp
                 If Not Directory.Exists(_Temp) Then Directory.CreateDirectory(_Temp)
             End If
 
             'Check and set file name template
             If String.IsNullOrEmpty(_FileNameTemplate) Then
                 _FileNameTemplate = "Artist - SongTitle"
-                System.Configuration.ConfigurationManager.AppSettings("FileNameManager") = _FileNameTemplate
+                My.Settings.FileNameTemplate = _FileNameTemplate
             End If
 
             'Check and set encoded tracks folder
@@ -136,14 +136,14 @@ Public Class MainForm
                 ' The default output folders sit under the user's Music folder and are created on
                 ' first use.
                 _EncodedTrackFolder = Environment.GetFolderPath(Environment.SpecialFolder.MyMusic) & "\CD Ripper\Encoded Tracks"
-                System.Configuration.ConfigurationManager.AppSettings("EncodedTrackFolder") = _EncodedTrackFolder
+                My.Settings.EncodedTrackFolder = _EncodedTrackFolder
                 If Not Directory.Exists(_EncodedTrackFolder) Then Directory.CreateDirectory(_EncodedTrackFolder)
             End If
 
             'Check and set ripped tracks folder
             If String.IsNullOrEmpty(_RippedTrackFolder) Then
                 _RippedTrackFolder = Environment.GetFolderPath(Environment.SpecialFolder.MyMusic) & "\CD Ripper\Ripped Tracks"
-                System.Configuration.ConfigurationManager.AppSettings("RippedTrackFolder") = _RippedTrackFolder
+                My.Settings.RippedTrackFolder = _RippedTrackFolder
                 If Not Directory.Exists(_RippedTrackFolder) Then Directory.CreateDirectory(_RippedTrackFolder)
             End If
 
@@ -228,7 +228,7 @@ Public Class MainForm
         'Update temp with user specified path
         Dim res As DialogResult = FolderBrowserDialogMain.ShowDialog()
         If res = DialogResult.OK Then
-            System.Configuration.ConfigurationManager.AppSettings("Temp") = FolderBrowserDialogMain.SelectedPath
+            _Temp = FolderBrowserDialogMain.SelectedPath
         End If
     End Sub
 
@@ -245,7 +245,7 @@ Public Class MainForm
         'Update ripped track folder with user specified path
         Dim res As DialogResult = FolderBrowserDialogMain.ShowDialog()
         If res = DialogResult.OK Then
-            System.Configuration.ConfigurationManager.AppSettings("RippedTrackFolder") = FolderBrowserDialogMain.SelectedPath
+            _RippedTrackFolder = FolderBrowserDialogMain.SelectedPath
         End If
     End Sub
 
@@ -262,7 +262,7 @@ Public Class MainForm
         'Update encoded track folder with user specified path
         Dim res As DialogResult = FolderBrowserDialogMain.ShowDialog()
         If res = DialogResult.OK Then
-            System.Configuration.ConfigurationManager.AppSettings("EncodedTrackFolder") = FolderBrowserDialogMain.SelectedPath
+            _EncodedTrackFolder = FolderBrowserDialogMain.SelectedPath
         End If
     End Sub
 
@@ -285,11 +285,11 @@ Public Class MainForm
         If Me.MenuIdentifyUponLoad.Checked Then
             Me.MenuIdentifyUponLoad.Checked = False
             _IdentifyUponLoad = False
-            System.Configuration.ConfigurationManager.AppSettings("IdentifyUponLoad") = "false"
+            My.Settings.IdentifyUponLoad = False
         Else
             Me.MenuIdentifyUponLoad.Checked = True
             _IdentifyUponLoad = True
-            System.Configuration.ConfigurationManager.AppSettings("IdentifyUponLoad") = "true"
+            My.Settings.IdentifyUponLoad = True
         End If
     End Sub
 
