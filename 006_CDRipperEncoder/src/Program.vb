@@ -13,8 +13,9 @@ Module Program
             InitializeApp.InitApp()
 
             If Not InitializeApp.CheckRegistrationStatus Then
-                If System.IO.File.Exists(My.Application.Info.DirectoryPath & "\Registration.exe") Then
-                    Process.Start(My.Application.Info.DirectoryPath & "\Registration.exe")
+                Dim registration As String = System.IO.Path.Combine(My.Application.Info.DirectoryPath, "Registration.exe")
+                If System.IO.File.Exists(registration) Then
+                    Process.Start(registration)
                 Else
                     MessageBox.Show("""Registration.exe"" cannot be found. Please restore this file or reinstall. " & CompanyInfo.g_DisplayProductTitle & _AppName & " will now close.", CompanyInfo.g_DisplayProductTitle & _AppName, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Exit Sub

@@ -1,0 +1,308 @@
+Imports System.Reflection
+Imports Virtual.Ripper
+Imports Virtual.MultiMedia.Mp3
+Imports CDRipperEncoder
+
+<TestFixture, Apartment(Threading.ApartmentState.STA)>
+Public Class CDRipperEncoderTests
+
+    Private Const DiscId As String = "05000202"
+    Private _root, _disc, _freedb, _ripped, _encoded As String
+
+    Private Shared ReadOnly Property Settings As Global.CDRipperEncoder.My.MySettings
+        Get
+            Return Global.CDRipperEncoder.My.MySettings.Default
+        End Get
+    End Property
+
+    <SetUp>
+    Public Sub SetUp()
+        _root = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+        _disc = Path.Combine(_root, "disc")
+        _freedb = Path.Combine(_root, "freedb")
+        _ripped = Path.Combine(_root, "ripped")
+        _encoded = Path.Combine(_root, "encoded")
+        For Each folder In {_disc, _ripped, _encoded}
+            Directory.CreateDirectory(folder)
+        Next
+        WriteTrack(Path.Combine(_disc, "01.wav"), 1.5)
+        WriteTrack(Path.Combine(_disc, "02.wav"), 1)
+        WriteEntry(_freedb, "misc", "Test Artist / Test Album")
+        Environment.SetEnvironmentVariable("VIRTUAL_CD", _disc)
+        CompanyInfo.SetCompany()
+        InitializeApp.InitApp()
+        Settings.MainFreeDBSiteAddress = _freedb
+        Settings.Temp = _root
+        Settings.FileNameTemplate = "Artist - SongTitle"
+        Settings.RippedTrackFolder = _ripped
+        Settings.EncodedTrackFolder = _encoded
+        Settings.IdentifyUponLoad = False
+        Settings.DeleteAfterEncoding = False
+        Settings.Save()
+    End Sub
+
+    <TearDown>
+    Public Sub TearDown()
+        Environment.SetEnvironmentVariable("VIRTUAL_CD", Nothing)
+        Directory.Delete(_root, True)
+    End Sub
+
+    ''' <summary>A CD-format (44.1 kHz, 16-bit, stereo) wave file of a tone.</summary>
+    Private Shared Sub WriteTrack(path As String, seconds As Double)
+        Dim samples = CInt(44100 * seconds)
+        Using w As New BinaryWriter(File.Create(path))
+            w.Write("RIFF".ToCharArray()) : w.Write(36 + samples * 4) : w.Write("WAVEfmt ".ToCharArray())
+            w.Write(16) : w.Write(1S) : w.Write(2S) : w.Write(44100) : w.Write(176400) : w.Write(4S) : w.Write(16S)
+            w.Write("data".ToCharArray()) : w.Write(samples * 4)
+            For i = 0 To samples - 1
+                Dim v = CShort(8000 * Math.Sin(2 * Math.PI * 440 * i / 44100))
+                w.Write(v) : w.Write(v)
+            Next
+        End Using
+    End Sub
+
+    Private Shared Sub WriteEntry(site As String, category As String, discTitle As String)
+        Directory.CreateDirectory(Path.Combine(site, category))
+        File.WriteAllLines(Path.Combine(site, category, DiscId), {"# xmcd", "DISCID=" & DiscId, "DTITLE=" & discTitle,
+            "DYEAR=2024", "DGENRE=Test", "TTITLE0=First Song", "TTITLE1=Second/Song?", "EXTD=", "EXTT0=", "EXTT1=", "PLAYORDER="})
+    End Sub
+
+    Private Shared Function Open() As MainForm
+        Dim form As New MainForm()
+        form.Show()
+        Application.DoEvents()
+        Return form
+    End Function
+
+    Private Shared Function Item(form As MainForm, name As String) As ToolStripItem
+        Dim bar = CType(form.Controls.Find("ToolStripRipper", True)(0), ToolStrip)
+        If bar.Items.ContainsKey(name) Then Return bar.Items(name)
+        Return bar.Items.OfType(Of ToolStripDropDownButton)().Select(Function(b) b.DropDownItems(name)).First(Function(i) i IsNot Nothing)
+    End Function
+
+    Private Shared Function Find(Of T As Control)(form As Form, name As String) As T
+        Return CType(form.Controls.Find(name, True)(0), T)
+    End Function
+
+    Private Shared Function Field(form As MainForm, name As String) As Object
+        Return GetType(MainForm).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form)
+    End Function
+
+    ''' <summary>
+    ''' The rows GetCDTracks makes from the drive's Track*.cda entries, which no folder holds here:
+    ''' one CreateRipperListViewItem row per track of the identified disc.
+    ''' </summary>
+    Private Shared Function ListTracks(form As MainForm) As ListView
+        Dim list = Find(Of ListView)(form, "ListViewRipper")
+        Dim entry As New Virtual.FreeDB.CDEntry()
+        Dim freedb = CType(Field(form, "_FreeDB"), Virtual.FreeDB.FreeDBHelper)
+        Dim result As Virtual.FreeDB.QueryResult = Nothing
+        freedb.Query(DiscId, result, Nothing)
+        freedb.Read(result, entry)
+        Dim create = GetType(MainForm).GetMethod("CreateRipperListViewItem", BindingFlags.NonPublic Or BindingFlags.Instance)
+        For i = 0 To entry.NumberOfTracks - 1
+            list.Items.Add(CType(create.Invoke(form, {"Track0" & (i + 1) & ".cda", i, entry}), ListViewItem))
+        Next
+        Return list
+    End Function
+
+    <Test>
+    Public Sub StartsInATrialAndWarnsWhenThereIsNoDrive()
+        Environment.SetEnvironmentVariable("VIRTUAL_CD", Nothing)
+        Dim title As String = Nothing
+        Dim shown As Date = Date.MaxValue
+        Dim closeAt As Date = Date.MaxValue
+        Using user As New User(), watch As New Timer With {.Interval = 100}
+            AddHandler watch.Tick,
+                Sub()
+                    Dim key = Registry.CurrentUser.CreateSubKey("Software\System Software\Quartz\DJP3")
+                    If CStr(key.GetValue("Loaded")) = "True" AndAlso shown = Date.MaxValue Then shown = Date.Now
+                    If Date.Now - shown > TimeSpan.FromSeconds(2) Then
+                        ' Continue at the Registration window a moment after it shows, then that window ends.
+                        key.SetValue("Loaded", "False")
+                        EndRegistration()
+                        shown = Date.MaxValue
+                    End If
+                    ' The warning comes from Load; the window is closed a moment after it.
+                    Dim main = Application.OpenForms.OfType(Of MainForm)().FirstOrDefault()
+                    If main IsNot Nothing AndAlso user.Messages.Count > 0 Then
+                        If closeAt = Date.MaxValue Then closeAt = Date.Now.AddSeconds(0.5)
+                        If Date.Now > closeAt Then
+                            title = main.Text
+                            main.Close()
+                        End If
+                    End If
+                End Sub
+            watch.Start()
+            Program.Main()
+            Assert.That(user.Messages, Has.Some.Contains("no CD drives have been detected"))
+        End Using
+        Assert.That(title, Does.EndWith("CD Ripper / Encoder (30 Trial Days Remaining)"))
+    End Sub
+
+    ''' <summary>Ends the Registration.exe that the start launched: a child of this process.</summary>
+    Private Shared Sub EndRegistration()
+        Dim parent = Process.GetCurrentProcess().Id.ToString()
+        For Each folder In Directory.GetDirectories("/proc")
+            Dim id As Integer
+            If Integer.TryParse(Path.GetFileName(folder), id) Then
+                Try
+                    Dim stat = File.ReadAllText(Path.Combine(folder, "stat"))
+                    If stat.Substring(stat.LastIndexOf(")"c) + 2).Split(" "c)(1) = parent AndAlso File.ReadAllText(Path.Combine(folder, "cmdline")).Contains("Registration.exe") Then
+                        Process.GetProcessById(id).Kill()
+                    End If
+                Catch ex As Exception When TypeOf ex Is IOException OrElse TypeOf ex Is ArgumentException OrElse TypeOf ex Is InvalidOperationException OrElse TypeOf ex Is ComponentModel.Win32Exception
+                End Try
+            End If
+        Next
+    End Sub
+
+    <Test>
+    Public Sub ListsTheDriveAndLoadsAndEjectsTheDisc()
+        Using form = Open()
+            Dim drive As New CDDrive()
+            drive.Open("D"c)
+            Assert.That(CType(Item(form, "ToolStripComboBoxDrive"), ToolStripComboBox).Items, [Is].EqualTo({"D"c}))
+            Item(form, "ToolStripButtonLoadEjectCD").PerformClick()
+            Assert.That(drive.IsCDReady(), [Is].False)
+            Item(form, "ToolStripButtonLoadEjectCD").PerformClick()
+            Assert.That(drive.IsCDReady(), [Is].True)
+        End Using
+    End Sub
+
+    <Test>
+    Public Sub IdentifiesTheDiscFromTheSiteFolder()
+        Using form = Open()
+            Item(form, "ToolStripButtonIdentifyTracks").PerformClick()
+            Assert.That(Find(Of TextBox)(form, "TextBoxAlbumArtist").Text, [Is].EqualTo("Test Artist"))
+            Assert.That(Find(Of TextBox)(form, "TextBoxAlbumTitle").Text, [Is].EqualTo("Test Album"))
+            Assert.That(Find(Of TextBox)(form, "TextBoxDiskID").Text, [Is].EqualTo(DiscId))
+            Assert.That(Find(Of TextBox)(form, "TextBoxNumberOfTracks").Text, [Is].EqualTo("2"))
+        End Using
+    End Sub
+
+    <Test>
+    Public Sub SeveralMatchesAreChosenFromAndNoMatchIsReported()
+        WriteEntry(_freedb, "rock", "Other Artist / Other Album")
+        Using form = Open(), user As New User(
+            Sub(window)
+                Dim dialog = CType(window, QueryResultDialog)
+                dialog.ListBoxResults.SelectedIndex = 1
+                dialog.ButtonOK.PerformClick()
+            End Sub)
+            Item(form, "ToolStripButtonIdentifyTracks").PerformClick()
+            Assert.That(Find(Of TextBox)(form, "TextBoxAlbumArtist").Text, [Is].EqualTo("Other Artist"))
+
+            Directory.Delete(Path.Combine(_freedb, "rock"), True)
+            Directory.Delete(Path.Combine(_freedb, "misc"), True)
+            Item(form, "ToolStripButtonIdentifyTracks").PerformClick()
+            Assert.That(user.Messages, Has.Some.Contains("Code: 202 (No match found)"))
+        End Using
+    End Sub
+
+    <Test>
+    Public Sub PlaysAndStopsTheSelectedTrack()
+        Using form = Open()
+            Item(form, "ToolStripButtonIdentifyTracks").PerformClick()
+            ListTracks(form).Items(1).Selected = True
+            Dim device = CType(Field(form, "_CDDevice"), Virtual.CDDrive.CDDevice)
+            Item(form, "ToolStripButtonPlay").PerformClick()
+            Assert.That(device.Status, [Is].EqualTo(Virtual.CDDrive.CDDevice.PlayStatus.Play))
+            Assert.That(device.CurrentTrack, [Is].EqualTo(2))
+            Item(form, "ToolStripButtonStop").PerformClick()
+            Assert.That(device.Status, [Is].Not.EqualTo(Virtual.CDDrive.CDDevice.PlayStatus.Play))
+        End Using
+    End Sub
+
+    <Test>
+    Public Sub RipsTheCheckedTracksAndRefusesToCloseMeanwhile()
+        Using form = Open(), user As New User(), closer As New Timer With {.Interval = 1}
+            Item(form, "ToolStripButtonIdentifyTracks").PerformClick()
+            For Each row As ListViewItem In ListTracks(form).Items
+                row.Checked = True
+            Next
+            AddHandler closer.Tick, Sub()
+                                        closer.Stop()
+                                        form.Close()
+                                    End Sub
+            closer.Start()
+            Item(form, "ToolStripButtonRip").PerformClick()
+
+            Assert.That(user.Messages, Has.Member("Do you want to cancel the current rip?"))
+            Assert.That(form.IsDisposed, [Is].False)
+            Assert.That(New FileInfo(Path.Combine(_ripped, "Test Artist - First Song.wav")).Length, [Is].EqualTo(44 + 66150 * 4))
+            Assert.That(New FileInfo(Path.Combine(_ripped, "Test Artist - Second-Song.wav")).Length, [Is].EqualTo(44 + 44100 * 4))
+        End Using
+    End Sub
+
+    <Test>
+    Public Sub EncodesTheRippedWavesToMp3AndDeletesThem()
+        Dim wave = Path.Combine(_ripped, "Test Artist - First Song.wav")
+        WriteTrack(wave, 1)
+        Using form = Open()
+            Item(form, "ToolStripButtonMode").PerformClick()
+            Dim list = Find(Of ListView)(form, "ListViewRipper")
+            Assert.That(list.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text), [Is].EqualTo({"Test Artist - First Song.wav"}))
+            form.EditMp3Writer1.Config = New Mp3WriterConfig() With {.BitRate = 192}
+            Item(form, "MenuDeleteWaveFilesAfterEncoding").PerformClick()
+            list.Items(0).Checked = True
+            Item(form, "ToolStripButtonEncodeTracks").PerformClick()
+        End Using
+        Dim mp3 = File.ReadAllBytes(Path.Combine(_encoded, "Test Artist - First Song.mp3"))
+        ' MPEG-1 layer III frame header; bitrate index 11 is 192 kbit/s.
+        Assert.That(mp3(0), [Is].EqualTo(&HFF))
+        Assert.That(mp3(1) And &HFE, [Is].EqualTo(&HFA))
+        Assert.That(mp3(2) >> 4, [Is].EqualTo(11))
+        Assert.That(File.Exists(wave), [Is].False)
+    End Sub
+
+    <Test>
+    Public Sub OptionsPersistAcrossARestart()
+        Settings.RippedTrackFolder = ""
+        Settings.EncodedTrackFolder = ""
+        Settings.Temp = ""
+        Settings.Save()
+        Using form = Open()
+            Assert.That(CType(Item(form, "ToolStripComboBoxDrive"), ToolStripComboBox).Items.Count, [Is].EqualTo(1))
+            Item(form, "MenuIdentifyUponLoad").PerformClick()
+            form.Close()
+        End Using
+        Dim ripped = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyMusic), "CD Ripper", "Ripped Tracks")
+        Using form = Open()
+            Assert.That(Field(form, "_RippedTrackFolder").ToString().Replace("\", "/"), [Is].EqualTo(ripped))
+            Assert.That(CType(Item(form, "MenuIdentifyUponLoad"), ToolStripMenuItem).Checked, [Is].True)
+        End Using
+    End Sub
+
+    <Test>
+    Public Sub ServerSetupSwitchesToTheChosenSite()
+        Dim mirror = Path.Combine(_root, "mirror")
+        WriteEntry(mirror, "misc", "Mirror Artist / Mirror Album")
+        File.WriteAllText(Path.Combine(_freedb, "sites"), mirror & vbLf)
+        Using form = Open(), user As New User(
+            Sub(window)
+                Find(Of ComboBox)(window, "ComboBoxDefaultServer").SelectedIndex = 1
+                Find(Of Button)(window, "ButtonOK").PerformClick()
+            End Sub)
+            Item(form, "ToolStripButtonSetup").PerformClick()
+            Item(form, "ToolStripButtonIdentifyTracks").PerformClick()
+            Assert.That(Find(Of TextBox)(form, "TextBoxAlbumArtist").Text, [Is].EqualTo("Mirror Artist"))
+        End Using
+    End Sub
+
+    <Test>
+    Public Sub HelpAndAbout()
+        Dim product As String = Nothing
+        Using form = Open(), user As New User(
+            Sub(window)
+                product = CType(window, AboutDialog).LabelProductTitle.Text
+                window.Close()
+            End Sub)
+            Item(form, "MenuHelp").PerformClick()
+            Item(form, "MenuAbout").PerformClick()
+            Assert.That(user.Messages, Has.Member("The Help file cannot be found."))
+        End Using
+        Assert.That(product, [Is].EqualTo("Virtual DJ 3"))
+    End Sub
+
+End Class
