@@ -236,6 +236,29 @@ Public Class CDRipperEncoderTests
     End Sub
 
     <Test>
+    Public Sub RipsTheSelectedTrackToTheChosenPath()
+        Dim chosen = Path.Combine(_root, "chosen.wav")
+        Dim proposed As String = Nothing
+        Using form = Open(), user As New User(
+            Sub(window)
+                Dim fileName = All(window).OfType(Of ComboBox)().First(Function(c) c.Text.EndsWith(".wav"))
+                proposed = fileName.Text
+                fileName.Text = chosen
+                All(window).OfType(Of Button)().First(Function(b) b.Text = "Save").PerformClick()
+            End Sub)
+            Item(form, "ToolStripButtonIdentifyTracks").PerformClick()
+            ListTracks(form).Items(1).Selected = True
+            Item(form, "ToolStripButtonRipTo").PerformClick()
+        End Using
+        Assert.That(proposed, [Is].EqualTo("Test Artist - Second-Song.wav"))
+        Assert.That(New FileInfo(chosen).Length, [Is].EqualTo(44 + 44100 * 4))
+    End Sub
+
+    Private Shared Function All(control As Control) As IEnumerable(Of Control)
+        Return control.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(All(c)))
+    End Function
+
+    <Test>
     Public Sub EncodesTheRippedWavesToMp3AndDeletesThem()
         Dim wave = Path.Combine(_ripped, "Test Artist - First Song.wav")
         WriteTrack(wave, 1)
