@@ -8,6 +8,7 @@ Public Class CDRipperEncoderTests
 
     Private Const DiscId As String = "05000202"
     Private _root, _disc, _freedb, _ripped, _encoded As String
+    Private _user As User
 
     Private Shared ReadOnly Property Settings As Global.CDRipperEncoder.My.MySettings
         Get
@@ -39,10 +40,12 @@ Public Class CDRipperEncoderTests
         Settings.IdentifyUponLoad = False
         Settings.DeleteAfterEncoding = False
         Settings.Save()
+        _user = New User()
     End Sub
 
     <TearDown>
     Public Sub TearDown()
+        _user.Dispose()
         Environment.SetEnvironmentVariable("VIRTUAL_CD", Nothing)
         Directory.Delete(_root, True)
     End Sub
@@ -112,7 +115,7 @@ Public Class CDRipperEncoderTests
         Dim title As String = Nothing
         Dim shown As Date = Date.MaxValue
         Dim closeAt As Date = Date.MaxValue
-        Using user As New User(), watch As New Timer With {.Interval = 100}
+        Using watch As New Timer With {.Interval = 100}
             AddHandler watch.Tick,
                 Sub()
                     Dim key = Registry.CurrentUser.CreateSubKey("Software\System Software\Quartz\DJP3")
@@ -123,10 +126,11 @@ Public Class CDRipperEncoderTests
                         EndRegistration()
                         shown = Date.MaxValue
                     End If
-                    ' The warning comes from Load; the window is closed a moment after it.
+                    ' The warning comes from Load; the window is closed a moment after it (or after 15 s).
                     Dim main = Application.OpenForms.OfType(Of MainForm)().FirstOrDefault()
-                    If main IsNot Nothing AndAlso user.Messages.Count > 0 Then
-                        If closeAt = Date.MaxValue Then closeAt = Date.Now.AddSeconds(0.5)
+                    If main IsNot Nothing Then
+                        If closeAt = Date.MaxValue Then closeAt = Date.Now.AddSeconds(15)
+                        If _user.Messages.Count > 0 AndAlso closeAt > Date.Now.AddSeconds(0.5) Then closeAt = Date.Now.AddSeconds(0.5)
                         If Date.Now > closeAt Then
                             title = main.Text
                             main.Close()
@@ -135,7 +139,7 @@ Public Class CDRipperEncoderTests
                 End Sub
             watch.Start()
             Program.Main()
-            Assert.That(user.Messages, Has.Some.Contains("no CD drives have been detected"))
+            Assert.That(_user.Messages, Has.Some.Contains("no CD drives have been detected"))
         End Using
         Assert.That(title, Does.EndWith("CD Ripper / Encoder (30 Trial Days Remaining)"))
     End Sub
@@ -184,19 +188,19 @@ Public Class CDRipperEncoderTests
     <Test>
     Public Sub SeveralMatchesAreChosenFromAndNoMatchIsReported()
         WriteEntry(_freedb, "rock", "Other Artist / Other Album")
-        Using form = Open(), user As New User(
-            Sub(window)
-                Dim dialog = CType(window, QueryResultDialog)
-                dialog.ListBoxResults.SelectedIndex = 1
-                dialog.ButtonOK.PerformClick()
-            End Sub)
+        _user.Answer = Sub(window)
+                           Dim dialog = CType(window, QueryResultDialog)
+                           dialog.ListBoxResults.SelectedIndex = 1
+                           dialog.ButtonOK.PerformClick()
+                       End Sub
+        Using form = Open()
             Item(form, "ToolStripButtonIdentifyTracks").PerformClick()
             Assert.That(Find(Of TextBox)(form, "TextBoxAlbumArtist").Text, [Is].EqualTo("Other Artist"))
 
             Directory.Delete(Path.Combine(_freedb, "rock"), True)
             Directory.Delete(Path.Combine(_freedb, "misc"), True)
             Item(form, "ToolStripButtonIdentifyTracks").PerformClick()
-            Assert.That(user.Messages, Has.Some.Contains("Code: 202 (No match found)"))
+            Assert.That(_user.Messages, Has.Some.Contains("Code: 202 (No match found)"))
         End Using
     End Sub
 
@@ -216,7 +220,7 @@ Public Class CDRipperEncoderTests
 
     <Test>
     Public Sub RipsTheCheckedTracksAndRefusesToCloseMeanwhile()
-        Using form = Open(), user As New User(), closer As New Timer With {.Interval = 1}
+        Using form = Open(), closer As New Timer With {.Interval = 1}
             Item(form, "ToolStripButtonIdentifyTracks").PerformClick()
             For Each row As ListViewItem In ListTracks(form).Items
                 row.Checked = True
@@ -228,7 +232,7 @@ Public Class CDRipperEncoderTests
             closer.Start()
             Item(form, "ToolStripButtonRip").PerformClick()
 
-            Assert.That(user.Messages, Has.Member("Do you want to cancel the current rip?"))
+            Assert.That(_user.Messages, Has.Member("Do you want to cancel the current rip?"))
             Assert.That(form.IsDisposed, [Is].False)
             Assert.That(New FileInfo(Path.Combine(_ripped, "Test Artist - First Song.wav")).Length, [Is].EqualTo(44 + 66150 * 4))
             Assert.That(New FileInfo(Path.Combine(_ripped, "Test Artist - Second-Song.wav")).Length, [Is].EqualTo(44 + 44100 * 4))
@@ -239,13 +243,13 @@ Public Class CDRipperEncoderTests
     Public Sub RipsTheSelectedTrackToTheChosenPath()
         Dim chosen = Path.Combine(_root, "chosen.wav")
         Dim proposed As String = Nothing
-        Using form = Open(), user As New User(
-            Sub(window)
-                Dim fileName = All(window).OfType(Of ComboBox)().First(Function(c) c.Text.EndsWith(".wav"))
-                proposed = fileName.Text
-                fileName.Text = chosen
-                All(window).OfType(Of Button)().First(Function(b) b.Text = "Save").PerformClick()
-            End Sub)
+        _user.Answer = Sub(window)
+                           Dim fileName = All(window).OfType(Of ComboBox)().First(Function(c) c.Text.EndsWith(".wav"))
+                           proposed = fileName.Text
+                           fileName.Text = chosen
+                           All(window).OfType(Of Button)().First(Function(b) b.Text = "Save").PerformClick()
+                       End Sub
+        Using form = Open()
             Item(form, "ToolStripButtonIdentifyTracks").PerformClick()
             ListTracks(form).Items(1).Selected = True
             Item(form, "ToolStripButtonRipTo").PerformClick()
@@ -302,11 +306,11 @@ Public Class CDRipperEncoderTests
         Dim mirror = Path.Combine(_root, "mirror")
         WriteEntry(mirror, "misc", "Mirror Artist / Mirror Album")
         File.WriteAllText(Path.Combine(_freedb, "sites"), mirror & vbLf)
-        Using form = Open(), user As New User(
-            Sub(window)
-                Find(Of ComboBox)(window, "ComboBoxDefaultServer").SelectedIndex = 1
-                Find(Of Button)(window, "ButtonOK").PerformClick()
-            End Sub)
+        _user.Answer = Sub(window)
+                           Find(Of ComboBox)(window, "ComboBoxDefaultServer").SelectedIndex = 1
+                           Find(Of Button)(window, "ButtonOK").PerformClick()
+                       End Sub
+        Using form = Open()
             Item(form, "ToolStripButtonSetup").PerformClick()
             Item(form, "ToolStripButtonIdentifyTracks").PerformClick()
             Assert.That(Find(Of TextBox)(form, "TextBoxAlbumArtist").Text, [Is].EqualTo("Mirror Artist"))
@@ -316,14 +320,14 @@ Public Class CDRipperEncoderTests
     <Test>
     Public Sub HelpAndAbout()
         Dim product As String = Nothing
-        Using form = Open(), user As New User(
-            Sub(window)
-                product = CType(window, AboutDialog).LabelProductTitle.Text
-                window.Close()
-            End Sub)
+        _user.Answer = Sub(window)
+                           product = CType(window, AboutDialog).LabelProductTitle.Text
+                           window.Close()
+                       End Sub
+        Using form = Open()
             Item(form, "MenuHelp").PerformClick()
             Item(form, "MenuAbout").PerformClick()
-            Assert.That(user.Messages, Has.Member("The Help file cannot be found."))
+            Assert.That(_user.Messages, Has.Member("The Help file cannot be found."))
         End Using
         Assert.That(product, [Is].EqualTo("Virtual DJ 3"))
     End Sub

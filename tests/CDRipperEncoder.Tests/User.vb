@@ -12,8 +12,7 @@ Friend Class User
     Public ReadOnly Messages As New List(Of String)
     Public Answer As Action(Of Form)
 
-    Public Sub New(Optional answer As Action(Of Form) = Nothing)
-        Me.Answer = answer
+    Public Sub New()
         AddHandler _timer.Tick, AddressOf Tick
         _timer.Start()
     End Sub
