@@ -189,18 +189,52 @@ Public Class PodcastDownloaderTests
         End Using
     End Sub
 
-    ''' <summary>Exit ends the message loop of the whole test process, so it runs last.</summary>
+    ''' <summary>Starts through the licence check in a trial, into the tray; its menu shows About, then Exit ends the program.</summary>
     <Test, Order(7)>
-    Public Sub TrayMenuShowsAboutAndExits()
-        Dim tray = QuasaZo.My.MyProject.Forms.StartupForm
-        tray.Show()
-        tray.MenuTrayAbout.PerformClick()
-        Assert.That(QuasaZo.My.MyProject.Forms.AboutDialog.Visible, [Is].True)
-        Assert.That(QuasaZo.My.MyProject.Forms.AboutDialog.Text, [Is].EqualTo("About Virtual DJ 3"))
+    Public Sub StartsInATrialInTheTrayAndItsMenuShowsAboutAndExits()
+        Dim current = Process.GetCurrentProcess()
+        Dim licence = "Software\System Software\Quartz\DJP3"
+        ' Act as the user at the Registration window: once it has loaded, press Continue (Loaded
+        ' goes back to False) and close it.
+        Dim user As New Thread(Sub()
+                                   Dim deadline = Date.Now.AddSeconds(40)
+                                   Do Until Date.Now > deadline
+                                       Using key = Registry.CurrentUser.OpenSubKey(licence)
+                                           If key IsNot Nothing AndAlso CStr(key.GetValue("Loaded")) = "True" AndAlso key.GetValue("Trial Days Remaining") IsNot Nothing Then Exit Do
+                                       End Using
+                                       Thread.Sleep(200)
+                                   Loop
+                                   Thread.Sleep(1000)
+                                   Registry.CurrentUser.CreateSubKey(licence).SetValue("Loaded", "False")
+                                   ' Mono names a process started through a "\" path after that whole path, so children are found by command line.
+                                   For Each child In Process.GetProcesses()
+                                       Try
+                                           If File.ReadAllLines("/proc/" & child.Id & "/status").Contains("PPid:" & vbTab & current.Id) AndAlso File.ReadAllText("/proc/" & child.Id & "/cmdline").Contains("Registration.exe") Then child.Kill()
+                                       Catch ex As Exception
+                                           ' That process has ended.
+                                       End Try
+                                   Next
+                               End Sub)
+        user.Start()
+        Dim aboutShown As String = Nothing
+        Dim timer As New Windows.Forms.Timer With {.Interval = 200}
+        AddHandler timer.Tick, Sub()
+                                   Dim tray = QuasaZo.My.MyProject.Forms.m_StartupForm
+                                   If tray Is Nothing OrElse Not tray.IsHandleCreated Then Exit Sub
+                                   timer.Dispose()
+                                   tray.MenuTrayAbout.PerformClick()
+                                   If QuasaZo.My.MyProject.Forms.AboutDialog.Visible Then aboutShown = QuasaZo.My.MyProject.Forms.AboutDialog.Text
+                                   tray.MenuTrayExit.PerformClick()
+                               End Sub
+        timer.Start()
 
-        tray.MenuTrayExit.PerformClick()
-        Assert.That(tray.IsDisposed, [Is].True)
-        Assert.That(QuasaZo.My.MyProject.Forms.m_AboutDialog.IsDisposed, [Is].True)
+        QuasaZo.Program.Main()
+
+        user.Join()
+        Assert.That(QuasaZo.Program.g_TrialDaysRemaining, [Is].EqualTo(30))
+        Assert.That(QuasaZo.My.MyProject.Forms.m_SetupDialog, [Is].Null)
+        Assert.That(aboutShown, [Is].EqualTo("About Virtual DJ 3"))
+        Assert.That(QuasaZo.My.MyProject.Forms.m_StartupForm.IsDisposed, [Is].True)
     End Sub
 
 End Class
