@@ -28,6 +28,8 @@ Public Class SetupDialog
     End Sub
 
     Private Sub ButtonCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonCancel.Click
+        ' The feed lists are edited in place, so the stored ones are read back for the download timer.
+        GetSettings()
         Close()
     End Sub
 

@@ -121,6 +121,7 @@ Public Class PodcastDownloaderTests
         Assert.That(setup.ListViewPodcasts.Items.Count, [Is].EqualTo(0))
         setup.ButtonCancel.PerformClick()
 
+        Assert.That(QuasaZo.Program.g_FeedName.Cast(Of String), [Is].EqualTo({"News"}))
         QuasaZo.My.MySettings.Default.Reload()
         Assert.That(QuasaZo.My.MySettings.Default.FeedName.Cast(Of String), [Is].EqualTo({"News"}))
     End Sub
