@@ -193,7 +193,7 @@ Public Class SetupDialog
         Dim _LocalMachineStartup As Microsoft.Win32.RegistryKey = Nothing
 
         Try
-            _LocalMachineStartup = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Run")
+            _LocalMachineStartup = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
             ' This stores the current executable path, so the entry goes stale if the program
             ' moves.
             _LocalMachineStartup.SetValue(g_Product & " Podcast Downloader", Application.ExecutablePath)

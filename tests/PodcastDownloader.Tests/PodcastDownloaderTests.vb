@@ -173,6 +173,8 @@ Public Class PodcastDownloaderTests
 
     <Test, Order(6)>
     Public Sub StartWithWindowsWritesAndRemovesTheRunValue()
+        ' Windows always has the Run key; a fresh Mono registry doesn't.
+        Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Run").Close()
         Dim setup = QuasaZo.My.MyProject.Forms.SetupDialog
         Dim click = GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         QuasaZo.My.MyProject.Forms.StartupForm.Show()
