@@ -75,6 +75,8 @@ Partial Public Class MainForm
             _HideFullName = My.Settings.HideFullName
 
             SplitContainerHorizontal.SplitterDistance = My.Settings.HorizontalSplitterDistance
+            ' F1 opens the same help file as the Help menu.
+            HelpProvider1.HelpNamespace = Application.StartupPath & "\DJPro.pdf"
 
             MenuAutoSizeColumns.Checked = _AutoSizeColumns
             MenuSaveViewType.Checked = _SaveViewType
@@ -293,6 +295,9 @@ Partial Public Class MainForm
         If ReadOnlyFile = True Then
             File.SetAttributes(g_FileName, File.GetAttributes(g_FileName) Or FileAttributes.ReadOnly)
         End If
+
+        ' The row shows the tag as written, as the delete paths do.
+        If g_ListViewItem IsNot Nothing Then ChangeAudioItem(g_ListViewItem)
 
         ' Save is disabled after every attempt, including attempts that reported an error.
         ButtonSaveTag.Enabled = False

@@ -48,7 +48,8 @@ Partial Public Class MainForm
                 Try
                     g_ImageLocation = OpenFileDialog.FileName
                     If File.Exists(g_ImageLocation) Then
-
+                        ' The picture is written with the tag.
+                        ButtonSaveTag.Enabled = True
                     Else
                         MessageBox.Show("File cannot be found.", CompanyInfo.g_DisplayProductTitle & " Tag Editor", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End If
@@ -66,10 +67,9 @@ Partial Public Class MainForm
     Private Sub ButtonSaveAlbumArt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSaveAlbumArt.Click
         Dim success As Boolean
         Dim temp As String
-        ' Path.GetFileNameWithoutExtension drops the folder, so the extracted picture lands in the
-        ' process's current directory, e.g. "Song.mp3" gives ".\Song.jpg".
+        ' The extracted picture goes to the temporary folder, e.g. "Song.mp3" gives "Song.jpg" there.
         If File.Exists(g_FileName) And Not File.Exists(g_ImageLocation) Then
-            g_ImageLocation = Path.GetFileNameWithoutExtension(g_FileName) & ".jpg"
+            g_ImageLocation = Path.Combine(Path.GetTempPath(), Path.GetFileNameWithoutExtension(g_FileName) & ".jpg")
             success = ReturnAlbumArtFile(g_FileName, g_ImageLocation)
             ' No embedded picture, or extraction failed, so there is nothing to offer for saving.
             If Not success Then

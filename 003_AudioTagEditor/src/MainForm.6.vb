@@ -90,7 +90,7 @@ Partial Public Class MainForm
 
                             ElseIf AudioFormat = AudioFormats.Wma Then
 
-                                If WMAGetPictures() > 0 Then
+                                If Genie.WMAGetPictures() > 0 Then
                                     lviItem.SubItems.Add("*")
                                 Else
                                     lviItem.SubItems.Add("")
@@ -98,8 +98,8 @@ Partial Public Class MainForm
 
                             ElseIf AudioFormat = AudioFormats.Mpeg Then
 
-                                If ID3V2Exists() Then
-                                    If ID3V2GetPictures() > 0 Then
+                                If Genie.ID3V2Exists() Then
+                                    If Genie.ID3V2GetPictures() > 0 Then
                                         lviItem.SubItems.Add("*")
                                     Else
                                         lviItem.SubItems.Add("")

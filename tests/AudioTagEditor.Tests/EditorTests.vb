@@ -1,0 +1,63 @@
+Imports AudioTagEditor
+
+''' <summary>The tag editor's jobs on a folder of sound files, through its main form.</summary>
+<TestFixture>
+Public Class EditorTests
+
+    Private _Folder As String
+    Private _Form As MainForm
+
+    <SetUp>
+    Public Sub ShowTheFolder()
+        _Folder = MakeFolder()
+        _Form = ShowFolder(_Folder)
+    End Sub
+
+    <TearDown>
+    Public Sub CloseTheForm()
+        _Form.Close()
+        Application.DoEvents()
+    End Sub
+
+    Private Function FilePath(ByVal name As String) As String
+        Return Path.Combine(_Folder, name)
+    End Function
+
+    <Test>
+    Public Sub BrowsingAFolderListsEachSoundFilesTagsAndF5AndHeadersWork()
+        Dim alpha As ListViewItem = Row(_Form, "Alpha Band - First Song.mp3")
+        Assert.That(alpha.SubItems.Cast(Of ListViewItem.ListViewSubItem).Skip(5).Take(12).Select(Function(s) s.Text),
+                    [Is].EqualTo({"Alpha Band", "First Song", "00:02", "Greatest", "1", "2001", "Rock", "", "MP3", "128 Kbps", "44.1 KHz", "V1/V2"}))
+        Assert.That(Row(_Form, "Gamma - Tone.wav").SubItems(13).Text, [Is].EqualTo("WAV"))
+        Assert.That(Row(_Form, "readme.txt").SubItems(13).Text, [Is].EqualTo(""))
+
+        File.Copy(FilePath("Beta - Second.mp3"), FilePath("Aardvark.mp3"))
+        Handle(_Form, "MainForm_KeyUp", New KeyEventArgs(Keys.F5))
+        Assert.That(Row(_Form, "Aardvark.mp3").SubItems(13).Text, [Is].EqualTo("MP3"))
+
+        _Form.ListViewObjects.GetType().GetMethod("OnColumnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(_Form.ListViewObjects, New Object() {New ColumnClickEventArgs(0)})
+        Dim names = _Form.ListViewObjects.Items.Cast(Of ListViewItem).Select(Function(item) item.Text).ToList
+        Assert.That(names, [Is].Ordered.Descending.Or.Ordered.Ascending)
+        Assert.That(names.Count, [Is].EqualTo(5))
+    End Sub
+
+    <Test>
+    Public Sub SelectingAFileFillsTheEditorAndSaveTagWritesIt()
+        Dim item As ListViewItem = SelectFile(_Form, "Alpha Band - First Song.mp3")
+        Assert.That(_Form.TextBoxArtist.Text, [Is].EqualTo("Alpha Band"))
+        Assert.That(_Form.ComboBoxGenre.Text, [Is].EqualTo("Rock"))
+
+        _Form.TextBoxTitle.Text = "New Title"
+        _Form.TextBoxComposer.Text = "Composer One"
+        Assert.That(_Form.ButtonSaveTag.Enabled, [Is].True)
+        _Form.ButtonSaveTag.PerformClick()
+
+        Using file = Tag(FilePath("Alpha Band - First Song.mp3"))
+            Assert.That(file.GetTag(TagLib.TagTypes.Id3v2).Title, [Is].EqualTo("New Title"))
+            Assert.That(file.GetTag(TagLib.TagTypes.Id3v2).FirstComposer, [Is].EqualTo("Composer One"))
+            Assert.That(file.GetTag(TagLib.TagTypes.Id3v1).Title, [Is].EqualTo("New Title"))
+        End Using
+        Assert.That(item.SubItems(6).Text, [Is].EqualTo("New Title"))
+    End Sub
+
+End Class
