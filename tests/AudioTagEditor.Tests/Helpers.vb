@@ -49,6 +49,7 @@ Friend Module Helpers
 
     ''' <summary>The main form, shown, with folder selected in its tree and its files listed.</summary>
     Public Function ShowFolder(ByVal folder As String) As MainForm
+        UnansweredDialogs.Watch()
         Dim form As MainForm = Global.AudioTagEditor.My.MyProject.Forms.MainForm
         form.Show()
         Application.DoEvents()
@@ -104,48 +105,102 @@ Friend Module Helpers
 End Module
 
 ''' <summary>
-''' Answers the modal dialogs the form opens, in order, as a user would: each answer closes the
-''' next dialog with its result; a file dialog first gets the given file name.
+''' Answers the modal dialogs the form opens, in order, as a user would: a result closes the next
+''' dialog with it, a file answer types the name into a file dialog and presses Open or Save, and
+''' an action does what it says with the dialog.
 ''' </summary>
 Friend Class DialogAnswers
     Implements IDisposable
 
-    Private ReadOnly _Answers As New Queue(Of Tuple(Of DialogResult, FileDialog, String))
+    Private ReadOnly _Answers As New Queue(Of Action(Of Form))
     Private WithEvents _Timer As New Timer With {.Interval = 150}
     Public ReadOnly Seen As New List(Of String)
+    Public ReadOnly Dialogs As New List(Of Form)
 
     Public Sub New(ParamArray answers() As DialogResult)
         For Each answer As DialogResult In answers
-            _Answers.Enqueue(Tuple.Create(Of DialogResult, FileDialog, String)(answer, Nothing, Nothing))
+            ThenAnswer(answer)
         Next
         _Timer.Start()
     End Sub
 
-    ''' <summary>Adds a file dialog's answer: OK with fileName.</summary>
-    Public Function ThenFile(ByVal dialog As FileDialog, ByVal fileName As String) As DialogAnswers
-        _Answers.Enqueue(Tuple.Create(DialogResult.OK, dialog, fileName))
-        Return Me
+    Public Function ThenAnswer(ByVal answer As DialogResult) As DialogAnswers
+        Return ThenDo(Sub(dialog) dialog.DialogResult = answer)
     End Function
 
-    Public Function ThenAnswer(ByVal answer As DialogResult) As DialogAnswers
-        _Answers.Enqueue(Tuple.Create(Of DialogResult, FileDialog, String)(answer, Nothing, Nothing))
+    Public Function ThenFile(ByVal fileName As String) As DialogAnswers
+        Return ThenDo(Sub(dialog)
+                          ' Mono's file dialog takes the name in its file name box and its Open or
+                          ' Save button.
+                          Dim controls As List(Of Control) = AllControls(dialog)
+                          controls.OfType(Of ComboBox).First(Function(box) box.GetType() Is GetType(ComboBox) AndAlso box.DropDownStyle = ComboBoxStyle.DropDown).Text = fileName
+                          controls.OfType(Of Button).First(Function(button) button.Text.Replace("&", "") = "Open" OrElse button.Text.Replace("&", "") = "Save").PerformClick()
+                      End Sub)
+    End Function
+
+    Public Function ThenDo(ByVal answer As Action(Of Form)) As DialogAnswers
+        _Answers.Enqueue(answer)
         Return Me
     End Function
 
     Private Sub _Timer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles _Timer.Tick
         For Each open As Form In Application.OpenForms.Cast(Of Form).ToList
             If open.Modal AndAlso open.Visible AndAlso _Answers.Count > 0 Then
-                Dim answer = _Answers.Dequeue()
-                Seen.Add(open.Text & ": " & String.Join(" ", open.Controls.Cast(Of Control).Select(Function(c) c.Text)))
-                If answer.Item2 IsNot Nothing Then answer.Item2.FileName = answer.Item3
-                open.DialogResult = answer.Item1
+                Seen.Add(open.Text)
+                Dialogs.Add(open)
+                _Answers.Dequeue()(open)
                 Exit For
             End If
         Next
     End Sub
+
+    Public Shared Function AllControls(ByVal parent As Control) As List(Of Control)
+        Dim result As New List(Of Control)
+        For Each child As Control In parent.Controls
+            result.Add(child)
+            result.AddRange(AllControls(child))
+        Next
+        Return result
+    End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
         _Timer.Dispose()
     End Sub
 
 End Class
+
+''' <summary>
+''' Closes (Cancel) any dialog that no answer took within two seconds, so that a test fails
+''' instead of waiting; Take gives their titles.
+''' </summary>
+Friend Module UnansweredDialogs
+
+    Private WithEvents _Timer As Timer
+    Private ReadOnly _FirstSeen As New Dictionary(Of Form, Date)
+    Private ReadOnly _Closed As New List(Of String)
+
+    Public Sub Watch()
+        If _Timer IsNot Nothing Then Exit Sub
+        _Timer = New Timer With {.Interval = 250}
+        _Timer.Start()
+    End Sub
+
+    Public Function Take() As List(Of String)
+        Dim result As New List(Of String)(_Closed)
+        _Closed.Clear()
+        Return result
+    End Function
+
+    Private Sub _Timer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles _Timer.Tick
+        For Each open As Form In Application.OpenForms.Cast(Of Form).ToList
+            If Not (open.Modal AndAlso open.Visible) Then Continue For
+            If Not _FirstSeen.ContainsKey(open) Then _FirstSeen(open) = Now
+            If Now - _FirstSeen(open) > TimeSpan.FromSeconds(2) Then
+                _FirstSeen.Remove(open)
+                _Closed.Add(open.Text)
+                open.DialogResult = DialogResult.Cancel
+            End If
+        Next
+    End Sub
+
+End Module
