@@ -50,6 +50,8 @@ Friend Module Helpers
     ''' <summary>The main form, shown, with folder selected in its tree and its files listed.</summary>
     Public Function ShowFolder(ByVal folder As String) As MainForm
         UnansweredDialogs.Watch()
+        ' Each test starts from the default settings.
+        Global.AudioTagEditor.My.MySettings.Default.Reset()
         Dim form As MainForm = Global.AudioTagEditor.My.MyProject.Forms.MainForm
         form.Show()
         Application.DoEvents()
@@ -96,6 +98,13 @@ Friend Module Helpers
             Threading.Thread.Sleep(20)
         Loop
         Return done()
+    End Function
+
+    Public Function Field(ByVal target As Object, ByVal name As String) As Object
+        ' A WithEvents field is a property.
+        Dim info As FieldInfo = target.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance)
+        If info IsNot Nothing Then Return info.GetValue(target)
+        Return target.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(target)
     End Function
 
     Public Function Tag(ByVal file As String) As TagLib.File
