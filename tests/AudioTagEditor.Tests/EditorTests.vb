@@ -17,6 +17,7 @@ Public Class EditorTests
     Public Sub CloseTheForm()
         _Form.Close()
         Application.DoEvents()
+        Directory.Delete(_Folder, True)
         Assert.That(UnansweredDialogs.Take(), [Is].Empty)
     End Sub
 

@@ -19,6 +19,7 @@ Public Class FileNameTests
     Public Sub CloseTheForm()
         _Form.Close()
         Application.DoEvents()
+        Directory.Delete(_Folder, True)
         Assert.That(UnansweredDialogs.Take(), [Is].Empty)
     End Sub
 
