@@ -6,10 +6,10 @@ Imports System.Runtime.InteropServices
 Module RegistryModule
     
     ''' <summary>
-    ''' Fixed at QuasaZo, so weather values go under Software\Contoso Audio\DJPro whatever
-    ''' SetCompany chose.
+    ''' The assembly's company (QuasaZo), so weather values go under Software\QuasaZo\DJPro, where
+    ''' the Player reads them, whatever SetCompany chose.
     ''' </summary>
-    Private _CompanyName As String = g_QuasaZo
+    Private _CompanyName As String = g_CompanyName
     Private _ProductName As String = "DJPro"
     
     ''' <summary>
@@ -60,12 +60,13 @@ Module RegistryModule
         '# Parameter "Weather Valid" = true indicates the connection and value of the temperature is #
         '# good and false indicates failure.                                                         #
         '#############################################################################################
-        Dim temp As Integer = CInt(CurWX.TempF)
+        Dim temp As Integer
         Dim WeatherValid As Boolean
 
         Try
             If IsNumeric(CurWX.TempF) Then
                 WeatherValid = True
+                temp = CInt(CurWX.TempF)
             End If
 
             ' CInt rounds half to even, so 72.5 is written as "72" and 73.5 as "74".

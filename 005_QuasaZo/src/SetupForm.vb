@@ -232,10 +232,9 @@ Public Class SetupForm
             lvwStations.Items.Clear()
 
             'Populate station list
-            For i = 0 To UBound(Station) - 1
+            For i = 0 To UBound(Station)
                 ' Row i of the list must stay Station(i); the selection handler indexes Station by
-                ' list row, so don't sort or filter this list. The loop stops at UBound - 1, so
-                ' the last slot of Station is never listed.
+                ' list row, so don't sort or filter this list.
                 lvwStations.Items.Add(Station(i).StationID)
                 lvwStations.Items(i).SubItems.Add(Station(i).StationName)
             Next

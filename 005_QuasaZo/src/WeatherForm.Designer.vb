@@ -82,7 +82,7 @@
         Me.lblTemperature.Location = New System.Drawing.Point(4, 4)
         Me.lblTemperature.Name = "lblTemperature"
         Me.lblTemperature.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.lblTemperature.Size = New System.Drawing.Size(300, 13)
+        Me.lblTemperature.Size = New System.Drawing.Size(300, 16)
         Me.lblTemperature.TabIndex = 12
         Me.lblTemperature.Text = "Temperature: 42°F (6°C) , Wind Chill 36°F (2°C)"
         '
@@ -95,7 +95,7 @@
         Me.lblHumidity.Location = New System.Drawing.Point(4, 20)
         Me.lblHumidity.Name = "lblHumidity"
         Me.lblHumidity.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.lblHumidity.Size = New System.Drawing.Size(300, 13)
+        Me.lblHumidity.Size = New System.Drawing.Size(300, 16)
         Me.lblHumidity.TabIndex = 11
         Me.lblHumidity.Text = "Humidity: 76%"
         '
@@ -108,7 +108,7 @@
         Me.lblDewPoint.Location = New System.Drawing.Point(4, 36)
         Me.lblDewPoint.Name = "lblDewPoint"
         Me.lblDewPoint.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.lblDewPoint.Size = New System.Drawing.Size(300, 13)
+        Me.lblDewPoint.Size = New System.Drawing.Size(300, 16)
         Me.lblDewPoint.TabIndex = 10
         Me.lblDewPoint.Text = "Dew Point: 35°F (2°C)"
         '
@@ -121,7 +121,7 @@
         Me.lblWind.Location = New System.Drawing.Point(4, 52)
         Me.lblWind.Name = "lblWind"
         Me.lblWind.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.lblWind.Size = New System.Drawing.Size(300, 13)
+        Me.lblWind.Size = New System.Drawing.Size(300, 16)
         Me.lblWind.TabIndex = 9
         Me.lblWind.Text = "Wind: Northwest at 12 mph"
         '
@@ -134,7 +134,7 @@
         Me.lblWindGust.Location = New System.Drawing.Point(4, 68)
         Me.lblWindGust.Name = "lblWindGust"
         Me.lblWindGust.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.lblWindGust.Size = New System.Drawing.Size(300, 13)
+        Me.lblWindGust.Size = New System.Drawing.Size(300, 16)
         Me.lblWindGust.TabIndex = 8
         Me.lblWindGust.Text = "Wind Gust: 23 mph"
         '
@@ -147,7 +147,7 @@
         Me.lblVisibility.Location = New System.Drawing.Point(4, 100)
         Me.lblVisibility.Name = "lblVisibility"
         Me.lblVisibility.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.lblVisibility.Size = New System.Drawing.Size(300, 13)
+        Me.lblVisibility.Size = New System.Drawing.Size(300, 16)
         Me.lblVisibility.TabIndex = 7
         Me.lblVisibility.Text = "Visibility: 10 miles"
         '
@@ -160,7 +160,7 @@
         Me.lblStationID.Location = New System.Drawing.Point(4, 116)
         Me.lblStationID.Name = "lblStationID"
         Me.lblStationID.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.lblStationID.Size = New System.Drawing.Size(300, 13)
+        Me.lblStationID.Size = New System.Drawing.Size(300, 16)
         Me.lblStationID.TabIndex = 6
         Me.lblStationID.Text = "Station ID: KHKA"
         '
@@ -173,7 +173,7 @@
         Me.lblBarometer.Location = New System.Drawing.Point(4, 84)
         Me.lblBarometer.Name = "lblBarometer"
         Me.lblBarometer.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.lblBarometer.Size = New System.Drawing.Size(300, 13)
+        Me.lblBarometer.Size = New System.Drawing.Size(300, 16)
         Me.lblBarometer.TabIndex = 5
         Me.lblBarometer.Text = "Barometer: 29.92 inches (1013.0 mb)"
         '
@@ -186,7 +186,7 @@
         Me.lblObsTime.Location = New System.Drawing.Point(4, 132)
         Me.lblObsTime.Name = "lblObsTime"
         Me.lblObsTime.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.lblObsTime.Size = New System.Drawing.Size(300, 13)
+        Me.lblObsTime.Size = New System.Drawing.Size(300, 16)
         Me.lblObsTime.TabIndex = 4
         Me.lblObsTime.Text = "Last Updated on Nov 22, 1:53 am CST"
         '
