@@ -2,6 +2,11 @@
 <TestFixture, Apartment(Threading.ApartmentState.STA)>
 Public Class ControlsTests
 
+    <TearDown>
+    Public Sub RemoveStation()
+        Station.Remove()
+    End Sub
+
     <Test>
     Public Sub SkipPlaysTheNextRowAndRestartPlaysThePlaylistAgain()
         Station.Build(weatherValid:=False)

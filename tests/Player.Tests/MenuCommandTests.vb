@@ -8,6 +8,11 @@ Public Class MenuCommandTests
         End Get
     End Property
 
+    <TearDown>
+    Public Sub RemoveStation()
+        Station.Remove()
+    End Sub
+
     <Test>
     Public Sub OptionsOpenWithTheStoredValuesApplyChangesAndPersistsCancelKeepsThem()
         Station.Build(weatherValid:=False)

@@ -2,6 +2,11 @@
 <TestFixture, Apartment(Threading.ApartmentState.STA)>
 Public Class PlaybackTests
 
+    <TearDown>
+    Public Sub RemoveStation()
+        Station.Remove()
+    End Sub
+
     <Test>
     Public Sub RowsPlayInOrderThroughBothPlayersWithAnnouncements()
         Station.Build(weatherValid:=True, temperature:="72")
@@ -53,6 +58,26 @@ Public Class PlaybackTests
                                   End Function)
         End Using
         Assert.That(played, Has.Member(Path.Combine(Station.Root, "Fahrenheit") & "\00.wav").And.No.Member(Path.Combine(Station.Root, "Fahrenheit") & "\72.wav"))
+    End Sub
+
+    <Test>
+    Public Sub CelsiusShowsAndAnnouncesTheStoredFahrenheitConverted()
+        Station.Build(weatherValid:=True, temperature:="72")
+        g_SoundPlayer.DisplayCelsius = True
+        g_SoundPlayer.DisplayFahrenheit = False
+        Wav(Path.Combine(Station.Root, "Celsius", "22.wav"), 1)
+        Station.TimeFiles()
+        Station.Playlist(Song("One", 3), Special(":Time12"), Song("Two", 2), Special(":Celsius"), Song("Three", 2))
+        Dim played As New List(Of String), shown As New HashSet(Of String)
+        Using form As New MainForm()
+            Station.Run(form, 15, Function()
+                                      played.Add(form.StatusLabelFileName.Text)
+                                      shown.Add(form.LabelTemperature.Text)
+                                      Return Station.ProgramLog().Contains("Three")
+                                  End Function)
+        End Using
+        Assert.That(played, Has.Member(Path.Combine(Station.Root, "Celsius") & "\22.wav"))
+        Assert.That(shown, Has.Member("22°C").And.No.Member("72°C"))
     End Sub
 
     ''' <summary>Log lines match when equal, or when both are time checks within a minute of each other.</summary>

@@ -2,6 +2,11 @@
 <TestFixture, Apartment(Threading.ApartmentState.STA)>
 Public Class RdsTrayTests
 
+    <TearDown>
+    Public Sub RemoveStation()
+        Station.Remove()
+    End Sub
+
     <Test>
     Public Sub RdsSupportWritesTheCurrentTrackAndItsArt()
         Station.Build(weatherValid:=False)

@@ -4,6 +4,11 @@ Imports System.Threading
 <TestFixture, Apartment(ApartmentState.STA)>
 Public Class StartTests
 
+    <TearDown>
+    Public Sub RemoveStation()
+        Station.Remove()
+    End Sub
+
     <Test>
     Public Sub StartsInATrialAndWithNoPlaylistSaysSoAndStartsTheManager()
         Dim current = Process.GetCurrentProcess()

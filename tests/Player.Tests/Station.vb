@@ -96,6 +96,11 @@ Friend Module Station
         Next
     End Sub
 
+    ''' <summary>Removes the station's folders (each Build makes new ones).</summary>
+    Friend Sub Remove()
+        If Root IsNot Nothing AndAlso Directory.Exists(Root) Then Directory.Delete(Root, True)
+    End Sub
+
     Friend Function ProgramLog() As String()
         Dim log = Path.Combine(Root, "Logs", "Program.log")
         If Not IO.File.Exists(log) Then Return New String() {}
