@@ -152,7 +152,7 @@ Friend Class BackupRestore
 
     Private Sub ButtonRefresh_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ButtonRefresh.Click
         ButtonRefresh.Enabled = False
-        AllowExit(False)
+        GlobalMethods.AllowExit(False)
 
         'Clear the drop list
         ComboBoxRemovableDrive.Items.Clear()
@@ -171,7 +171,7 @@ Friend Class BackupRestore
             End If
         Next
 
-        AllowExit(True)
+        GlobalMethods.AllowExit(True)
 
         'Set the selected index in the drop list
         For d = 0 To ComboBoxRemovableDrive.Items.Count - 1
@@ -343,7 +343,7 @@ Friend Class BackupRestore
         'Set Folder
         TextBoxFolder.Text = PathShortener(BackupFolder, 70)
 
-        AllowExit(False)
+        GlobalMethods.AllowExit(False)
 
         'Clear the drop list
         ComboBoxRemovableDrive.Items.Clear()
@@ -360,7 +360,7 @@ Friend Class BackupRestore
             End If
         Next
 
-        AllowExit(True)
+        GlobalMethods.AllowExit(True)
 
         'Set the selected index in the drop list
         For d = 0 To ComboBoxRemovableDrive.Items.Count - 1

@@ -325,7 +325,7 @@ Partial Friend Class Clocks
                                 If updateTime = categoryText Then
                                     'Once found, set Times(idx) to the average time from categories dialog
                                     'for the category that matched in specialCategories(idx)
-                                    Times(idx) = AverageTime.Item(Index)
+                                    Times(idx) = GlobalCollections.AverageTime.Item(Index)
 
                                     'Add time for folder to total clock time
                                     clockTime += Times(idx)
@@ -1022,7 +1022,7 @@ Partial Friend Class Clocks
             item.ForeColor = TextColor(index)
             ' The "#,#" format shows 1234 as "1,234" and shows 0 as an empty cell.
             item.SubItems.Add(FileCount(index).ToString("#,#"))
-            item.SubItems.Add(FormatMethods.FormatShortTime(AverageTime(index)))
+            item.SubItems.Add(FormatMethods.FormatShortTime(GlobalCollections.AverageTime(index)))
         Next
 
     End Sub
@@ -1311,7 +1311,7 @@ Partial Friend Class Clocks
                 lineSplit = Split(selectionLine, vbLf)
 
                 For index = 0 To CategoryName.Count - 1
-                    clockTime = AverageTime(index)
+                    clockTime = GlobalCollections.AverageTime(index)
                     ' Every category's average must lie between 0 and 3600 inclusive, whether or
                     ' not the clock uses it. One value out of range aborts the whole preview.
                     If clockTime < 0 Or clockTime > 3600 Then
@@ -1336,8 +1336,8 @@ Partial Friend Class Clocks
                             lvItem = ListViewClockPreview.Items.Add(CategoryName.Item(index))
                             lvItem.ImageIndex = IconIndex(index)
                             lvItem.ForeColor = TextColor.Item(index)
-                            lvItem.SubItems.Add(FormatMethods.FormatTime(AverageTime(index)))
-                            totalTime += AverageTime(index)
+                            lvItem.SubItems.Add(FormatMethods.FormatTime(GlobalCollections.AverageTime(index)))
+                            totalTime += GlobalCollections.AverageTime(index)
                             lvItem.SubItems.Add(FormatMethods.FormatLongTime(totalTime))
                             Exit For
                         End If

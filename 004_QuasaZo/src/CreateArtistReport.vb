@@ -516,7 +516,7 @@ Friend Class CreateArtistReport
         DateTimePickerEndDate.Enabled = value
         DateTimePickerStartDate.Enabled = value
 
-        AllowExit = value
+        GlobalMembers.AllowExit = value
         ' Disables navigation so the panel cannot be left while a report runs.
         My.Forms.MainForm.NavigationPanePlaylistManager.Enabled = value
 

@@ -95,7 +95,7 @@ Partial Friend Class CreatePlaylists
 
     ButtonCreatePlaylists.Enabled = False
     ButtonCancel.Enabled = True
-    AllowExit(False)
+    GlobalMethods.AllowExit(False)
 
     ' Cancel is set through the type, so it outlives a run. Clearing it here keeps a previous
     ' cancel from stopping this one.
@@ -152,7 +152,7 @@ Partial Friend Class CreatePlaylists
 
     LabelCurrentPlaylist.Text = ""
 
-    AllowExit(True)
+    GlobalMethods.AllowExit(True)
 
     'Enable controls
     EnableControls(True)
@@ -410,6 +410,57 @@ Partial Friend Class CreatePlaylists
     LabelError.Text = ""
     LabelError.Visible = False
 
+  End Sub
+
+  ''' <summary>
+  ''' Loads the panel from the settings: the fill-category list, the check boxes, the advanced
+  ''' numbers and the date range (today, or the day after the last playlist, for PlaylistDays days).
+  ''' Creation is refused while DisablePlaylistCreation is set (category file counts changed).
+  ''' </summary>
+  Friend Sub Initialize()
+
+    _Initializing = True
+    GetSettings()
+
+    ComboBoxCategory.Items.Clear()
+    For Each category As String In CategoryName
+      ComboBoxCategory.Items.Add(category)
+    Next
+    If ComboBoxCategory.Items.Contains(FillCategory) Then ComboBoxCategory.SelectedItem = FillCategory
+
+    CheckBoxFillShortHours.Checked = FillShortHourWithCategory
+    CheckBoxIgnoreSelectionErrors.Checked = IgnoreSelectionErrors
+    CheckBoxUseTodayAsStartDate.Checked = UseTodayAsStartDate
+    NumericUpDownMaximumSelectionAttempts.Value = Math.Min(Math.Max(MaximumSelectionAttempts, 0), NumericUpDownMaximumSelectionAttempts.Maximum)
+    NumericUpDownMaximumArtistSelectionAttempts.Value = Math.Min(Math.Max(MaximumArtistSelectionAttempts, 0), NumericUpDownMaximumArtistSelectionAttempts.Maximum)
+    NumericUpDownTimeTolerance.Value = Math.Min(Math.Max(TimeTolerance, 0), NumericUpDownTimeTolerance.Maximum)
+
+    Dim days As Integer = Math.Max(PlaylistDays, 1)
+    DateTimePickerStartDate.Value = If(UseTodayAsStartDate, Date.Today, LastPlaylistDate.AddDays(1))
+    DateTimePickerStartDate.Enabled = Not UseTodayAsStartDate
+    DateTimePickerEndDate.Value = DateTimePickerStartDate.Value.AddDays(days - 1)
+    _StartDate = DateTimePickerStartDate.Value.Date
+    _EndDate = DateTimePickerEndDate.Value.Date
+    TextBoxPlaylistDays.Text = days.ToString
+
+    ButtonCreatePlaylists.Enabled = Not DisablePlaylistCreation
+    _Initializing = False
+
+  End Sub
+
+  ''' <summary>
+  ''' The range runs from midnight of the start day; an end before the start moves with it.
+  ''' </summary>
+  Private Sub DateTimePickerStartDate_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    _StartDate = DateTimePickerStartDate.Value.Date
+    If DateTimePickerEndDate.Value.Date < _StartDate Then DateTimePickerEndDate.Value = _StartDate
+    DateTimePickerEndDate_ValueChanged(sender, e)
+  End Sub
+
+  Private Sub DateTimePickerEndDate_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    _EndDate = DateTimePickerEndDate.Value.Date
+    If Not _Initializing Then PlaylistDays = Math.Max(_EndDate.Subtract(_StartDate).Days + 1, 0)
+    TextBoxPlaylistDays.Text = Math.Max(_EndDate.Subtract(_StartDate).Days + 1, 0).ToString
   End Sub
 
   ''' <summary>
@@ -765,20 +816,19 @@ Partial Friend Class CreatePlaylists
 
   ''' <summary>
   ''' Paths and dates are read as two separate lists and paired by position, so the n-th path
-  ''' belongs to the n-th date. The path is looked up in the selections namespace and the date in
-  ''' the artists namespace, and elements outside those namespaces are not matched.
+  ''' belongs to the n-th date. The element names are those SaveSelections writes (no namespace).
   ''' </summary>
   Private Shared Sub ReadSelections(ByVal fileName As String, ByVal pathCollection As Collection(Of String), ByVal dateTimeCollection As Collection(Of DateTime))
     'Reads the selection history xml file and returns a collection of 
     'file path values
 
-    Dim selectionNamespace As XNamespace = XNamespace.Get("urn:quasazo:djpro:selections")
+    Dim selectionNamespace As XNamespace = XNamespace.None
     Dim selectionName As XName = selectionNamespace.GetName("Selection")
-    Dim pathName As XName = selectionNamespace.GetName("path")
+    Dim pathName As XName = selectionNamespace.GetName("Path")
     Dim pathNames As IEnumerable(Of String)
 
-    Dim dateTimeNamespace As XNamespace = XNamespace.Get("urn:quasazo:djpro:artists")
-    Dim dateTimeName As XName = dateTimeNamespace.GetName("dateTime")
+    Dim dateTimeNamespace As XNamespace = XNamespace.None
+    Dim dateTimeName As XName = dateTimeNamespace.GetName("DateTime")
     Dim dateTimeNames As IEnumerable(Of String)
 
     Dim pathValue As String
@@ -829,12 +879,12 @@ Partial Friend Class CreatePlaylists
     'Name and DateTime values are "paired" in the two collections. 
     'e.g. nameCollection(2) corresponds to dateTimeCollection(2)
 
-    Dim artistNamespace As XNamespace = XNamespace.Get("urn:quasazo:djpro:artists")
+    Dim artistNamespace As XNamespace = XNamespace.None
     Dim artistName As XName = artistNamespace.GetName("Artist")
-    Dim nameName As XName = artistNamespace.GetName("name")
+    Dim nameName As XName = artistNamespace.GetName("Name")
     Dim nameNames As IEnumerable(Of String)
 
-    Dim dateTimeName As XName = artistNamespace.GetName("dateTime")
+    Dim dateTimeName As XName = artistNamespace.GetName("DateTime")
     Dim dateTimeNames As IEnumerable(Of String)
 
     Dim nameValue As String

@@ -347,7 +347,7 @@ Partial Friend Class CreateSelectionReport
         ToolStripReport.Enabled = value
         DateTimePickerEndDate.Enabled = value
         DateTimePickerStartDate.Enabled = value
-        AllowExit = value
+        GlobalMembers.AllowExit = value
         MainForm.NavigationPanePlaylistManager.Enabled = value
     End Sub
 

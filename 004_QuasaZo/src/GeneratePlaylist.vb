@@ -49,6 +49,33 @@ Friend Class GeneratePlaylist
             _PlaylistName As String, _Selected As Boolean,
             _TotalTime As Integer, _Year As Integer, _Complete As Boolean
     Private Shared _SelectionTime As Date
+    ''' <summary>
+    ''' The Selection of the generator now running, so that Cancel reaches it mid-scan.
+    ''' </summary>
+    Private Shared _Running As Selection
+
+    ''' <summary>
+    ''' The codes PlaylistGenerationErrorEventArgs carries (PlaylistError), under the names the
+    ''' playlist form matches them by.
+    ''' </summary>
+    Friend Enum PlaylistEvent
+        CategorySelectionFailed = PlaylistError.Selection
+        ArtistSelectionFailed = PlaylistError.ArtistSelection
+        Unknown = PlaylistError.Other
+        ClockFailure = PlaylistError.Other
+        Cancelled = PlaylistError.Cancelled
+        MaximumSelectionAttempts = PlaylistError.MaxSelectionAttemptsExceeded
+        MaximumArtistSelectionAttempts = PlaylistError.MaxArtistSelectionAttemptsExceeded
+        PlaylistUnderTime = PlaylistError.PlaylistLessThanOneHour
+    End Enum
+
+    ''' <summary>
+    ''' The codes Selection raises through its SelectionError event.
+    ''' </summary>
+    Friend Enum SelectionError
+        Selection = SelectError.CannotSelectSelection
+        ArtistSelection = SelectError.CannotSelectArtist
+    End Enum
 
 #Region "Properties"
     Friend Shared ReadOnly Property SelectionTime As Date
@@ -107,18 +134,118 @@ Friend Class GeneratePlaylist
     Friend Shared WriteOnly Property Cancel As Boolean
         Set(value As Boolean)
             _Cancel = value
-            Dim cancelSelection As New Selection
-            cancelSelection.Cancel()
+            If value AndAlso _Running IsNot Nothing Then _Running.Cancel()
         End Set
     End Property
 #End Region
 
 #Region "Methods"
+    ''' <summary>
+    ''' Builds the playlist of one hour: one row per line of the clock (Default.clk or the hourly
+    ''' Clocks\code.clk), each picked by Selection at the time the row would play; a short hour is
+    ''' topped up from the fill category when that option is on. The rows are written to
+    ''' PlaylistsFolder\PlaylistName.xml, then PlaylistGenerationComplete is raised, or
+    ''' PlaylistGenerationError on the first failure (nothing is written then).
+    ''' </summary>
+    Friend Sub CreatePlaylist()
+        _Running = _Select
+        _Select.IgnoreSelectionErrors = GlobalMembers.IgnoreSelectionErrors
+        _Select.MaximumSelectionAttempts = GlobalMembers.MaximumSelectionAttempts
+        _Select.MaximumArtistSelectionAttempts = GlobalMembers.MaximumArtistSelectionAttempts
+        _Select.TimeTolerance = GlobalMembers.TimeTolerance
+
+        Dim clockFile As String = If(_Clock = "Default", GlobalMembers.DefaultClockFile, GlobalMembers.ClocksFolder & "\" & _Clock & ".clk")
+        Dim lines As New List(Of String)
+        Try
+            For Each line As String In IO.File.ReadAllLines(clockFile)
+                If line.Trim().Length > 0 Then lines.Add(line.Trim())
+            Next
+        Catch ex As Exception
+            ErrorLog.LogError(" Manager", "CreatePlaylist", ex.Message)
+        End Try
+        If lines.Count = 0 Then
+            RaiseEvent PlaylistGenerationError(Me, New PlaylistGenerationErrorEventArgs(PlaylistError.Other, clockFile, 0))
+            Exit Sub
+        End If
+
+        For Each line As String In lines
+            If Not AddSelection(line) Then Exit Sub
+        Next
+
+        ' The hour counts as full within the time tolerance (seconds).
+        If GlobalMembers.FillShortHourWithCategory AndAlso _TotalTime < 3600 - GlobalMembers.TimeTolerance Then
+            If String.IsNullOrEmpty(GlobalMembers.FillCategory) Then
+                RaiseEvent PlaylistGenerationError(Me, New PlaylistGenerationErrorEventArgs(PlaylistError.Selection, "", _TotalTime))
+                Exit Sub
+            End If
+            Dim before As Integer
+            Do While _TotalTime < 3600 - GlobalMembers.TimeTolerance
+                before = _TotalTime
+                If Not AddSelection(GlobalMembers.FillCategory) Then Exit Sub
+                If _TotalTime = before Then Exit Do
+            Loop
+        End If
+
+        WritePlaylists.PlaylistFolder = GlobalMembers.PlaylistsFolder
+        WritePlaylists.PlaylistName = _PlaylistName
+        WritePlaylists.Special = c_Special
+        WritePlaylists.IconIndex = c_IconIndex
+        WritePlaylists.Seconds = c_Seconds
+        WritePlaylists.Artist = c_Artist
+        WritePlaylists.Title = c_Title
+        WritePlaylists.CategoryName = c_CategoryName
+        WritePlaylists.FileName = c_FileName
+        If Not WritePlaylists.WritePlaylist() Then
+            RaiseEvent PlaylistGenerationError(Me, New PlaylistGenerationErrorEventArgs(PlaylistError.Other, GlobalMembers.PlaylistsFolder, _TotalTime))
+            Exit Sub
+        End If
+
+        _Complete = True
+        RaiseEvent PlaylistGenerationComplete(Me, New PlaylistGenerationCompleteEventArgs(True, _TotalTime))
+    End Sub
+
+    ''' <summary>
+    ''' Has Selection pick one file of the category and adds it as a row. Returns False when the
+    ''' run must stop (an error or a cancel was raised); an ignored selection error adds no row.
+    ''' </summary>
+    Private Function AddSelection(ByVal category As String) As Boolean
+        If _Cancel Then
+            RaiseEvent PlaylistGenerationError(Me, New PlaylistGenerationErrorEventArgs(PlaylistError.Cancelled, category, _TotalTime))
+            Return False
+        End If
+        _Category = category
+        _Selected = False
+        _SelectionTime = New Date(_Year, _Month, _DayOfMonth, _Hour, 0, 0).AddSeconds(_TotalTime)
+        _Select.Category = category
+        _Select.SelectFile()
+        If _Cancel Then
+            RaiseEvent PlaylistGenerationError(Me, New PlaylistGenerationErrorEventArgs(PlaylistError.Cancelled, category, _TotalTime))
+            Return False
+        End If
+        If _Error Then
+            If _ErrorCode = PlaylistError.None Then RaiseEvent PlaylistGenerationError(Me, New PlaylistGenerationErrorEventArgs(PlaylistError.Other, category, _TotalTime))
+            Return False
+        End If
+        If _Selected Then
+            c_Artist.Add(_Select.Artist)
+            c_Title.Add(_Select.Title)
+            c_Seconds.Add(_Select.Seconds)
+            c_FileName.Add(_Select.FileName)
+            c_IconIndex.Add(_Select.IconIndex)
+            c_Special.Add(_Select.Special)
+            c_CategoryName.Add(category)
+            _TotalTime += _Select.Seconds
+        End If
+        Return True
+    End Function
+
     Private Sub _Select_Selected(sender As Object, e As SelectedEventArgs) Handles _Select.Selected
         _Selected = True
     End Sub
 
     Private Sub _Select_SelectionError(sender As Object, e As SelectionErrorEventArgs) Handles _Select.SelectionError
+        ' A cancelled pick is reported as a cancel by CreatePlaylist; an ignored error skips the line.
+        If _Cancel OrElse GlobalMembers.IgnoreSelectionErrors Then Exit Sub
         _Error = True
         ' Only the Selection and ArtistSelection codes are mapped and raised. Any other code sets
         ' _Error but raises nothing and leaves _ErrorCode as it was.

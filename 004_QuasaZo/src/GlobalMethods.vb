@@ -85,7 +85,7 @@ Friend Class GlobalMethods
       o.FileName = GlobalMembers.CategoryFile
       ' The current file has already been renamed at this point. If saving fails, only the .bak
       ' copy holds the previous categories.
-      If Not o.SaveCategories() Then Return False
+      If Not o.SaveSettings() Then Return False
       '*** return success
       Return True
     Catch ex As IOException

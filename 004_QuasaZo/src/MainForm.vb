@@ -91,7 +91,7 @@ Public Class MainForm
         ' size have been applied.
         Opacity = 1
 
-        Me.Text = g_DisplayProductTitle & " Version " & Version & " Manager"
+        Me.Text = g_DisplayProductTitle & " Version " & InitApp.Version & " Manager"
 
         If Registered = False Then
             Text = Text & " (" & CStr(TrialDaysRemaining) & " Trial Days Remaining)"

@@ -99,7 +99,7 @@ Partial Friend Class ManageCategories
         ProgressBarStatus.Value = 0
         ProgressBarStatus.Visible = False
         _NotSaved = True
-        AllowExit("Categories")
+        GlobalMethods.AllowExit("Categories")
         LabelMustSave.Visible = True
         _Completed = True
     End Sub
@@ -122,7 +122,7 @@ Partial Friend Class ManageCategories
     ''' </summary>
     Private Sub AverageTime_Completed(ByVal sender As Object, ByVal e As AverageTimeCompletedEventArgs) Handles _Average.Completed
         If e.Completed Then
-            _AverageTime = _Average.ad
+            _AverageTime = _Average.AverageDuration
             TextBoxAverageTime.Text = FormatShortTime(_AverageTime)
             DisplayMessage = "Average time for category " & _CategoryName & " is " & FormatShortTime(_AverageTime) & "."
             ButtonAverageTime.Enabled = True
@@ -130,7 +130,7 @@ Partial Friend Class ManageCategories
             ProgressBarStatus.Value = 0
             ProgressBarStatus.Visible = False
             _NotSaved = True
-            AllowExit("Categories")
+            GlobalMethods.AllowExit("Categories")
             LabelMustSave.Visible = True
             _Completed = True
         End If
@@ -151,18 +151,18 @@ Partial Friend Class ManageCategories
                 If UpdateCategory(_CategoryName) Then
                     DisplayMessage = "Category updated."
                     _NotSaved = False
-                    AllowExit(True)
+                    GlobalMethods.AllowExit(True)
                     LabelMustSave.Visible = False
                     PopulateListView()
                 Else
                     DisplayMessage = "An error occurred and the category was not updated."
                     _NotSaved = True
-                    AllowExit("Categories")
+                    GlobalMethods.AllowExit("Categories")
                     LabelMustSave.Visible = True
                 End If
             Else
                 _NotSaved = True
-                AllowExit("Categories")
+                GlobalMethods.AllowExit("Categories")
                 LabelMustSave.Visible = True
             End If
         Else
@@ -174,13 +174,13 @@ Partial Friend Class ManageCategories
                     ClearControls()
                     ClearVariables()
                     _NotSaved = False
-                    AllowExit(True)
+                    GlobalMethods.AllowExit(True)
                     LabelMustSave.Visible = False
                     PopulateListView()
                 Else
                     DisplayMessage = "An error occurred and the category was not saved."
                     _NotSaved = True
-                    AllowExit("Categories")
+                    GlobalMethods.AllowExit("Categories")
                     LabelMustSave.Visible = True
                 End If
             Else
@@ -194,7 +194,7 @@ Partial Friend Class ManageCategories
         ' repaints the disabled controls before the file count starts.
         ButtonAverageTime.Enabled = False
         ListViewCategories.Enabled = False
-        AllowExit(False)
+        GlobalMethods.AllowExit(False)
         Application.DoEvents()
         Try
             _Average = New AverageTime
@@ -227,7 +227,7 @@ Partial Friend Class ManageCategories
         End Try
         ' These run as soon as Average() returns. The Completed or ErrorMessage handler sets the
         ' unsaved state again when it is raised.
-        AllowExit(True)
+        GlobalMethods.AllowExit(True)
         LabelMustSave.Visible = False
     End Sub
 
@@ -236,7 +236,7 @@ Partial Friend Class ManageCategories
                                  MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.Yes Then
             ClearVariables()
             ClearControls()
-            AllowExit(True)
+            GlobalMethods.AllowExit(True)
             LabelMustSave.Visible = False
         End If
     End Sub
@@ -262,7 +262,7 @@ Partial Friend Class ManageCategories
             End If
 
             _NotSaved = True
-            AllowExit("Categories")
+            GlobalMethods.AllowExit("Categories")
             LabelMustSave.Visible = True
         End If
     End Sub
@@ -282,7 +282,7 @@ Partial Friend Class ManageCategories
                     ClearVariables()
                     PopulateListView()
                     _NotSaved = False
-                    AllowExit(True)
+                    GlobalMethods.AllowExit(True)
                     LabelMustSave.Visible = False
                     _ExistingCategory = False
                     DisplayMessage = "Category """ & name & """ deleted."
@@ -307,12 +307,12 @@ Partial Friend Class ManageCategories
         ' The panel and navigation pane are disabled because AverageAll pumps messages with
         ' DoEvents. User clicks during the run would otherwise be processed.
         Me.Enabled = False
-        AllowExit(False)
+        GlobalMethods.AllowExit(False)
         MainForm.NavigationPanePlaylistManager.Enabled = False
         AverageAll()
         MainForm.NavigationPanePlaylistManager.Enabled = True
         Me.Enabled = True
-        AllowExit(True)
+        GlobalMethods.AllowExit(True)
         LabelMustSave.Visible = False
     End Sub
 
@@ -326,7 +326,7 @@ Partial Friend Class ManageCategories
         ClearControls()
         ClearVariables()
         _NotSaved = False
-        AllowExit(True)
+        GlobalMethods.AllowExit(True)
         LabelMustSave.Visible = False
         _ExistingCategory = False
     End Sub
@@ -342,7 +342,7 @@ Partial Friend Class ManageCategories
         ' "#FF000000".
         TextBoxColorValue.Text = "#" & _TextColor.ToArgb.ToString("X")
         _NotSaved = True
-        AllowExit("Categories")
+        GlobalMethods.AllowExit("Categories")
         LabelMustSave.Visible = True
     End Sub
 
@@ -370,7 +370,7 @@ Partial Friend Class ManageCategories
                 NumericUpDownMinimumRepeatInterval.Enabled = False
         End Select
         _NotSaved = True
-        AllowExit("Categories")
+        GlobalMethods.AllowExit("Categories")
         LabelMustSave.Visible = True
     End Sub
 
@@ -382,7 +382,7 @@ Partial Friend Class ManageCategories
             NumericUpDownArtistMinimumRepeatInterval.Enabled = False
         End If
         _NotSaved = True
-        AllowExit("Categories")
+        GlobalMethods.AllowExit("Categories")
         LabelMustSave.Visible = True
     End Sub
 
@@ -392,7 +392,7 @@ Partial Friend Class ManageCategories
             LabelIconIndex.Text = "Icon Index " & e.ItemIndex.ToString
             _IconIndex = e.ItemIndex
             _NotSaved = True
-            AllowExit("Categories")
+            GlobalMethods.AllowExit("Categories")
             LabelMustSave.Visible = True
         End If
     End Sub
@@ -471,7 +471,7 @@ Partial Friend Class ManageCategories
                     ColorPicker1.Color = _TextColor
                     _Initialized = True
                     _NotSaved = False
-                    AllowExit(True)
+                    GlobalMethods.AllowExit(True)
                     LabelMustSave.Visible = False
                     _ExistingCategory = True
                 End If
@@ -486,14 +486,14 @@ Partial Friend Class ManageCategories
     Private Sub NumericUpDownMinimumRepeatInterval_ValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles NumericUpDownMinimumRepeatInterval.ValueChanged
         _MinimumRepeatInterval = Convert.ToInt32(NumericUpDownMinimumRepeatInterval.Value)
         _NotSaved = True
-        AllowExit("Categories")
+        GlobalMethods.AllowExit("Categories")
         LabelMustSave.Visible = True
     End Sub
 
     Private Sub NumericUpDownArtistMinimumRepeatInterval_ValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles NumericUpDownArtistMinimumRepeatInterval.ValueChanged
         _ArtistMinimumRepeatInterval = Convert.ToInt32(NumericUpDownArtistMinimumRepeatInterval.Value)
         _NotSaved = True
-        AllowExit("Categories")
+        GlobalMethods.AllowExit("Categories")
         LabelMustSave.Visible = True
     End Sub
 
@@ -505,21 +505,21 @@ Partial Friend Class ManageCategories
             ButtonResetLastSelectedFile.Enabled = True
         End If
         _NotSaved = True
-        AllowExit("Categories")
+        GlobalMethods.AllowExit("Categories")
         LabelMustSave.Visible = True
     End Sub
 
     Private Sub TextBoxCategoryName_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles TextBoxCategoryName.TextChanged
         _CategoryName = TextBoxCategoryName.Text.Trim
         _NotSaved = True
-        AllowExit("Categories")
+        GlobalMethods.AllowExit("Categories")
         LabelMustSave.Visible = True
     End Sub
 
     Private Sub TextBoxDescription_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles TextBoxDescription.TextChanged
         _Description = TextBoxDescription.Text.Trim
         _NotSaved = True
-        AllowExit("Categories")
+        GlobalMethods.AllowExit("Categories")
         LabelMustSave.Visible = True
     End Sub
 
@@ -588,7 +588,7 @@ Partial Friend Class ManageCategories
                 Do Until _Completed
                     Application.DoEvents()
                 Loop
-                AllowExit(False)
+                GlobalMethods.AllowExit(False)
                 Application.DoEvents()
                 Threading.Thread.Sleep(2000)
                 ' After a failed update the Save button's validation and messages are run for the
@@ -596,11 +596,11 @@ Partial Friend Class ManageCategories
                 If UpdateCategory(_CategoryName) = False Then
                     DisplayMessage = "Unable to update category " & _CategoryName
                     _NotSaved = True
-                    AllowExit("Categories")
+                    GlobalMethods.AllowExit("Categories")
                     ButtonSave.PerformClick()
                 Else
                     _NotSaved = False
-                    AllowExit(True)
+                    GlobalMethods.AllowExit(True)
                     LabelMustSave.Visible = False
                 End If
             Next

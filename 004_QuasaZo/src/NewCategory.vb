@@ -106,7 +106,7 @@ Partial Class NewCategory
         If e.Completed Then
             ' The average is shown, and the Average button is re-enabled, only when the run
             ' reports completion. After an error the button stays disabled.
-            _AverageTime = _Average.ad
+            _AverageTime = _Average.AverageDuration
             TextBoxAverageTime.Text = FormatShortTime(_AverageTime)
             LabelAveragingTime.Text = "Average Time for Category " & _CategoryName & " is " & FormatShortTime(_AverageTime) & "."
             LabelAveragingTime.ForeColor = Color.Blue
@@ -146,7 +146,7 @@ Partial Class NewCategory
                     ' Step 0 together with the "&Start" caption from ClearControls makes the next
                     ' press begin a fresh wizard at step 1.
                     _Step = 0
-                    AllowExit(True)
+                    GlobalMethods.AllowExit(True)
                 Else
                     LabelResults.Text = "An error occurred and the category was not saved."
                     ButtonBack.Enabled = True
@@ -208,7 +208,7 @@ Partial Class NewCategory
             ClearControls()
             ClearVariables()
             _Step = 0
-            AllowExit(True)
+            GlobalMethods.AllowExit(True)
         End If
     End Sub
     Private Sub ButtonBrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonBrowse.Click
@@ -323,12 +323,12 @@ Partial Class NewCategory
     End Sub
 
     ''' <summary>
-    ''' Any value outside 1 to 9 only calls AllowExit(False) and changes nothing else on the panel.
+    ''' Any value outside 1 to 9 only calls GlobalMethods.AllowExit(False) and changes nothing else on the panel.
     ''' </summary>
     Private Sub PerformStep(ByVal currentStep As Integer)
         ' Change instructions and navigation buttons depending on step.
 
-        AllowExit(False)
+        GlobalMethods.AllowExit(False)
         Select Case currentStep
             Case CategoryStep.SelectFolder
                 EnableControls(False)

@@ -153,10 +153,11 @@ Friend Class Selection
                 Me._ArtistSelectionError = False
                 Me._SelectionSelectionError = False
                 Dim fileExtension As String = ""
-                ' An empty name from the picker has an empty extension, so this loop calls the
-                ' picker again instead of leaving with it. Each call rescans the whole folder.
+                ' A file of another type sends the loop back to the picker; an empty name (the
+                ' picker gave up or was cancelled) leaves it. Each call rescans the whole folder.
                 Do Until (fileExtension = ".mp3" Or fileExtension = ".wma" Or fileExtension = ".wav")
                     Me._FileName = Me.GetRandomSoundFile(Me._Folder, Me._FileCount, Me._CategoryName, Me._MinimumRepeatInterval, Me._ArtistSelectionMethod, Me._ArtistMinimumRepeatInterval)
+                    If String.IsNullOrEmpty(Me._FileName) Then Exit Do
                     fileExtension = IO.Path.GetExtension(Me._FileName).ToLower
                 Loop
                 ' The checks run in this order, so when both the file and the artist flags are
@@ -187,6 +188,7 @@ Friend Class Selection
                 Dim fileExtension As String = ""
                 Do Until (fileExtension = ".mp3" Or fileExtension = ".wma" Or fileExtension = ".wav")
                     Me._FileName = Me.GetNoRepeatSoundFile(Me._Folder, Me._FileCount, Me._CategoryName, Me._ArtistSelectionMethod, Me._ArtistMinimumRepeatInterval)
+                    If String.IsNullOrEmpty(Me._FileName) Then Exit Do
                     fileExtension = IO.Path.GetExtension(Me._FileName).ToLower
                 Loop
                 If String.IsNullOrEmpty(Me._FileName) And Me._SelectionSelectionError Then
@@ -211,6 +213,7 @@ Friend Class Selection
                 Dim fileExtension As String = ""
                 Do Until (fileExtension = ".mp3" Or fileExtension = ".wma" Or fileExtension = ".wav")
                     Me._FileName = Me.GetRandomSoundFile(Me._Folder, Me._FileCount, Me._CategoryName, Me._MinimumRepeatInterval, Me._ArtistSelectionMethod, Me._ArtistMinimumRepeatInterval)
+                    If String.IsNullOrEmpty(Me._FileName) Then Exit Do
                     fileExtension = IO.Path.GetExtension(Me._FileName).ToLower
                 Loop
                 If String.IsNullOrEmpty(Me._FileName) And Me._SelectionSelectionError Then
