@@ -1,0 +1,143 @@
+' Issue 8: Create Playlists writes Playlists\EyyyyMMddHH00.xml for every hour from the clocks and
+' the categories. The categories' folders hold the small tagged MP3 files in Data/.
+<TestFixture>
+Public Class CreatePlaylistsTests
+
+    Private _music, _jingles, _empty As String
+
+    <SetUp>
+    Public Sub SetUp()
+        Settings.GetSettings()
+        InitApp.InitializeApp()
+        For Each folder In {GlobalMembers.PlaylistsFolder, GlobalMembers.HistoryFolder, GlobalMembers.ClocksFolder}
+            For Each f In Directory.GetFiles(folder)
+                File.Delete(f)
+            Next
+        Next
+        Dim root = Path.Combine(Path.GetTempPath(), "ManagerTests" & Guid.NewGuid().ToString("N"))
+        _music = Directory.CreateDirectory(Path.Combine(root, "Music")).FullName
+        _jingles = Directory.CreateDirectory(Path.Combine(root, "Jingles")).FullName
+        _empty = Directory.CreateDirectory(Path.Combine(root, "Empty")).FullName
+        Dim data = Path.Combine(TestContext.CurrentContext.TestDirectory, "ManagerTestData")
+        For i = 1 To 3
+            File.Copy(Path.Combine(data, "song" & i & ".mp3"), Path.Combine(_music, "song" & i & ".mp3"))
+        Next
+        File.Copy(Path.Combine(data, "song4.mp3"), Path.Combine(_jingles, "song4.mp3"))
+
+        For Each c As IList In {GlobalCollections.ArtistMinimumRepeatInterval, GlobalCollections.ArtistSelectionMethod,
+                GlobalCollections.AverageTime, GlobalCollections.CategoryName, GlobalCollections.Description,
+                GlobalCollections.FileCount, GlobalCollections.Folder, GlobalCollections.IconIndex,
+                GlobalCollections.LastSelectedIndex, GlobalCollections.MinimumRepeatInterval,
+                GlobalCollections.SelectionMethod, GlobalCollections.TextColor}
+            c.Clear()
+        Next
+        AddCategory("Music", _music, 0)
+        AddCategory("Jingles", _jingles, 0)
+        AddCategory("Empty", _empty, 0)
+        GlobalMethods.CheckTimeTemperatureCategories()
+        File.WriteAllLines(GlobalMembers.DefaultClockFile, {"Music", ":Time12", "Jingles", ""})
+        GlobalMembers.MaximumSelectionAttempts = 100
+        GlobalMembers.IgnoreSelectionErrors = False
+        GlobalMembers.FillShortHourWithCategory = False
+        GeneratePlaylist.Cancel = False
+    End Sub
+
+    Private Shared Sub AddCategory(name As String, folder As String, repeatHours As Integer)
+        GlobalCollections.ArtistMinimumRepeatInterval.Add(0)
+        GlobalCollections.ArtistSelectionMethod.Add(ArtistSelectionMethod.None)
+        GlobalCollections.AverageTime.Add(3)
+        GlobalCollections.CategoryName.Add(name)
+        GlobalCollections.Description.Add(name)
+        GlobalCollections.FileCount.Add(Directory.GetFiles(folder).Length)
+        GlobalCollections.Folder.Add(folder)
+        GlobalCollections.IconIndex.Add(4)
+        GlobalCollections.LastSelectedIndex.Add(0)
+        GlobalCollections.MinimumRepeatInterval.Add(repeatHours)
+        GlobalCollections.SelectionMethod.Add(SelectionMethod.Random)
+        GlobalCollections.TextColor.Add(Color.Black)
+    End Sub
+
+    ' Runs Create Playlists from the panel, as the user does, for the days given. An error box
+    ' (a failed run) is closed after a while, so that the test fails instead of waiting.
+    Private Shared Sub CreateDays(first As Date, last As Date)
+        Using host As New Form, panel As New CreatePlaylists, watchdog As New Timer With {.Interval = 20000}
+            AddHandler watchdog.Tick, Sub()
+                                          For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                              If f IsNot host Then f.Close()
+                                          Next
+                                      End Sub
+            watchdog.Start()
+            host.Controls.Add(panel)
+            host.Show()
+            panel.CheckBoxUseTodayAsStartDate.Checked = False
+            panel.DateTimePickerStartDate.Value = first
+            panel.DateTimePickerEndDate.Value = last
+            panel.ButtonCreatePlaylists.PerformClick()
+            Assert.That(panel.LabelResults.Text, Does.Contain("completed sucessfully"), panel.LabelError.Text)
+        End Using
+    End Sub
+
+    Private Shared Function Rows(hour As Date) As List(Of XElement)
+        Dim name = Path.Combine(GlobalMembers.PlaylistsFolder, hour.ToString("'E'yyyyMMddHH'00.xml'"))
+        Return XDocument.Load(name).Root.Elements("Selection").ToList()
+    End Function
+
+    <Test>
+    Public Sub ADayOfPlaylistsFollowsTheDefaultClockAndAnHourlyClock()
+        Dim day = New Date(2031, 3, 4) ' a Tuesday
+        File.WriteAllLines(Path.Combine(GlobalMembers.ClocksFolder, "Tue0500.clk"), {"Jingles", "Music"})
+
+        CreateDays(day, day)
+
+        Assert.That(Directory.GetFiles(GlobalMembers.PlaylistsFolder, "E*.xml").Length, [Is].EqualTo(24))
+        Dim first = Rows(day)
+        Assert.That(first.Select(Function(r) r.Element("Category").Value), [Is].EqualTo({"Music", ":Time12", "Jingles"}))
+        Assert.That(first(0).Element("Path").Value, Does.StartWith(_music))
+        Assert.That(first(0).Element("Artist").Value, Does.StartWith("Artist "))
+        Assert.That(first(0).Element("Title").Value, Does.StartWith("Song "))
+        Assert.That(CInt(first(0).Element("Seconds").Value), [Is].InRange(2, 4))
+        Assert.That(first(1).Element("Special").Value, [Is].EqualTo("True"))
+        Assert.That(first(1).Element("Path").Value, [Is].EqualTo(":Time12"))
+        Assert.That(first(2).Element("Title").Value, [Is].EqualTo("Song 4"))
+        Assert.That(first(2).Element("Seconds").Value, [Is].EqualTo("5"))
+        Dim hourly = Rows(day.AddHours(5))
+        Assert.That(hourly.Select(Function(r) r.Element("Category").Value), [Is].EqualTo({"Jingles", "Music"}))
+    End Sub
+
+    <Test>
+    Public Sub HistoryKeepsAFileOutWithinItsRepeatInterval()
+        ' Music: three files, three hours apart at the least; one Music row an hour.
+        GlobalCollections.MinimumRepeatInterval(0) = 3
+        Dim day = New Date(2031, 3, 4)
+        CreateDays(day, day)
+        Dim played = Enumerable.Range(0, 24).Select(Function(h) Rows(day.AddHours(h))(0).Element("Path").Value).ToList()
+        For h = 2 To 23
+            Assert.That(played(h), [Is].Not.EqualTo(played(h - 1)).And.Not.EqualTo(played(h - 2)))
+        Next
+
+        ' The next run reads the history the first one saved: at 00:00 only the 21:00 file is free.
+        CreateDays(day.AddDays(1), day.AddDays(1))
+        Assert.That(Rows(day.AddDays(1))(0).Element("Path").Value, [Is].EqualTo(played(21)))
+    End Sub
+
+    <Test>
+    Public Sub ACategoryWithNoFilesStopsTheHourWithASelectionError()
+        File.WriteAllLines(GlobalMembers.DefaultClockFile, {"Music", "Empty"})
+        Dim generator As New GeneratePlaylist
+        Dim code As PlaylistError = PlaylistError.None, category As String = Nothing
+        AddHandler generator.PlaylistGenerationError, Sub(s, e)
+                                                          code = e.ErrorCode
+                                                          category = e.Category
+                                                      End Sub
+        generator.Year = 2031 : generator.Month = 3 : generator.DayOfMonth = 4 : generator.Hour = 7
+        generator.Clock = "Default" : generator.PlaylistName = "E203103040700"
+
+        generator.CreatePlaylist()
+
+        Assert.That(code, [Is].EqualTo(CType(GeneratePlaylist.PlaylistEvent.CategorySelectionFailed, PlaylistError)))
+        Assert.That(category, [Is].EqualTo("Empty"))
+        Assert.That(generator.Complete, [Is].False)
+        Assert.That(Directory.GetFiles(GlobalMembers.PlaylistsFolder), [Is].Empty)
+    End Sub
+
+End Class
