@@ -289,16 +289,16 @@ Partial Friend Class Clocks
                         ' it.
                         ReDim Preserve specialCategories(Index)
 
-                        res = clockEntry.IndexOf(ControlChars.CrLf)
+                        res = clockEntry.IndexOf(ControlChars.Lf)
 
                         ' An empty text, or a line break at position 0, ends the scan.
                         If res <= 0 Then
                             Exit Do
                         Else
-                            If clockEntry.Substring(0, res - 1) = " " Then
+                            If clockEntry.Substring(0, res) = " " Then
                             Else
-                                specialCategories(Index) = clockEntry.Substring(0, res - 1)
-                                clockEntry = clockEntry.Substring(res + 2)
+                                specialCategories(Index) = clockEntry.Substring(0, res)
+                                clockEntry = clockEntry.Substring(res + 1)
                                 Index += 1
                             End If
                         End If

@@ -727,7 +727,7 @@ Partial Friend Class EditPlaylists
 
                         InFileName = SavePlaylistDialog.FileName
                         If Not String.IsNullOrEmpty(InFileName) Then
-                            If SavePlaylist(InFileName) = False Then
+                            If SavePlaylist(PlaylistsFolder & "\" & InFileName) = False Then
                                 MessageBox.Show("Unable to save playlist.", CompanyInfo.g_DisplayProductTitle & " Manager", _
                                 MessageBoxButtons.OK, MessageBoxIcon.Error)
                                 _FileSaved = False

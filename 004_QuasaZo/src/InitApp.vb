@@ -215,7 +215,7 @@ Friend Class InitApp
             ' company or product name moves all user data.
             AppDataFolder = AppDataFolder & "\" & _Company & "\" & _Product
             CommonAppDataFolder = CommonAppDataFolder & "\" & _Company & "\" & _Product
-            BackupFolder = AppDataFolder & "\Backup"
+            If String.IsNullOrEmpty(BackupFolder) Then BackupFolder = AppDataFolder & "\Backup"
             CategoryBackupFile = AppDataFolder & "\Category\Categories.bak"
             CategoryFile = AppDataFolder & "\Category\Categories.xml"
             CategoryFolder = AppDataFolder & "\Category"

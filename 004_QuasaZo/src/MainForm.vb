@@ -79,6 +79,10 @@ Public Class MainForm
 
     Private Sub MainForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
 
+        ' The Locations values that Exit writes back (WriteRegistry) are read first.
+        SetRegistryDescriptions()
+        ReadRegistry()
+
         ' On the first run the saved position and size are not restored, and FirstRun is cleared.
         If FirstRun = True Then
             FirstRun = False

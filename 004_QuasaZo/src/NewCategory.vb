@@ -250,7 +250,7 @@ Partial Class NewCategory
 
     Private Sub ColorPicker1_ColorChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ColorPicker1.ColorChanged
         ToolTip1.Hide(PictureBoxTextColor)
-        _TextColor = ColorDialog1.Color
+        _TextColor = ColorPicker1.Color
         TextBoxTextColorSolid.BackColor = _TextColor
         TextBoxTextColorText.ForeColor = _TextColor
         ' ToArgb in hex always gives eight digits for an opaque color. Opaque black, for example,

@@ -14,6 +14,14 @@ Public Class SavePlaylistDialog
       MonthCalendarDate.MinDate = DateTime.Now
    End Sub
 
+   ' the day from the calendar, the hour and minute from the time picker
+   Private Sub DateTimePickerTime_ValueChanged(ByVal sender As System.Object, _
+                                  ByVal e As System.EventArgs) _
+                                  Handles DateTimePickerTime.ValueChanged, MonthCalendarDate.DateChanged
+      Dim day As DateTime = MonthCalendarDate.SelectionStart
+      _SelectedDate = New DateTime(day.Year, day.Month, day.Day, DateTimePickerTime.Value.Hour, DateTimePickerTime.Value.Minute, 0)
+   End Sub
+
    ' done getting date and time
    Private Sub ButtonOK_Click(ByVal sender As System.Object, _
                                     ByVal e As System.EventArgs) _
