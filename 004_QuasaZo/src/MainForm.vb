@@ -294,6 +294,7 @@ Public Class MainForm
                     If OpenHourlyClockDialog.RichTextClear Then .RichTextBoxEdit.Clear()
                     .RichTextBoxEdit.LoadFile(OpenHourlyClockDialog.RichTextFileName, OpenHourlyClockDialog.RichTextStreamType)
                     .RichTextBoxEdit.SelectionStart = OpenHourlyClockDialog.RichTextSelectionStart
+                    .HourlyClocksSaved()
                 End With
             End With
         End If
@@ -311,6 +312,7 @@ Public Class MainForm
                 op.ButtonBack.Enabled = SaveHourlyClockDialog.PreviousEnabled
                 op.TextBoxEditHeader.Text = SaveHourlyClockDialog.EditHeader
                 op.ToolStripStatusLabelFileName.Text = SaveHourlyClockDialog.FileName
+                op.HourlyClocksSaved()
             End With
         End If
 

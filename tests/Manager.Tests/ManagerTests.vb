@@ -1,0 +1,55 @@
+' Issue 7: the Manager's screens, through their own code.
+<TestFixture>
+Public Class ManagerTests
+
+    <SetUp>
+    Public Sub SetUp()
+        Settings.GetSettings()
+        InitApp.InitializeApp()
+    End Sub
+
+    <Test>
+    Public Sub TheFourSpecialCategoriesAreAddedAndSavedIntoCategoriesXml()
+        If File.Exists(GlobalMembers.CategoryFile) Then File.Delete(GlobalMembers.CategoryFile)
+        GlobalCollections.CategoryName.Clear()
+        For Each c As IList In {GlobalCollections.ArtistMinimumRepeatInterval, GlobalCollections.ArtistSelectionMethod,
+                GlobalCollections.AverageTime, GlobalCollections.Description, GlobalCollections.FileCount,
+                GlobalCollections.Folder, GlobalCollections.IconIndex, GlobalCollections.LastSelectedIndex,
+                GlobalCollections.MinimumRepeatInterval, GlobalCollections.SelectionMethod, GlobalCollections.TextColor}
+            c.Clear()
+        Next
+
+        Assert.That(GlobalMethods.CheckTimeTemperatureCategories(), [Is].True)
+        GlobalCollections.CategoryName.Clear()
+        Assert.That(GlobalMethods.LoadCategories(), [Is].True)
+
+        Assert.That(GlobalCollections.CategoryName, [Is].EqualTo({":Celsius", ":Fahrenheit", ":Time12", ":Time24"}))
+        Assert.That(GlobalCollections.SelectionMethod.Distinct(), [Is].EqualTo({SelectionMethod.Special}))
+        Assert.That(GlobalCollections.Folder(2), [Is].EqualTo(GlobalMembers.Time12Folder))
+    End Sub
+
+    <Test>
+    Public Sub TheClockEditorAddsUpTheAverageTimesOfItsLines()
+        GlobalCollections.CategoryName.Add("ClockTestA")
+        GlobalCollections.AverageTime.Add(200)
+        GlobalCollections.CategoryName.Add("ClockTestB")
+        GlobalCollections.AverageTime.Add(100)
+        Dim clock = Clocks.CreateInstance()
+
+        clock.RichTextBoxEdit.Text = "ClockTestA" & vbLf & "ClockTestB" & vbLf & "ClockTestA" & vbLf
+
+        Assert.That(clock.ToolStripStatusLabelTime.Text, [Is].EqualTo(FormatMethods.FormatLongTime(500)))
+    End Sub
+
+    <Test>
+    Public Sub SaveAsNamesThePlaylistForTheChosenDayAndTime()
+        Using dialog As New SavePlaylistDialog
+            dialog.Show()
+            dialog.MonthCalendarDate.SetDate(New Date(2031, 3, 4))
+            dialog.DateTimePickerTime.Value = New Date(2031, 3, 4, 5, 0, 0)
+            dialog.ButtonOK.PerformClick()
+            Assert.That(dialog.FileName, [Is].EqualTo("E203103040500.xml"))
+        End Using
+    End Sub
+
+End Class
