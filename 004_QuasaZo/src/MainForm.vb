@@ -79,6 +79,10 @@ Public Class MainForm
 
     Private Sub MainForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
 
+        ' The Locations values that Exit writes back (WriteRegistry) are read first.
+        SetRegistryDescriptions()
+        ReadRegistry()
+
         ' On the first run the saved position and size are not restored, and FirstRun is cleared.
         If FirstRun = True Then
             FirstRun = False
@@ -91,7 +95,7 @@ Public Class MainForm
         ' size have been applied.
         Opacity = 1
 
-        Me.Text = g_DisplayProductTitle & " Version " & Version & " Manager"
+        Me.Text = g_DisplayProductTitle & " Version " & InitApp.Version & " Manager"
 
         If Registered = False Then
             Text = Text & " (" & CStr(TrialDaysRemaining) & " Trial Days Remaining)"
@@ -290,6 +294,7 @@ Public Class MainForm
                     If OpenHourlyClockDialog.RichTextClear Then .RichTextBoxEdit.Clear()
                     .RichTextBoxEdit.LoadFile(OpenHourlyClockDialog.RichTextFileName, OpenHourlyClockDialog.RichTextStreamType)
                     .RichTextBoxEdit.SelectionStart = OpenHourlyClockDialog.RichTextSelectionStart
+                    .HourlyClocksSaved()
                 End With
             End With
         End If
@@ -307,6 +312,7 @@ Public Class MainForm
                 op.ButtonBack.Enabled = SaveHourlyClockDialog.PreviousEnabled
                 op.TextBoxEditHeader.Text = SaveHourlyClockDialog.EditHeader
                 op.ToolStripStatusLabelFileName.Text = SaveHourlyClockDialog.FileName
+                op.HourlyClocksSaved()
             End With
         End If
 
