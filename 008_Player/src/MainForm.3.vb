@@ -292,8 +292,9 @@ Partial Class MainForm
         playListitem.SubItems.Add(itemText)
         playListitem.SubItems.Add(itemName)
         playListitem.SubItems.Add(playListName)
-        ' The filename argument is stored as given; this overload never reads its tags.
-        playListitem.SubItems.Add(filename)
+        ' The path column holds the special token (":Time12"...), which LoadSelection plays; this
+        ' overload never reads tags.
+        playListitem.SubItems.Add(playListName)
         playListitem.SubItems.Add(cueArrow.ToString)
         playListitem.SubItems.Add(fileLength.ToString)
         playListitem.SubItems.Add(totalseconds.ToString)
@@ -1116,17 +1117,13 @@ WaitToEnd:
             ' Select start music
             If LoadCurrentPlaylist() Then
 
-                If LoadCurrentPlaylist() Then
+                LabelPlaylistHeader.Text = "       Current Playlist: " & _
+                                            FormatPlayListName(_PlayerPlaylist, True)
 
-                    LabelPlaylistHeader.Text = "       Current Playlist: " & _
-                                                FormatPlayListName(_PlayerPlaylist, True)
-
-                    ' MainLoop does not return while _Started is True. This handler therefore
-                    ' stays on the stack for the whole session, and the two lines that hide the
-                    ' Start button run only after the loop ends.
-                    MainLoop()
-
-                End If
+                ' MainLoop does not return while _Started is True. This handler therefore
+                ' stays on the stack for the whole session, and the two lines that hide the
+                ' Start button run only after the loop ends.
+                MainLoop()
 
             End If
 

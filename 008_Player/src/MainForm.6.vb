@@ -71,6 +71,7 @@ Partial Class MainForm
     End Sub
     Private Sub Initialize()
         Try
+            _Volume = 1000
             ' The icon library is expected under the company and product folders in Program Files.
             Dim imageFolder As String = PublicStructures.g_Location.ProgramFiles & "\" & InitializeApp.g_Company & "\" & InitializeApp.g_Product & "\CategoryIcons.dll"
             'Load category icons from file
@@ -79,8 +80,6 @@ Partial Class MainForm
                 ' Loading continues without icons after this message.
                 MessageBox.Show("Failed to load icons from " & imageFolder, CompanyInfo.g_DisplayProductTitle & " Player", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
-
-            _Volume = 1000
         Catch a_exception As Exception
             ErrorLog.LogError(CompanyInfo.g_ProgramName, "Initialize", a_exception.Message)
         End Try
@@ -156,9 +155,9 @@ Partial Class MainForm
         Dim fTemp As Integer
         ' Empty or non-numeric temperature text displays as 0.
         If ((Not String.IsNullOrEmpty(PublicStructures.g_TWCCurrentConditions.Temperature)) AndAlso IsNumeric(PublicStructures.g_TWCCurrentConditions.Temperature)) Then
-            ' CInt rounds half to even, so "21.5" gives 22 and "22.5" gives 22. Both values come
-            ' from the same field; only the suffix differs.
-            cTemp = CInt(PublicStructures.g_TWCCurrentConditions.Temperature)
+            ' CInt rounds half to even, so "21.5" gives 22 and "22.5" gives 22. The stored value is
+            ' Fahrenheit; Celsius is converted from it.
+            cTemp = CInt((CDbl(PublicStructures.g_TWCCurrentConditions.Temperature) - 32) * 5 / 9)
             fTemp = CInt(PublicStructures.g_TWCCurrentConditions.Temperature)
         Else
             cTemp = 0
@@ -342,7 +341,7 @@ Partial Class MainForm
     ''' Callers get an image they own and should dispose. Image.FromFile keeps CoverArt.jpg locked
     ''' until that image is disposed.
     ''' </summary>
-    Private Shared Function ReturnAlbumArtImage(ByVal fileName As String) As Image
+    Friend Shared Function ReturnAlbumArtImage(ByVal fileName As String) As Image
         If (System.IO.File.Exists(fileName)) Then
             ' The analysis call sits outside the Try, so an exception from it or from the Short
             ' conversion reaches the caller instead of returning Nothing.
@@ -399,13 +398,13 @@ Partial Class MainForm
     End Function
     Private Sub CheckLogs()
         Try
-            If (System.IO.File.Exists(PublicStructures.g_Location.LogsFolder & "\error.log")) Then
+            If (System.IO.File.Exists(PublicStructures.g_Location.ProductErrorLog)) Then
                 MenuErrorLog.Enabled = True
             End If
             ' The program-log menu is enabled only when logging is on and the file exists. The
             ' error-log menu is never disabled here.
             If (PublicStructures.g_SoundPlayer.EnableProgramLog) Then
-                If (System.IO.File.Exists(PublicStructures.g_Location.LogsFolder & "\program.log")) Then
+                If (System.IO.File.Exists(PublicStructures.g_Location.ProgramLog)) Then
                     MenuProgramLog.Enabled = True
                 Else
                     MenuProgramLog.Enabled = False
@@ -654,6 +653,8 @@ Partial Class MainForm
                 ' resumes.
                 If _MediaPlayer1.playState = WMPPlayState.wmppsPaused Then
                     _MediaPlayer1.controls.play()
+                    ' Playing again from now, so MainLoop's next pass does not take it for stopped.
+                    _Player1Playing = True
                     _MediaPlayer1.settings.volume = _Volume
                     PublicMethods.LogProgram("Playlist Resumed")
                 End If
@@ -661,6 +662,8 @@ Partial Class MainForm
             If (_MediaPlayer2 IsNot Nothing) Then
                 If _MediaPlayer2.playState = WMPPlayState.wmppsPaused Then
                     _MediaPlayer2.controls.play()
+                    ' Playing again from now, so MainLoop's next pass does not take it for stopped.
+                    _Player2Playing = True
                     _MediaPlayer2.settings.volume = _Volume
                     PublicMethods.LogProgram("Playlist Resumed")
                 End If
