@@ -50,8 +50,14 @@ Public Class StartTests
         End If
     End Sub
 
-    ''' <summary>Processes of that name started by the given one (Linux /proc).</summary>
+    ''' <summary>Processes running name.exe started by the given one (Linux /proc; Mono names them mono-sgen).</summary>
     Private Shared Function Children(parent As Integer, name As String) As List(Of Process)
-        Return Process.GetProcessesByName(name).Where(Function(p) File.ReadAllLines("/proc/" & p.Id & "/status").Contains("PPid:" & vbTab & parent)).ToList()
+        Return Directory.GetDirectories("/proc").Where(Function(d) IsNumeric(Path.GetFileName(d))).Where(Function(d)
+                Try
+                    Return File.ReadAllLines(d & "/status").Contains("PPid:" & vbTab & parent) AndAlso File.ReadAllText(d & "/cmdline").Contains(name & ".exe")
+                Catch ex As IOException
+                    Return False
+                End Try
+            End Function).Select(Function(d) Process.GetProcessById(CInt(Path.GetFileName(d)))).ToList()
     End Function
 End Class
