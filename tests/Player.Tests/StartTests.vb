@@ -28,7 +28,7 @@ Public Class StartTests
                                    Loop
                                    Thread.Sleep(1500)
                                    Registry.CurrentUser.CreateSubKey(licence).SetValue("Loaded", "False")
-                                   Children(current.Id, "Registration").ForEach(Sub(p) p.Kill())
+                                   Station.Children(current.Id, "Registration").ForEach(Sub(p) p.Kill())
                                End Sub)
         user.Start()
         ' The message that there is no playlist is answered as the user would.
@@ -49,20 +49,9 @@ Public Class StartTests
         Assert.That(g_TrialDaysRemaining, [Is].EqualTo(30))
         Assert.That(messages, Has.Member(g_DisplayProductTitle & " Player"))
         If File.Exists(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Manager.exe")) Then
-            Dim manager = Children(current.Id, "Manager")
+            Dim manager = Station.Children(current.Id, "Manager")
             Assert.That(manager, [Is].Not.Empty, "Manager.exe was started")
-            manager.ForEach(Sub(p) p.Kill())
+            manager.ForEach(AddressOf Station.EndStarted)
         End If
     End Sub
-
-    ''' <summary>Processes running name.exe started by the given one (Linux /proc; Mono names them mono-sgen).</summary>
-    Private Shared Function Children(parent As Integer, name As String) As List(Of Process)
-        Return Directory.GetDirectories("/proc").Where(Function(d) IsNumeric(Path.GetFileName(d))).Where(Function(d)
-                Try
-                    Return File.ReadAllLines(d & "/status").Contains("PPid:" & vbTab & parent) AndAlso File.ReadAllText(d & "/cmdline").Contains(name & ".exe")
-                Catch ex As IOException
-                    Return False
-                End Try
-            End Function).Select(Function(d) Process.GetProcessById(CInt(Path.GetFileName(d)))).ToList()
-    End Function
 End Class

@@ -162,12 +162,29 @@ Friend Module Station
 
     ''' <summary>Closes the open dialog of that type once one is shown, handing it to look first.</summary>
     Friend Function Answer(Of T As Form)(look As Action(Of T)) As Boolean
-        Dim dialog = Application.OpenForms.OfType(Of T)().FirstOrDefault()
+        Dim dialog = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) TypeOf f IsNot MainForm)
         If dialog Is Nothing OrElse Not dialog.Visible Then Return False
         look(dialog)
         dialog.Close()
         Return True
     End Function
+
+    ''' <summary>Processes running name.exe started by the given one (Linux /proc; Mono names them mono-sgen).</summary>
+    Friend Function Children(parent As Integer, name As String) As List(Of Process)
+        Return Directory.GetDirectories("/proc").Where(Function(d) IsNumeric(Path.GetFileName(d))).Where(Function(d)
+                Try
+                    Return File.ReadAllLines(d & "/status").Contains("PPid:" & vbTab & parent) AndAlso File.ReadAllText(d & "/cmdline").Contains(name & ".exe")
+                Catch ex As IOException
+                    Return False
+                End Try
+            End Function).Select(Function(d) Process.GetProcessById(CInt(Path.GetFileName(d)))).ToList()
+    End Function
+
+    ''' <summary>Ends a program the player started, and the Registration.exe that program started.</summary>
+    Friend Sub EndStarted(program As Process)
+        Children(program.Id, "Registration").ForEach(Sub(p) p.Kill())
+        program.Kill()
+    End Sub
 
     ''' <summary>How many times the program log holds the line.</summary>
     Friend Function Logged(line As String) As Integer
