@@ -59,8 +59,14 @@ Public Class CreatePlaylistsTests
 
     ' Runs Create Playlists from the panel, as the user does, for the days given. An error box
     ' (a failed run) is closed after a while, so that the test fails instead of waiting.
-    Private Shared Sub CreateDays(first As Date, last As Date)
-        Using host As New Form, panel As New CreatePlaylists, watchdog As New Timer With {.Interval = 20000}
+    Private Shared Sub CreateDays(first As Date, last As Date, Optional done As String = "completed sucessfully", Optional cancelAfter As Integer = 0)
+        Using host As New Form, panel As New CreatePlaylists, watchdog As New Timer With {.Interval = 20000}, canceller As New Timer With {.Interval = Math.Max(cancelAfter, 1)}
+            AddHandler canceller.Tick, Sub()
+                                           canceller.Stop()
+                                           panel.ButtonCancel.PerformClick()
+                                           watchdog.Interval = 500
+                                       End Sub
+            If cancelAfter > 0 Then canceller.Start()
             AddHandler watchdog.Tick, Sub()
                                           For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
                                               If f IsNot host Then f.Close()
@@ -73,7 +79,7 @@ Public Class CreatePlaylistsTests
             panel.DateTimePickerStartDate.Value = first
             panel.DateTimePickerEndDate.Value = last
             panel.ButtonCreatePlaylists.PerformClick()
-            Assert.That(panel.LabelResults.Text, Does.Contain("completed sucessfully"), panel.LabelError.Text)
+            Assert.That(panel.LabelResults.Text, Does.Contain(done), panel.LabelError.Text)
         End Using
     End Sub
 
@@ -118,6 +124,13 @@ Public Class CreatePlaylistsTests
         ' The next run reads the history the first one saved: at 00:00 only the 21:00 file is free.
         CreateDays(day.AddDays(1), day.AddDays(1))
         Assert.That(Rows(day.AddDays(1))(0).Element("Path").Value, [Is].EqualTo(played(21)))
+    End Sub
+
+    <Test>
+    Public Sub CancelStopsARunInProgress()
+        Dim day = New Date(2031, 3, 4)
+        CreateDays(day, day.AddDays(59), "did not complete", cancelAfter:=2000)
+        Assert.That(Directory.GetFiles(GlobalMembers.PlaylistsFolder, "E*.xml").Length, [Is].GreaterThan(0).And.LessThan(60 * 24))
     End Sub
 
     <Test>
