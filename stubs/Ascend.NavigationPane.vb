@@ -100,6 +100,7 @@ Namespace Ascend.Windows.Forms
             Dim captionHeight As Integer = 27
             Dim buttonHeight As Integer = 32
             _caption.Text = If(_selected Is Nothing, "", _selected.Text)
+            If Not CaptionGradientLowColor.IsEmpty Then _caption.BackColor = CaptionGradientLowColor
             _caption.SetBounds(0, 0, w, captionHeight)
             Dim bottom As Integer = ClientSize.Height
             For i As Integer = _buttons.Count - 1 To 0 Step -1
@@ -110,6 +111,7 @@ Namespace Ascend.Windows.Forms
                 _buttons(i).ImageAlign = page.ImageAlign
                 _buttons(i).Font = page.ButtonFont
                 _buttons(i).ForeColor = page.ButtonForeColor
+                _buttons(i).BackColor = If(page Is _selected AndAlso Not ButtonActiveGradientLowColor.IsEmpty, ButtonActiveGradientLowColor, SystemColors.Control)
                 _buttons(i).SetBounds(0, bottom, w, buttonHeight)
             Next
             For Each p As NavigationPanePage In NavigationPages
