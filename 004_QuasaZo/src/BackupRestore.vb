@@ -616,7 +616,7 @@ Friend Class BackupRestore
     ''' separator, which Windows accepts.
     ''' </summary>
     Private Shared Function IsRestorePossible(ByVal path As String) As Boolean
-        If File.Exists(path & "\default.clk") And File.Exists(path & "\Categories.xml") Then
+        If File.Exists(path & "\Default.clk") And File.Exists(path & "\Categories.xml") Then
             Return True
         Else
             Return False

@@ -42,6 +42,28 @@ Public Class ManagerTests
     End Sub
 
     <Test>
+    Public Sub BackupCopiesTheDefaultClockTheCategoriesAndTheZippedClocks()
+        File.WriteAllText(GlobalMembers.DefaultClockFile, "Music" & vbCrLf)
+        File.WriteAllText(GlobalMembers.CategoryFile, "<Categories />")
+        File.WriteAllText(Path.Combine(GlobalMembers.ClocksFolder, "Mon0700.clk"), "Music" & vbCrLf)
+        GlobalMembers.UseRemovableDrive = False
+        GlobalMembers.BackupFolder = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "ManagerBackup" & Guid.NewGuid().ToString("N"))).FullName
+        Using host As New Form, panel As New BackupRestore
+            host.Controls.Add(panel)
+            host.Show()
+
+            panel.ButtonBackupRestore.PerformClick()
+
+            Assert.That(panel.LabelResults.Text, Does.Contain("compelted sucessfully"))
+        End Using
+        Assert.That(File.ReadAllText(Path.Combine(GlobalMembers.BackupFolder, "Default.clk")), [Is].EqualTo("Music" & vbCrLf))
+        Assert.That(File.Exists(Path.Combine(GlobalMembers.BackupFolder, "Categories.xml")), [Is].True)
+        Using zip = IO.Compression.ZipFile.OpenRead(Path.Combine(GlobalMembers.BackupFolder, "Clocks.zip"))
+            Assert.That(zip.Entries.Select(Function(e) e.Name), Does.Contain("Mon0700.clk"))
+        End Using
+    End Sub
+
+    <Test>
     Public Sub SaveAsNamesThePlaylistForTheChosenDayAndTime()
         Using dialog As New SavePlaylistDialog
             dialog.Show()
