@@ -1,0 +1,101 @@
+Imports System.Reflection
+
+' Issue 7, job 2: the New Category wizard and Manage Categories, through their own panels.
+<TestFixture>
+Public Class CategoriesTests
+
+    Private _music As String
+
+    <SetUp>
+    Public Sub SetUp()
+        Settings.GetSettings()
+        InitApp.InitializeApp()
+        If File.Exists(GlobalMembers.CategoryFile) Then File.Delete(GlobalMembers.CategoryFile)
+        Clear()
+        _music = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "ManagerCategories" & Guid.NewGuid().ToString("N"), "Oldies")).FullName
+        Dim data = Path.Combine(TestContext.CurrentContext.TestDirectory, "ManagerTestData")
+        For i = 1 To 3
+            File.Copy(Path.Combine(data, "song" & i & ".mp3"), Path.Combine(_music, "song" & i & ".mp3"))
+        Next
+    End Sub
+
+    Private Shared Sub Clear()
+        For Each c As IList In {GlobalCollections.ArtistMinimumRepeatInterval, GlobalCollections.ArtistSelectionMethod,
+                GlobalCollections.AverageTime, GlobalCollections.CategoryName, GlobalCollections.Description,
+                GlobalCollections.FileCount, GlobalCollections.Folder, GlobalCollections.IconIndex,
+                GlobalCollections.LastSelectedIndex, GlobalCollections.MinimumRepeatInterval,
+                GlobalCollections.SelectionMethod, GlobalCollections.TextColor}
+            c.Clear()
+        Next
+    End Sub
+
+    <TearDown>
+    Public Sub TearDown()
+        Directory.Delete(Path.GetDirectoryName(_music), True)
+    End Sub
+
+    ' Closes every form but the host after a while, so that an unexpected message box fails the
+    ' test instead of blocking it.
+    Private Shared Function Watchdog(host As Form) As Timer
+        Dim timer As New Timer With {.Interval = 10000}
+        AddHandler timer.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                       If f IsNot host Then f.Close()
+                                   Next
+                               End Sub
+        timer.Start()
+        Return timer
+    End Function
+
+    <Test>
+    Public Sub TheNewCategoryWizardSavesItsStepsIntoCategoriesXml()
+        ' The icons MainForm loads from CategoryIcons.dll at its start.
+        Do While Global.QuasaZo.My.MyProject.Forms.MainForm.ImageListCategorySmallIcons.Images.Count < 3
+            Global.QuasaZo.My.MyProject.Forms.MainForm.ImageListCategorySmallIcons.Images.Add(New Bitmap(16, 16))
+        Loop
+        Using host As New Form, panel As New NewCategory, dog = Watchdog(host)
+            host.Controls.Add(panel)
+            host.Show()
+            panel.ButtonNext.PerformClick() ' Start: 1 - Select Folder
+            ' What the folder dialog sets once a folder is chosen (Mono's dialog can't be driven here).
+            GetType(NewCategory).GetField("_LastCategoryFolder", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(panel, _music)
+            GetType(NewCategory).GetField("_Folder", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(panel, _music)
+            panel.TextBoxCategoryName.Text = Path.GetFileName(_music)
+            panel.ButtonNextSelectFolder.Enabled = True
+            panel.ButtonNextSelectFolder.PerformClick() ' 2 - Edit Category Name
+            panel.TextBoxCategoryName.Text = "Golden Oldies"
+            panel.ButtonNextEditCategoryName.PerformClick() ' 3 - Enter Description
+            panel.TextBoxDescription.Text = "Songs of the sixties"
+            panel.ButtonNextEnterDescription.PerformClick() ' 4 - Average Time
+            panel.ButtonAverageTime.PerformClick()
+            Assert.That(panel.TextBoxFileCount.Text, [Is].EqualTo("3"))
+            panel.ButtonNextAverageTime.PerformClick() ' 5 - Selection method: Sequential under 20 files
+            Assert.That(panel.ComboBoxSelectionMethod.SelectedIndex, [Is].EqualTo(CInt(SelectionMethod.Sequential)))
+            panel.ButtonNextChooseSelectionMethod.PerformClick() ' 6 - Artist selection
+            panel.ComboBoxArtistSelectionMethod.SelectedIndex = ArtistSelectionMethod.MinimizeRepeats
+            panel.NumericUpDownArtistMinimumRepeatInterval.Value = 2
+            panel.ButtonNextChooseArtistSelection.PerformClick() ' 7 - Text colour
+            panel.ColorPicker1.Color = Color.Red
+            panel.ButtonNextSelectTextColor.PerformClick() ' 8 - Icon
+            panel.IconPicker1.Controls.OfType(Of ListView)().First().Items(2).Selected = True
+            panel.ButtonNextSelectIcon.PerformClick() ' 9 - Review and Save
+            Assert.That(panel.ButtonNext.Text, [Is].EqualTo("&Save"))
+            panel.ButtonNext.PerformClick()
+            Assert.That(panel.LabelResults.Text, [Is].EqualTo("Category saved."))
+        End Using
+
+        Clear()
+        Assert.That(GlobalMethods.LoadCategories(), [Is].True)
+        Assert.That(GlobalCollections.CategoryName, [Is].EqualTo({"Golden Oldies"}))
+        Assert.That(GlobalCollections.Description(0), [Is].EqualTo("Songs of the sixties"))
+        Assert.That(GlobalCollections.Folder(0), [Is].EqualTo(_music))
+        Assert.That(GlobalCollections.FileCount(0), [Is].EqualTo(3))
+        Assert.That(GlobalCollections.AverageTime(0), [Is].InRange(2, 4))
+        Assert.That(GlobalCollections.SelectionMethod(0), [Is].EqualTo(SelectionMethod.Sequential))
+        Assert.That(GlobalCollections.ArtistSelectionMethod(0), [Is].EqualTo(ArtistSelectionMethod.MinimizeRepeats))
+        Assert.That(GlobalCollections.ArtistMinimumRepeatInterval(0), [Is].EqualTo(2))
+        Assert.That(GlobalCollections.TextColor(0).ToArgb(), [Is].EqualTo(Color.Red.ToArgb()))
+        Assert.That(GlobalCollections.IconIndex(0), [Is].EqualTo(2))
+    End Sub
+
+End Class
