@@ -11,6 +11,10 @@ Public Class CategoriesTests
         Settings.GetSettings()
         InitApp.InitializeApp()
         If File.Exists(GlobalMembers.CategoryFile) Then File.Delete(GlobalMembers.CategoryFile)
+        ' The icons MainForm loads from CategoryIcons.dll at its start.
+        Do While Global.QuasaZo.My.MyProject.Forms.MainForm.ImageListCategorySmallIcons.Images.Count < 3
+            Global.QuasaZo.My.MyProject.Forms.MainForm.ImageListCategorySmallIcons.Images.Add(New Bitmap(16, 16))
+        Loop
         Clear()
         _music = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "ManagerCategories" & Guid.NewGuid().ToString("N"), "Oldies")).FullName
         Dim data = Path.Combine(TestContext.CurrentContext.TestDirectory, "ManagerTestData")
@@ -47,12 +51,79 @@ Public Class CategoriesTests
         Return timer
     End Function
 
+    ' Answers the message boxes as the user would: presses the button with the given caption.
+    Private Shared Function Answer(host As Form, caption As String) As Timer
+        Dim timer As New Timer With {.Interval = 300}
+        AddHandler timer.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                       If f IsNot host Then
+                                           For Each b In f.Controls.OfType(Of Button)().Where(Function(x) x.Text.Replace("&", "") = caption).ToList()
+                                               b.PerformClick()
+                                           Next
+                                       End If
+                                   Next
+                               End Sub
+        timer.Start()
+        Return timer
+    End Function
+
+    Private Shared Sub Pump(milliseconds As Integer)
+        Dim until = Date.Now.AddMilliseconds(milliseconds)
+        Do While Date.Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+    End Sub
+
+    Private Shared Sub AddCategory(name As String, folder As String)
+        GlobalCollections.ArtistMinimumRepeatInterval.Add(0)
+        GlobalCollections.ArtistSelectionMethod.Add(ArtistSelectionMethod.None)
+        GlobalCollections.AverageTime.Add(0)
+        GlobalCollections.CategoryName.Add(name)
+        GlobalCollections.Description.Add(name)
+        GlobalCollections.FileCount.Add(0)
+        GlobalCollections.Folder.Add(folder)
+        GlobalCollections.IconIndex.Add(0)
+        GlobalCollections.LastSelectedIndex.Add(0)
+        GlobalCollections.MinimumRepeatInterval.Add(0)
+        GlobalCollections.SelectionMethod.Add(SelectionMethod.Sequential)
+        GlobalCollections.TextColor.Add(Color.Black)
+    End Sub
+
+    <Test>
+    Public Sub ManageCategoriesEditsAveragesDeletesAndSaves()
+        AddCategory("Oldies", _music)
+        AddCategory("Jingles", Path.GetDirectoryName(_music))
+        Assert.That(GlobalMethods.StoreCategories(), [Is].True)
+        Using host As New Form, panel As New ManageCategories, dog = Watchdog(host), yes = Answer(host, "Yes")
+            host.Controls.Add(panel)
+            host.Show()
+            panel.ListViewCategories.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "Oldies").Selected = True
+            panel.TextBoxDescription.Text = "Songs of the sixties"
+            panel.ButtonAverageTime.PerformClick()
+            Pump(700) ' the panel's timer enables Save
+            panel.ButtonSave.PerformClick()
+            Assert.That(panel.StatusLabelMessage.Text, [Is].EqualTo("Category updated."))
+
+            panel.ListViewCategories.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "Jingles").Selected = True
+            panel.ButtonDeleteCategory.PerformClick()
+            Assert.That(panel.StatusLabelMessage.Text, [Is].EqualTo("Category ""Jingles"" deleted."))
+
+            GlobalCollections.FileCount(0) = 0 ' Average All counts and averages again
+            panel.ButtonAverageTimeAllCategories.PerformClick()
+            Assert.That(panel.StatusLabelMessage.Text, [Is].EqualTo("All category times averaged and saved."))
+        End Using
+
+        Clear()
+        Assert.That(GlobalMethods.LoadCategories(), [Is].True)
+        Assert.That(GlobalCollections.CategoryName, [Is].EqualTo({"Oldies"}))
+        Assert.That(GlobalCollections.Description(0), [Is].EqualTo("Songs of the sixties"))
+        Assert.That(GlobalCollections.FileCount(0), [Is].EqualTo(3))
+        Assert.That(GlobalCollections.AverageTime(0), [Is].InRange(2, 4))
+    End Sub
+
     <Test>
     Public Sub TheNewCategoryWizardSavesItsStepsIntoCategoriesXml()
-        ' The icons MainForm loads from CategoryIcons.dll at its start.
-        Do While Global.QuasaZo.My.MyProject.Forms.MainForm.ImageListCategorySmallIcons.Images.Count < 3
-            Global.QuasaZo.My.MyProject.Forms.MainForm.ImageListCategorySmallIcons.Images.Add(New Bitmap(16, 16))
-        Loop
         Using host As New Form, panel As New NewCategory, dog = Watchdog(host)
             host.Controls.Add(panel)
             host.Show()
