@@ -10,8 +10,8 @@ Public Class SavePlaylistDialog
       Dim temp As DateTime
       temp = DateTimePickerTime.Value
       DateTimePickerTime.Value = New DateTime(temp.Year, temp.Month, temp.Day, 0, 0, 0)
-      ' MinDate is the current moment, so earlier days can't be picked but today still can.
-      MonthCalendarDate.MinDate = DateTime.Now
+      ' MinDate is today (Mono's calendar refuses a MinDate after its selection), so earlier days can't be picked but today still can.
+      MonthCalendarDate.MinDate = DateTime.Today
    End Sub
 
    ' the day from the calendar, the hour and minute from the time picker
