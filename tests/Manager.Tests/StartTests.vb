@@ -1,0 +1,69 @@
+Imports System.Threading
+
+' Issue 7, job 1: the start through Program.Main, behind the licence check (a trial).
+<TestFixture, Apartment(ApartmentState.STA)>
+Public Class StartTests
+
+    ' Runs Program.Main as the user starts the Manager: at the Registration window the user
+    ' presses Continue once it has loaded (Loaded back to False) and the window is closed; every
+    ' window of the Manager is read and closed. Returns the titles and texts seen.
+    Private Shared Function Start() As List(Of String)
+        Dim current = Process.GetCurrentProcess(), licence = "Software\System Software\Quartz\DJP3"
+        Dim user As New Thread(Sub()
+                                   Dim deadline = Date.Now.AddSeconds(40)
+                                   Do Until Date.Now > deadline
+                                       Using key = Registry.CurrentUser.OpenSubKey(licence)
+                                           If key IsNot Nothing AndAlso CStr(key.GetValue("Loaded")) = "True" AndAlso key.GetValue("Trial Days Remaining") IsNot Nothing Then Exit Do
+                                       End Using
+                                       Thread.Sleep(200)
+                                   Loop
+                                   Thread.Sleep(1000)
+                                   Using key = Registry.CurrentUser.CreateSubKey(licence) ' closed, or Mono keeps this process's copy
+                                       key.SetValue("Loaded", "False")
+                                   End Using
+                                   For Each d In Directory.GetDirectories("/proc").Where(Function(p) IsNumeric(Path.GetFileName(p)))
+                                       Try
+                                           If File.ReadAllLines(d & "/status").Contains("PPid:" & vbTab & current.Id) AndAlso File.ReadAllText(d & "/cmdline").Contains("Registration.exe") Then
+                                               Process.GetProcessById(CInt(Path.GetFileName(d))).Kill()
+                                           End If
+                                       Catch ex As IOException
+                                       End Try
+                                   Next
+                               End Sub)
+        user.Start()
+        Dim seen As New List(Of String)
+        Using timer As New System.Windows.Forms.Timer With {.Interval = 500}
+            AddHandler timer.Tick, Sub()
+                                       For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Visible AndAlso x.Opacity > 0).ToList()
+                                           seen.Add(f.Text)
+                                           Dim box = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                                           If box IsNot Nothing Then seen.Add(CStr(box.GetValue(f)))
+                                           seen.AddRange(f.Controls.Cast(Of Control).Select(Function(c) c.Text))
+                                           f.Close()
+                                       Next
+                                   End Sub
+            timer.Start()
+            Program.Main()
+        End Using
+        user.Join()
+        Return seen
+    End Function
+
+    ' Program.Main runs once a process (its panels are shared instances), so the first start is
+    ' run: it says to restart, writes Categories.xml and shows the main window in the trial.
+    <Test>
+    Public Sub TheFirstStartInitializesInTheTrial()
+        ' Program.Main exits at once when another process has its name (other test runs here).
+        Assume.That(Process.GetProcessesByName(Process.GetCurrentProcess().ProcessName).Length, [Is].EqualTo(1))
+        Settings.GetSettings()
+        InitApp.InitializeApp()
+        If File.Exists(GlobalMembers.CategoryFile) Then File.Delete(GlobalMembers.CategoryFile)
+
+        Dim seen = Start()
+
+        Assert.That(seen, Has.Member("Initializing... Restart application before use."))
+        Assert.That(seen, Has.Some.EndsWith("Manager (30 Trial Days Remaining)"))
+        Assert.That(File.Exists(GlobalMembers.CategoryFile), [Is].True)
+    End Sub
+
+End Class
