@@ -27,7 +27,9 @@ Public Class StartTests
                                        Thread.Sleep(200)
                                    Loop
                                    Thread.Sleep(1500)
-                                   Registry.CurrentUser.CreateSubKey(licence).SetValue("Loaded", "False")
+                                   Using key = Registry.CurrentUser.CreateSubKey(licence)
+                                       key.SetValue("Loaded", "False")
+                                   End Using
                                    Station.Children(current.Id, "Registration").ForEach(Sub(p) p.Kill())
                                End Sub)
         user.Start()
