@@ -544,11 +544,11 @@ Partial Class MainForm
     End Function
     Private Shared Function ReturnFormattedCelsiusCheck() As String
         Dim announcement As String = ""
-        ' This tests the TWC flag, not g_WeatherValid. The temperature text is inserted as stored,
-        ' with no unit conversion.
+        ' This tests the TWC flag, not g_WeatherValid. The stored Fahrenheit temperature is
+        ' converted as ReturnCelsiusFilename converts it.
         If (PublicStructures.g_TwcWeatherValid.TWCWeatherValid) Then
             If (Not String.IsNullOrEmpty(PublicStructures.g_TWCCurrentConditions.Temperature)) Then
-                announcement = "Current Temperature: " & PublicStructures.g_TWCCurrentConditions.Temperature & " ºC"
+                announcement = "Current Temperature: " & CInt((CDbl(PublicStructures.g_TWCCurrentConditions.Temperature) - 32) * 5 / 9).ToString() & " ºC"
             Else
                 announcement = ""
             End If

@@ -11,6 +11,8 @@ Public Class MenuCommandTests
     <TearDown>
     Public Sub RemoveStation()
         Station.Remove()
+        ' The favorites dialog opens on the folder chosen last (this process's state).
+        g_FavoriteIndex = 0
     End Sub
 
     <Test>
@@ -108,20 +110,81 @@ Public Class MenuCommandTests
     End Sub
 
     <Test>
-    Public Sub TagInfoShowsTheCurrentTrackAndTheLogMenusFollowTheLogs()
+    Public Sub AFileAFavoriteAndATemperatureCheckAreInsertedAndPlay()
+        Station.Build(weatherValid:=True, temperature:="72")
+        g_SoundPlayer.DisplayCelsius = True
+        g_SoundPlayer.DisplayFahrenheit = False
+        Wav(Path.Combine(Station.Root, "Celsius", "22.wav"), 1)
+        Station.Playlist(Song("One", 30), Song("Two", 1), Song("Three", 1), Song("Four", 1))
+        g_SoundPlayer.LastOpenFolder = Path.Combine(Station.Root, "Common")
+        Dim inserted = Wav(Path.Combine(Station.Root, "Common", "Inserted.wav"), 1)
+        g_FavoriteFolders(0) = Path.Combine(Station.Root, "Music")
+        g_FavoriteFolders(3) = Path.Combine(Station.Root, "AppData")
+        Dim jingle = Wav(Path.Combine(Station.Root, "AppData", "Jingle.wav"), 1)
+        ' The Open button of Mono's file dialog (its own fields; the dialog is modal).
+        Dim field = Function(name As String) GetType(FileDialog).GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Dim paths = Function(form As MainForm) String.Join(" ", form.ListViewPlaylist.Items.Cast(Of ListViewItem).Select(Function(i) Path.GetFileNameWithoutExtension(i.SubItems(5).Text.Replace("\", "/"))))
+        Dim played As New HashSet(Of String), temperatureEnabled As Boolean, order As String = Nothing
+        Using form As New MainForm()
+            ' The user selects a music row past the next one and picks an insert command.
+            Dim menu = Function(index As Integer, item As ToolStripMenuItem) New Action(Sub()
+                                                                                             form.ListViewPlaylist.SelectedItems.Clear()
+                                                                                             form.ListViewPlaylist.Items(index).Selected = True
+                                                                                             form.ListViewPlaylist.FocusedItem = form.ListViewPlaylist.Items(index)
+                                                                                             item.PerformClick()
+                                                                                         End Sub)
+            Dim open = DirectCast(field("openSaveButton").GetValue(form.OpenFileDialog), Button)
+            Dim steps = Station.Script(form, 30,
+                [Step](Function() Logged("One") = 1, menu(2, form.ContextMenuInsertFile)),
+                [Step](Function() open.Visible AndAlso open.FindForm().Visible, Sub()
+                                                                                   DirectCast(field("fileNameComboBox").GetValue(form.OpenFileDialog), ComboBox).Text = inserted
+                                                                                   open.PerformClick()
+                                                                               End Sub),
+                [Step](Function() form.ListViewPlaylist.Items.Count = 5, menu(3, form.ContextMenuInsertFavorite)),
+                [Step](Function() Answer(Of FavoritesDialog)(Sub(dialog)
+                                                                 temperatureEnabled = dialog.LinkLabelTemperatureCheck.Enabled
+                                                                 g_FavoriteFileName = "TemperatureCheck"
+                                                                 dialog.DialogResult = DialogResult.OK
+                                                             End Sub)),
+                [Step](Function() form.ListViewPlaylist.Items.Count = 6, menu(3, form.ContextMenuInsertFavorite)),
+                [Step](Function() Answer(Of FavoritesDialog)(Sub(dialog)
+                                                                 dialog.ComboBoxFavorites.SelectedIndex = 3
+                                                                 dialog.ListViewFolder.Items(0).Selected = True
+                                                                 dialog.ButtonOK.PerformClick()
+                                                             End Sub), Sub() form.ButtonSkipSelection.PerformClick()),
+                [Step](Function()
+                           played.Add(form.StatusLabelFileName.Text)
+                           order = paths(form)
+                           Return Logged("Four") = 1
+                       End Function))
+            Assert.That(steps, [Is].EqualTo(7))
+        End Using
+        Assert.That(order, [Is].EqualTo("One Two Three Inserted Jingle :Celsius Four"))
+        Assert.That(temperatureEnabled, "the temperature check is offered while the weather is valid")
+        Assert.That(played, Has.Member(inserted).And.Member(jingle).And.Member(Path.Combine(Station.Root, "Celsius") & "\22.wav"))
+        Assert.That(ProgramLog(), Has.Member("Announcement: Current Temperature: 22 ºC"))
+    End Sub
+
+    <Test>
+    Public Sub TagInfoAndAlbumArtShowTheCurrentTrackAndTheLogMenusFollowTheLogs()
         Station.Build(weatherValid:=False)
         Station.Playlist(Mp3("One", 30), Mp3("Two", 30))
-        Dim shown As String() = Nothing
+        Dim shown As String() = Nothing, artWidth As Integer
+        ' A click on player 1's art, as the mouse gives it.
+        Dim click = GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         Using form As New MainForm()
             Dim steps = Station.Script(form, 15,
                 [Step](Function() Logged("One") = 1 AndAlso form.MenuSoundTag.Enabled, Sub() form.MenuSoundTag.PerformClick()),
                 [Step](Function() Answer(Of TagForm)(Sub(tags) shown = {tags.LabelArtistValue.Text, tags.LabelTitleValue.Text, tags.LabelAlbumValue.Text, tags.LabelDurationValue.Text,
-                                                                          CStr(tags.PictureBoxAlbumArt.Image IsNot Nothing)})),
+                                                                          CStr(tags.PictureBoxAlbumArt.Image IsNot Nothing)}),
+                       Sub() click.Invoke(form.PictureBoxPlayer1AlbumArt, {EventArgs.Empty})),
+                [Step](Function() Answer(Of AlbumArtForm)(Sub(art) artWidth = art.PictureBoxAlbumArt.Image.Width)),
                 [Step](Function() form.MenuProgramLog.Enabled, Sub() form.MenuClearProgramLogAtStartup.PerformClick()))
-            Assert.That(steps, [Is].EqualTo(3))
+            Assert.That(steps, [Is].EqualTo(4))
             Assert.That(form.MenuClearProgramLogAtStartup.Checked AndAlso g_SoundPlayer.ClearProgramLogAtStartup)
         End Using
         Assert.That(shown, [Is].EqualTo({"Artist One", "Title One", "Album One", ":30", "True"}))
+        Assert.That(artWidth, [Is].EqualTo(8), "the album art view shows the track's cover")
     End Sub
     <Test>
     Public Sub LogViewRunManagerHelpAndAboutStartOrShowTheirWindows()

@@ -113,15 +113,24 @@ Friend Module Station
     ''' the window's own SetPlayListNotLoaded. Returns whether watch was satisfied.
     ''' </summary>
     Friend Function Run(form As MainForm, seconds As Double, watch As Func(Of Boolean)) As Boolean
-        Dim satisfied As Boolean = False, finished As Boolean = False
+        Dim satisfied As Boolean = False, finished As Boolean = False, shown As Boolean = False
         Dim deadline As Date = Date.Now.AddSeconds(seconds)
         Dim timer As New System.Windows.Forms.Timer() With {.Interval = 100}
         AddHandler timer.Tick, Sub()
-                                   If finished Then Return
+                                   ' Once finished, dialogs still opening (a failed step) are closed too; a
+                                   ' player still retrying a row of the emptied list is unwound (the main
+                                   ' loop logs the exception and ends).
+                                   If finished Then
+                                       For Each dialog In Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot form).ToArray()
+                                           dialog.Close()
+                                       Next
+                                       If Not shown AndAlso Date.Now > deadline.AddSeconds(2) Then Throw New TimeoutException("the player did not stop")
+                                       Return
+                                   End If
                                    satisfied = watch()
                                    If satisfied OrElse Date.Now > deadline Then
                                        finished = True
-                                       timer.Stop()
+                                       deadline = Date.Now
                                        ' Dialogs still open (a failed step) are closed, so the window's loops unwind.
                                        For Each dialog In Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot form).ToArray()
                                            dialog.Close()
@@ -131,6 +140,7 @@ Friend Module Station
                                End Sub
         timer.Start()
         If Not form.Visible Then form.Show()
+        shown = True
         Do Until finished OrElse Date.Now > deadline.AddSeconds(5)
             Application.DoEvents()
             Thread.Sleep(20)
