@@ -15,22 +15,9 @@ Public Class CategoriesTests
         Do While Global.QuasaZo.My.MyProject.Forms.MainForm.ImageListCategorySmallIcons.Images.Count < 3
             Global.QuasaZo.My.MyProject.Forms.MainForm.ImageListCategorySmallIcons.Images.Add(New Bitmap(16, 16))
         Loop
-        Clear()
+        ClearCategories()
         _music = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "ManagerCategories" & Guid.NewGuid().ToString("N"), "Oldies")).FullName
-        Dim data = Path.Combine(TestContext.CurrentContext.TestDirectory, "ManagerTestData")
-        For i = 1 To 3
-            File.Copy(Path.Combine(data, "song" & i & ".mp3"), Path.Combine(_music, "song" & i & ".mp3"))
-        Next
-    End Sub
-
-    Private Shared Sub Clear()
-        For Each c As IList In {GlobalCollections.ArtistMinimumRepeatInterval, GlobalCollections.ArtistSelectionMethod,
-                GlobalCollections.AverageTime, GlobalCollections.CategoryName, GlobalCollections.Description,
-                GlobalCollections.FileCount, GlobalCollections.Folder, GlobalCollections.IconIndex,
-                GlobalCollections.LastSelectedIndex, GlobalCollections.MinimumRepeatInterval,
-                GlobalCollections.SelectionMethod, GlobalCollections.TextColor}
-            c.Clear()
-        Next
+        CopySongs(_music, 3)
     End Sub
 
     <TearDown>
@@ -114,7 +101,7 @@ Public Class CategoriesTests
             Assert.That(panel.StatusLabelMessage.Text, [Is].EqualTo("All category times averaged and saved."))
         End Using
 
-        Clear()
+        ClearCategories()
         Assert.That(GlobalMethods.LoadCategories(), [Is].True)
         Assert.That(GlobalCollections.CategoryName, [Is].EqualTo({"Oldies"}))
         Assert.That(GlobalCollections.Description(0), [Is].EqualTo("Songs of the sixties"))
@@ -155,7 +142,7 @@ Public Class CategoriesTests
             Assert.That(panel.LabelResults.Text, [Is].EqualTo("Category saved."))
         End Using
 
-        Clear()
+        ClearCategories()
         Assert.That(GlobalMethods.LoadCategories(), [Is].True)
         Assert.That(GlobalCollections.CategoryName, [Is].EqualTo({"Golden Oldies"}))
         Assert.That(GlobalCollections.Description(0), [Is].EqualTo("Songs of the sixties"))

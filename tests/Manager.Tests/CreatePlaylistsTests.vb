@@ -18,43 +18,19 @@ Public Class CreatePlaylistsTests
         _music = Directory.CreateDirectory(Path.Combine(root, "Music")).FullName
         _jingles = Directory.CreateDirectory(Path.Combine(root, "Jingles")).FullName
         _empty = Directory.CreateDirectory(Path.Combine(root, "Empty")).FullName
-        Dim data = Path.Combine(TestContext.CurrentContext.TestDirectory, "ManagerTestData")
-        For i = 1 To 3
-            File.Copy(Path.Combine(data, "song" & i & ".mp3"), Path.Combine(_music, "song" & i & ".mp3"))
-        Next
-        File.Copy(Path.Combine(data, "song4.mp3"), Path.Combine(_jingles, "song4.mp3"))
+        CopySongs(_music, 3)
+        File.Copy(Path.Combine(TestContext.CurrentContext.TestDirectory, "ManagerTestData", "song4.mp3"), Path.Combine(_jingles, "song4.mp3"))
 
-        For Each c As IList In {GlobalCollections.ArtistMinimumRepeatInterval, GlobalCollections.ArtistSelectionMethod,
-                GlobalCollections.AverageTime, GlobalCollections.CategoryName, GlobalCollections.Description,
-                GlobalCollections.FileCount, GlobalCollections.Folder, GlobalCollections.IconIndex,
-                GlobalCollections.LastSelectedIndex, GlobalCollections.MinimumRepeatInterval,
-                GlobalCollections.SelectionMethod, GlobalCollections.TextColor}
-            c.Clear()
-        Next
-        AddCategory("Music", _music, 0)
-        AddCategory("Jingles", _jingles, 0)
-        AddCategory("Empty", _empty, 0)
+        ClearCategories()
+        AddCategory("Music", _music, 0, SelectionMethod.Random, 4)
+        AddCategory("Jingles", _jingles, 0, SelectionMethod.Random, 4)
+        AddCategory("Empty", _empty, 0, SelectionMethod.Random, 4)
         GlobalMethods.CheckTimeTemperatureCategories()
         File.WriteAllLines(GlobalMembers.DefaultClockFile, {"Music", ":Time12", "Jingles", ""})
         GlobalMembers.MaximumSelectionAttempts = 100
         GlobalMembers.IgnoreSelectionErrors = False
         GlobalMembers.FillShortHourWithCategory = False
         GeneratePlaylist.Cancel = False
-    End Sub
-
-    Private Shared Sub AddCategory(name As String, folder As String, repeatHours As Integer)
-        GlobalCollections.ArtistMinimumRepeatInterval.Add(0)
-        GlobalCollections.ArtistSelectionMethod.Add(ArtistSelectionMethod.None)
-        GlobalCollections.AverageTime.Add(3)
-        GlobalCollections.CategoryName.Add(name)
-        GlobalCollections.Description.Add(name)
-        GlobalCollections.FileCount.Add(Directory.GetFiles(folder).Length)
-        GlobalCollections.Folder.Add(folder)
-        GlobalCollections.IconIndex.Add(4)
-        GlobalCollections.LastSelectedIndex.Add(0)
-        GlobalCollections.MinimumRepeatInterval.Add(repeatHours)
-        GlobalCollections.SelectionMethod.Add(SelectionMethod.Random)
-        GlobalCollections.TextColor.Add(Color.Black)
     End Sub
 
     ' Runs Create Playlists from the panel, as the user does, for the days given. An error box

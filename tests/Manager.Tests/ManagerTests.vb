@@ -11,13 +11,7 @@ Public Class ManagerTests
     <Test>
     Public Sub TheFourSpecialCategoriesAreAddedAndSavedIntoCategoriesXml()
         If File.Exists(GlobalMembers.CategoryFile) Then File.Delete(GlobalMembers.CategoryFile)
-        GlobalCollections.CategoryName.Clear()
-        For Each c As IList In {GlobalCollections.ArtistMinimumRepeatInterval, GlobalCollections.ArtistSelectionMethod,
-                GlobalCollections.AverageTime, GlobalCollections.Description, GlobalCollections.FileCount,
-                GlobalCollections.Folder, GlobalCollections.IconIndex, GlobalCollections.LastSelectedIndex,
-                GlobalCollections.MinimumRepeatInterval, GlobalCollections.SelectionMethod, GlobalCollections.TextColor}
-            c.Clear()
-        Next
+        ClearCategories()
 
         Assert.That(GlobalMethods.CheckTimeTemperatureCategories(), [Is].True)
         GlobalCollections.CategoryName.Clear()

@@ -17,22 +17,9 @@ Public Class ReportsTests
             File.Delete(f)
         Next
         _music = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "ManagerReports" & Guid.NewGuid().ToString("N"), "Music")).FullName
-        Dim data = Path.Combine(TestContext.CurrentContext.TestDirectory, "ManagerTestData")
-        For i = 1 To 3
-            File.Copy(Path.Combine(data, "song" & i & ".mp3"), Path.Combine(_music, "song" & i & ".mp3"))
-        Next
-        For Each c As IList In {GlobalCollections.ArtistMinimumRepeatInterval, GlobalCollections.ArtistSelectionMethod,
-                GlobalCollections.AverageTime, GlobalCollections.CategoryName, GlobalCollections.Description,
-                GlobalCollections.FileCount, GlobalCollections.Folder, GlobalCollections.IconIndex,
-                GlobalCollections.LastSelectedIndex, GlobalCollections.MinimumRepeatInterval,
-                GlobalCollections.SelectionMethod, GlobalCollections.TextColor}
-            c.Clear()
-        Next
-        GlobalCollections.ArtistMinimumRepeatInterval.Add(0) : GlobalCollections.ArtistSelectionMethod.Add(ArtistSelectionMethod.None)
-        GlobalCollections.AverageTime.Add(3) : GlobalCollections.CategoryName.Add("Music") : GlobalCollections.Description.Add("Music")
-        GlobalCollections.FileCount.Add(3) : GlobalCollections.Folder.Add(_music) : GlobalCollections.IconIndex.Add(0)
-        GlobalCollections.LastSelectedIndex.Add(0) : GlobalCollections.MinimumRepeatInterval.Add(0)
-        GlobalCollections.SelectionMethod.Add(SelectionMethod.Sequential) : GlobalCollections.TextColor.Add(Color.Black)
+        CopySongs(_music, 3)
+        ClearCategories()
+        AddCategory("Music", _music, 0, SelectionMethod.Sequential, 0)
         File.WriteAllLines(GlobalMembers.DefaultClockFile, {"Music", "Music", "Music", ""})
         For h = 0 To 2
             Dim generator As New GeneratePlaylist With {.Year = 2031, .Month = 3, .DayOfMonth = 4, .Hour = h,
