@@ -8,29 +8,7 @@ Public Class StartTests
     ' presses Continue once it has loaded (Loaded back to False) and the window is closed; every
     ' window of the Manager is read and closed. Returns the titles and texts seen.
     Private Shared Function Start() As List(Of String)
-        Dim current = Process.GetCurrentProcess(), licence = "Software\System Software\Quartz\DJP3"
-        Dim user As New Thread(Sub()
-                                   Dim deadline = Date.Now.AddSeconds(40)
-                                   Do Until Date.Now > deadline
-                                       Using key = Registry.CurrentUser.OpenSubKey(licence)
-                                           If key IsNot Nothing AndAlso CStr(key.GetValue("Loaded")) = "True" AndAlso key.GetValue("Trial Days Remaining") IsNot Nothing Then Exit Do
-                                       End Using
-                                       Thread.Sleep(200)
-                                   Loop
-                                   Thread.Sleep(1000)
-                                   Using key = Registry.CurrentUser.CreateSubKey(licence) ' closed, or Mono keeps this process's copy
-                                       key.SetValue("Loaded", "False")
-                                   End Using
-                                   For Each d In Directory.GetDirectories("/proc").Where(Function(p) IsNumeric(Path.GetFileName(p)))
-                                       Try
-                                           If File.ReadAllLines(d & "/status").Contains("PPid:" & vbTab & current.Id) AndAlso File.ReadAllText(d & "/cmdline").Contains("Registration.exe") Then
-                                               Process.GetProcessById(CInt(Path.GetFileName(d))).Kill()
-                                           End If
-                                       Catch ex As IOException
-                                       End Try
-                                   Next
-                               End Sub)
-        user.Start()
+        Dim user = ContinueAtRegistration()
         Dim seen As New List(Of String)
         Using timer As New System.Windows.Forms.Timer With {.Interval = 500}
             AddHandler timer.Tick, Sub()

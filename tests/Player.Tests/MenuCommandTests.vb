@@ -195,15 +195,15 @@ Public Class MenuCommandTests
         Using form As New MainForm()
             Dim steps = Station.Script(form, 15,
                 [Step](Function() Logged("One") = 1 AndAlso form.MenuProgramLog.Enabled, Sub() form.MenuProgramLog.PerformClick()),
-                [Step](Function() Station.Children(me_, "notepad").Any(), Sub() form.MenuRunManager.PerformClick()),
-                [Step](Function() Station.Children(me_, "Manager").Any(), Sub() form.MenuHelp.PerformClick()),
+                [Step](Function() Children(me_, "notepad").Any(), Sub() form.MenuRunManager.PerformClick()),
+                [Step](Function() Children(me_, "Manager").Any(), Sub() form.MenuHelp.PerformClick()),
                 [Step](Function() Answer(Of Form)(Sub(box) captions.Add(box.Text)), Sub() form.MenuAbout.PerformClick()),
                 [Step](Function() Answer(Of AboutDialog)(Sub(about) captions.Add(about.Text))))
             Assert.That(steps, [Is].EqualTo(5))
         End Using
-        Dim notepad = Station.Children(me_, "notepad")
+        Dim notepad = Children(me_, "notepad")
         Assert.That(File.ReadAllText("/proc/" & notepad(0).Id & "/cmdline"), Does.Contain("Program.log"))
-        notepad.Concat(Station.Children(me_, "Manager")).ToList().ForEach(AddressOf Station.EndStarted)
+        notepad.Concat(Children(me_, "Manager")).ToList().ForEach(AddressOf Station.EndStarted)
         Assert.That(captions(0), [Is].EqualTo(g_DisplayProductTitle & " Player"), "the help file is missing, and the player says so")
         Assert.That(captions, [Is].Not.Empty)
     End Sub

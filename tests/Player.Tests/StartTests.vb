@@ -15,24 +15,7 @@ Public Class StartTests
         ' Program.Main exits at once when another process has its name (other test runs here).
         Assume.That(Process.GetProcessesByName(current.ProcessName).Length, [Is].EqualTo(1))
         Station.Build(weatherValid:=False)
-        Dim licence = "Software\System Software\Quartz\DJP3"
-        ' Act as the user at the Registration window: once it has loaded, press Continue (Loaded
-        ' goes back to False) and close it.
-        Dim user As New Thread(Sub()
-                                   Dim deadline = Date.Now.AddSeconds(40)
-                                   Do Until Date.Now > deadline
-                                       Using key = Registry.CurrentUser.OpenSubKey(licence)
-                                           If key IsNot Nothing AndAlso CStr(key.GetValue("Loaded")) = "True" AndAlso key.GetValue("Trial Days Remaining") IsNot Nothing Then Exit Do
-                                       End Using
-                                       Thread.Sleep(200)
-                                   Loop
-                                   Thread.Sleep(1500)
-                                   Using key = Registry.CurrentUser.CreateSubKey(licence)
-                                       key.SetValue("Loaded", "False")
-                                   End Using
-                                   Station.Children(current.Id, "Registration").ForEach(Sub(p) p.Kill())
-                               End Sub)
-        user.Start()
+        Dim user = ContinueAtRegistration()
         ' The message that there is no playlist is answered as the user would.
         Dim messages As New List(Of String)
         Dim timer As New System.Windows.Forms.Timer() With {.Interval = 200}
@@ -51,7 +34,7 @@ Public Class StartTests
         Assert.That(g_TrialDaysRemaining, [Is].EqualTo(30))
         Assert.That(messages, Has.Member(g_DisplayProductTitle & " Player"))
         If File.Exists(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Manager.exe")) Then
-            Dim manager = Station.Children(current.Id, "Manager")
+            Dim manager = Children(current.Id, "Manager")
             Assert.That(manager, [Is].Not.Empty, "Manager.exe was started")
             manager.ForEach(AddressOf Station.EndStarted)
         End If

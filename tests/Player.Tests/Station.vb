@@ -179,17 +179,6 @@ Friend Module Station
         Return True
     End Function
 
-    ''' <summary>Processes running name.exe started by the given one (Linux /proc; Mono names them mono-sgen).</summary>
-    Friend Function Children(parent As Integer, name As String) As List(Of Process)
-        Return Directory.GetDirectories("/proc").Where(Function(d) IsNumeric(Path.GetFileName(d))).Where(Function(d)
-                Try
-                    Return File.ReadAllLines(d & "/status").Contains("PPid:" & vbTab & parent) AndAlso File.ReadAllText(d & "/cmdline").Contains(name & ".exe")
-                Catch ex As IOException
-                    Return False
-                End Try
-            End Function).Select(Function(d) Process.GetProcessById(CInt(Path.GetFileName(d)))).ToList()
-    End Function
-
     ''' <summary>Ends a program the player started, and the Registration.exe that program started.</summary>
     Friend Sub EndStarted(program As Process)
         Children(program.Id, "Registration").ForEach(Sub(p) p.Kill())

@@ -195,30 +195,7 @@ Public Class PodcastDownloaderTests
     ''' <summary>Starts through the licence check in a trial, into the tray; its menu shows About, then Exit ends the program.</summary>
     <Test, Order(7)>
     Public Sub StartsInATrialInTheTrayAndItsMenuShowsAboutAndExits()
-        Dim current = Process.GetCurrentProcess()
-        Dim licence = "Software\System Software\Quartz\DJP3"
-        ' Act as the user at the Registration window: once it has loaded, press Continue (Loaded
-        ' goes back to False) and close it.
-        Dim user As New Thread(Sub()
-                                   Dim deadline = Date.Now.AddSeconds(40)
-                                   Do Until Date.Now > deadline
-                                       Using key = Registry.CurrentUser.OpenSubKey(licence)
-                                           If key IsNot Nothing AndAlso CStr(key.GetValue("Loaded")) = "True" AndAlso key.GetValue("Trial Days Remaining") IsNot Nothing Then Exit Do
-                                       End Using
-                                       Thread.Sleep(200)
-                                   Loop
-                                   Thread.Sleep(1000)
-                                   Registry.CurrentUser.CreateSubKey(licence).SetValue("Loaded", "False")
-                                   ' Mono names a process started through a "\" path after that whole path, so children are found by command line.
-                                   For Each child In Process.GetProcesses()
-                                       Try
-                                           If File.ReadAllLines("/proc/" & child.Id & "/status").Contains("PPid:" & vbTab & current.Id) AndAlso File.ReadAllText("/proc/" & child.Id & "/cmdline").Contains("Registration.exe") Then child.Kill()
-                                       Catch ex As Exception
-                                           ' That process has ended.
-                                       End Try
-                                   Next
-                               End Sub)
-        user.Start()
+        Dim user = ContinueAtRegistration()
         Dim aboutShown As String = Nothing
         Dim timer As New Windows.Forms.Timer With {.Interval = 200}
         AddHandler timer.Tick, Sub()
