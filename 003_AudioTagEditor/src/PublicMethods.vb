@@ -129,9 +129,10 @@ Module PublicMethods
                 End If
                 ' The list text changes only after both rename calls succeed. On any caught
                 ' exception the item keeps its old name and path.
-                g_FileName = g_NewFileName
+                ' The full path as a listed row holds it (File.FullName), not as the rename built it.
+                g_FileName = Path.GetFullPath(g_NewFileName)
                 item.SubItems(0).Text = Path.GetFileName(g_NewFileName)
-                item.SubItems(17).Text = g_NewFileName
+                item.SubItems(17).Text = g_FileName
             Catch ex As PathTooLongException
                 errorMessage = ex.Message
             Catch ex As UnauthorizedAccessException

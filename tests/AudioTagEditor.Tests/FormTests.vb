@@ -53,11 +53,13 @@ Public Class FormTests
             answers.ThenFile(editor)
             _Form.MenuSetAudioEditor.PerformClick()
         End Using
-        SelectFile(_Form, "Beta - Second.mp3")
+        SelectFile(_Form, "Alpha Band - First Song.mp3")
+        _Form.TextBoxTitle.Text = "Renamed"
+        _Form.ButtonRenameFromTag.PerformClick()
         Assert.That(_Form.ContextMenuEditAudioFile.Enabled, [Is].True)
         _Form.ContextMenuEditAudioFile.PerformClick()
-        Assert.That(File.ReadAllText(log), Does.Contain("Beta - Second.mp3"))
-        Assert.That(Row(_Form, "Beta - Second.mp3").Selected, [Is].True)
+        Assert.That(File.ReadAllText(log).Trim, [Is].EqualTo(Path.Combine(_Folder, "Alpha Band - Renamed.mp3")))
+        Assert.That(Row(_Form, "Alpha Band - Renamed.mp3").Selected, [Is].True)
     End Sub
 
     <Test>
