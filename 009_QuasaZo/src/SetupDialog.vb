@@ -44,6 +44,9 @@ Public Class SetupDialog
 
     Private Sub ButtonAddRemoveManageFeed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAddRemoveManageFeed.Click
         Dim _Result As Windows.Forms.DialogResult
+        ' The dialog edits the feed lists in place, so its Cancel puts back the feeds it was opened with.
+        Dim _Feeds = {g_FeedName, g_FeedUrl, g_FeedDownloadFolder, g_FeedFileName, g_FeedRemovePicture, g_FeedDownloadMinute, g_FeedActive}
+        Dim _Opened()() As String = _Feeds.Select(Function(feed) feed.Cast(Of String).ToArray).ToArray
 
         ' While the child dialog runs, the check box handlers here record no changes. The flag is
         ' restored whatever the dialog result is.
@@ -52,6 +55,11 @@ Public Class SetupDialog
         If _Result = Windows.Forms.DialogResult.OK Then
             ButtonApply.Enabled = True
             PopulateListview()
+        Else
+            For _Index = 0 To _Feeds.Length - 1
+                _Feeds(_Index).Clear()
+                _Feeds(_Index).AddRange(_Opened(_Index))
+            Next
         End If
         g_Initialized = True
     End Sub

@@ -114,6 +114,22 @@ Public Class PodcastDownloaderTests
                       With QuasaZo.My.MyProject.Forms.AddRemoveDialog
                           .ListViewFeeds.Items(0).Selected = True
                           .ButtonRemoveFeed.PerformClick()
+                          .ButtonCancel.PerformClick()
+                      End With
+                  End Sub)
+        setup.ButtonAddRemoveManageFeed.PerformClick()
+        setup.ButtonOK.PerformClick()
+        QuasaZo.My.MySettings.Default.Reload()
+        Assert.That(QuasaZo.My.MySettings.Default.FeedName.Cast(Of String), [Is].EqualTo({"News"}))
+        Assert.That(QuasaZo.My.MySettings.Default.FeedActive.Cast(Of String), [Is].EqualTo({"True"}))
+
+        setup = QuasaZo.My.MyProject.Forms.SetupDialog
+        setup.Show()
+        WhenShown(Function() QuasaZo.My.MyProject.Forms.AddRemoveDialog,
+                  Sub()
+                      With QuasaZo.My.MyProject.Forms.AddRemoveDialog
+                          .ListViewFeeds.Items(0).Selected = True
+                          .ButtonRemoveFeed.PerformClick()
                           .ButtonOK.PerformClick()
                       End With
                   End Sub)
