@@ -149,7 +149,7 @@ Namespace Virtual.MultiMedia
         ''' <summary>A buffer size of whole blocks, about a tenth of a second.</summary>
         Public Overridable ReadOnly Property OptimalBufferSize As Integer
             Get
-                Return Math.Max(WriterFormat.nBlockAlign, WriterFormat.nAvgBytesPerSec \ 10 \ WriterFormat.nBlockAlign * WriterFormat.nBlockAlign)
+                Return Math.Max(WriterFormat.nBlockAlign, (WriterFormat.nAvgBytesPerSec \ 10 \ WriterFormat.nBlockAlign) * WriterFormat.nBlockAlign)
             End Get
         End Property
 

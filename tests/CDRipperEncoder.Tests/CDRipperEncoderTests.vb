@@ -50,8 +50,8 @@ Public Class CDRipperEncoderTests
         Directory.Delete(_root, True)
     End Sub
 
-    ''' <summary>A CD-format (44.1 kHz, 16-bit, stereo) wave file of a tone.</summary>
-    Private Shared Sub WriteTrack(path As String, seconds As Double)
+    ''' <summary>A CD-format (44.1 kHz, 16-bit, stereo) wave file of a tone, the right channel at the given share.</summary>
+    Private Shared Sub WriteTrack(path As String, seconds As Double, Optional right As Double = 1)
         Dim samples = CInt(44100 * seconds)
         Using w As New BinaryWriter(File.Create(path))
             w.Write("RIFF".ToCharArray()) : w.Write(36 + samples * 4) : w.Write("WAVEfmt ".ToCharArray())
@@ -59,7 +59,7 @@ Public Class CDRipperEncoderTests
             w.Write("data".ToCharArray()) : w.Write(samples * 4)
             For i = 0 To samples - 1
                 Dim v = CShort(8000 * Math.Sin(2 * Math.PI * 440 * i / 44100))
-                w.Write(v) : w.Write(v)
+                w.Write(v) : w.Write(CShort(v * right))
             Next
         End Using
     End Sub
@@ -265,7 +265,7 @@ Public Class CDRipperEncoderTests
     <Test>
     Public Sub EncodesTheRippedWavesToMp3AndDeletesThem()
         Dim wave = Path.Combine(_ripped, "Test Artist - First Song.wav")
-        WriteTrack(wave, 1)
+        WriteTrack(wave, 1, right:=0)
         Using form = Open()
             Item(form, "ToolStripButtonMode").PerformClick()
             Dim list = Find(Of ListView)(form, "ListViewRipper")
@@ -281,6 +281,13 @@ Public Class CDRipperEncoderTests
         Assert.That(mp3(1) And &HFE, [Is].EqualTo(&HFA))
         Assert.That(mp3(2) >> 4, [Is].EqualTo(11))
         Assert.That(File.Exists(wave), [Is].False)
+        ' The tone was in the left channel only, and stays there.
+        Dim decoded = Path.Combine(_root, "decoded.wav")
+        Process.Start(New ProcessStartInfo("lame", "--quiet --decode """ & Path.Combine(_encoded, "Test Artist - First Song.mp3") & """ " & decoded) With {.UseShellExecute = False}).WaitForExit()
+        Dim pcm = File.ReadAllBytes(decoded)
+        Dim rms = Function(channel As Integer) Math.Sqrt(Enumerable.Range(0, (pcm.Length - 44) \ 4).Average(Function(i) (BitConverter.ToInt16(pcm, 44 + i * 4 + channel * 2) / 32768.0) ^ 2))
+        Assert.That(rms(0), [Is].GreaterThan(0.1))
+        Assert.That(rms(1), [Is].LessThan(0.001))
     End Sub
 
     <Test>
