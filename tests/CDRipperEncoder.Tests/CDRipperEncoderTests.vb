@@ -20,7 +20,8 @@ Public Class CDRipperEncoderTests
     Public Sub SetUp()
         _root = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
         _disc = Path.Combine(_root, "disc")
-        _freedb = Path.Combine(_root, "freedb")
+        ' The test configuration names the CD database site, a folder beside the program.
+        _freedb = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, Settings.MainFreeDBSiteAddress)
         _ripped = Path.Combine(_root, "ripped")
         _encoded = Path.Combine(_root, "encoded")
         For Each folder In {_disc, _ripped, _encoded}
@@ -32,7 +33,6 @@ Public Class CDRipperEncoderTests
         Environment.SetEnvironmentVariable("VIRTUAL_CD", _disc)
         CompanyInfo.SetCompany()
         InitializeApp.InitApp()
-        Settings.MainFreeDBSiteAddress = _freedb
         Settings.Temp = _root
         Settings.FileNameTemplate = "Artist - SongTitle"
         Settings.RippedTrackFolder = _ripped
@@ -48,6 +48,7 @@ Public Class CDRipperEncoderTests
         _user.Dispose()
         Environment.SetEnvironmentVariable("VIRTUAL_CD", Nothing)
         Directory.Delete(_root, True)
+        Directory.Delete(_freedb, True)
     End Sub
 
     ''' <summary>A CD-format (44.1 kHz, 16-bit, stereo) wave file of a tone, the right channel at the given share.</summary>
@@ -176,13 +177,17 @@ Public Class CDRipperEncoderTests
 
     <Test>
     Public Sub IdentifiesTheDiscFromTheSiteFolder()
-        Using form = Open()
-            Item(form, "ToolStripButtonIdentifyTracks").PerformClick()
-            Assert.That(Find(Of TextBox)(form, "TextBoxAlbumArtist").Text, [Is].EqualTo("Test Artist"))
-            Assert.That(Find(Of TextBox)(form, "TextBoxAlbumTitle").Text, [Is].EqualTo("Test Album"))
-            Assert.That(Find(Of TextBox)(form, "TextBoxDiskID").Text, [Is].EqualTo(DiscId))
-            Assert.That(Find(Of TextBox)(form, "TextBoxNumberOfTracks").Text, [Is].EqualTo("2"))
-        End Using
+        ' On the first start and on a second one, after the close has saved the settings.
+        For Each start In {1, 2}
+            Using form = Open()
+                Item(form, "ToolStripButtonIdentifyTracks").PerformClick()
+                Assert.That(Find(Of TextBox)(form, "TextBoxAlbumArtist").Text, [Is].EqualTo("Test Artist"), "start " & start)
+                Assert.That(Find(Of TextBox)(form, "TextBoxAlbumTitle").Text, [Is].EqualTo("Test Album"))
+                Assert.That(Find(Of TextBox)(form, "TextBoxDiskID").Text, [Is].EqualTo(DiscId))
+                Assert.That(Find(Of TextBox)(form, "TextBoxNumberOfTracks").Text, [Is].EqualTo("2"))
+                form.Close()
+            End Using
+        Next
     End Sub
 
     <Test>

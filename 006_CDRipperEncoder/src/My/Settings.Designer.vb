@@ -94,15 +94,12 @@ Namespace My
             End Set
         End Property
 
-        <Global.System.Configuration.UserScopedSettingAttribute(), _
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
          Global.System.Configuration.DefaultSettingValueAttribute("freedb.freedb.org")> _
-        Public Property MainFreeDBSiteAddress() As String
+        Public ReadOnly Property MainFreeDBSiteAddress() As String
             Get
                 Return CType(Me("MainFreeDBSiteAddress"), String)
             End Get
-            Set(ByVal value As String)
-                Me("MainFreeDBSiteAddress") = value
-            End Set
         End Property
     End Class
 End Namespace
