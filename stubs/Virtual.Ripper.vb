@@ -2,7 +2,8 @@
 ' device, so this is a plain stand-in: there is one drive, D:, when the environment variable
 ' VIRTUAL_CD names a folder, and the "disc" in it is that folder's WAV files (44.1 kHz, 16-bit,
 ' stereo, as on an audio CD), one track each in name order. The tray and lock are kept per process;
-' reading a track hands on the file's PCM data.
+' reading a track hands on the file's PCM data. Reading the track table writes an empty TrackNN.cda
+' entry per track into the disc folder, as Windows shows an audio CD's tracks in the drive's root.
 Namespace Virtual.Ripper
 
     Public Class DataReadEventArgs
@@ -87,6 +88,7 @@ Namespace Virtual.Ripper
             ReDim _tracks(count - 1)
             For i = 1 To count
                 _tracks(i - 1) = VirtualDisc.TrackBytes(i)
+                File.WriteAllBytes(Path.Combine(VirtualDisc.Folder, "Track" & i.ToString("00") & ".cda"), New Byte() {})
             Next
             Return IsCDReady()
         End Function

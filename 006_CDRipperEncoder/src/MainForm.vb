@@ -1145,7 +1145,7 @@ Public Class MainForm
             FillFreedbTab(_freedbData)
 
             'Create rip list
-            GetCDTracks(_CDDriveLetters(ToolStripComboBoxDrive.SelectedIndex) & ":\\", _freedbData)
+            GetCDTracks(_CDDriveLetters(ToolStripComboBoxDrive.SelectedIndex) & ":\", _freedbData)
 
             Cursor.Current = Cursors.Default
         Catch NullEx As System.NullReferenceException

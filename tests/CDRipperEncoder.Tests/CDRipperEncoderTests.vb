@@ -7,7 +7,7 @@ Imports CDRipperEncoder
 Public Class CDRipperEncoderTests
 
     Private Const DiscId As String = "05000202"
-    Private _root, _disc, _freedb, _ripped, _encoded As String
+    Private _root, _disc, _freedb, _ripped, _encoded, _folder As String
     Private _user As User
 
     Private Shared ReadOnly Property Settings As Global.CDRipperEncoder.My.MySettings
@@ -31,6 +31,12 @@ Public Class CDRipperEncoderTests
         WriteTrack(Path.Combine(_disc, "02.wav"), 1)
         WriteEntry(_freedb, "misc", "Test Artist / Test Album")
         Environment.SetEnvironmentVariable("VIRTUAL_CD", _disc)
+        ' Drive D:'s root: links named D: and D:\ to the disc in the working folder, as the README gives it.
+        _folder = Environment.CurrentDirectory
+        Environment.CurrentDirectory = _root
+        For Each name In {"D:", "'D:\'"}
+            Process.Start(New ProcessStartInfo("ln", "-s disc " & name) With {.UseShellExecute = False}).WaitForExit()
+        Next
         CompanyInfo.SetCompany()
         InitializeApp.InitApp()
         Settings.Temp = _root
@@ -47,6 +53,7 @@ Public Class CDRipperEncoderTests
     Public Sub TearDown()
         _user.Dispose()
         Environment.SetEnvironmentVariable("VIRTUAL_CD", Nothing)
+        Environment.CurrentDirectory = _folder
         Directory.Delete(_root, True)
         Directory.Delete(_freedb, True)
     End Sub
@@ -90,24 +97,6 @@ Public Class CDRipperEncoderTests
 
     Private Shared Function Field(form As MainForm, name As String) As Object
         Return GetType(MainForm).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form)
-    End Function
-
-    ''' <summary>
-    ''' The rows GetCDTracks makes from the drive's Track*.cda entries, which no folder holds here:
-    ''' one CreateRipperListViewItem row per track of the identified disc.
-    ''' </summary>
-    Private Shared Function ListTracks(form As MainForm) As ListView
-        Dim list = Find(Of ListView)(form, "ListViewRipper")
-        Dim entry As New Virtual.FreeDB.CDEntry()
-        Dim freedb = CType(Field(form, "_FreeDB"), Virtual.FreeDB.FreeDBHelper)
-        Dim result As Virtual.FreeDB.QueryResult = Nothing
-        freedb.Query(DiscId, result, Nothing)
-        freedb.Read(result, entry)
-        Dim create = GetType(MainForm).GetMethod("CreateRipperListViewItem", BindingFlags.NonPublic Or BindingFlags.Instance)
-        For i = 0 To entry.NumberOfTracks - 1
-            list.Items.Add(CType(create.Invoke(form, {"Track0" & (i + 1) & ".cda", i, entry}), ListViewItem))
-        Next
-        Return list
     End Function
 
     <Test>
@@ -213,7 +202,7 @@ Public Class CDRipperEncoderTests
     Public Sub PlaysAndStopsTheSelectedTrack()
         Using form = Open()
             Item(form, "ToolStripButtonIdentifyTracks").PerformClick()
-            ListTracks(form).Items(1).Selected = True
+            Find(Of ListView)(form, "ListViewRipper").Items(1).Selected = True
             Dim device = CType(Field(form, "_CDDevice"), Virtual.CDDrive.CDDevice)
             Item(form, "ToolStripButtonPlay").PerformClick()
             Assert.That(device.Status, [Is].EqualTo(Virtual.CDDrive.CDDevice.PlayStatus.Play))
@@ -227,7 +216,7 @@ Public Class CDRipperEncoderTests
     Public Sub RipsTheCheckedTracksAndRefusesToCloseMeanwhile()
         Using form = Open(), closer As New Timer With {.Interval = 1}
             Item(form, "ToolStripButtonIdentifyTracks").PerformClick()
-            For Each row As ListViewItem In ListTracks(form).Items
+            For Each row As ListViewItem In Find(Of ListView)(form, "ListViewRipper").Items
                 row.Checked = True
             Next
             AddHandler closer.Tick, Sub()
@@ -256,7 +245,7 @@ Public Class CDRipperEncoderTests
                        End Sub
         Using form = Open()
             Item(form, "ToolStripButtonIdentifyTracks").PerformClick()
-            ListTracks(form).Items(1).Selected = True
+            Find(Of ListView)(form, "ListViewRipper").Items(1).Selected = True
             Item(form, "ToolStripButtonRipTo").PerformClick()
         End Using
         Assert.That(proposed, [Is].EqualTo("Test Artist - Second-Song.wav"))
