@@ -7,7 +7,7 @@ Imports CDRipperEncoder
 Public Class CDRipperEncoderTests
 
     Private Const DiscId As String = "05000202"
-    Private _root, _disc, _freedb, _ripped, _encoded As String
+    Private _root, _disc, _freedb, _ripped, _encoded, _folder As String
     Private _user As User
 
     Private Shared ReadOnly Property Settings As Global.CDRipperEncoder.My.MySettings
@@ -20,7 +20,8 @@ Public Class CDRipperEncoderTests
     Public Sub SetUp()
         _root = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
         _disc = Path.Combine(_root, "disc")
-        _freedb = Path.Combine(_root, "freedb")
+        ' The test configuration names the CD database site, a folder beside the program.
+        _freedb = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, Settings.MainFreeDBSiteAddress)
         _ripped = Path.Combine(_root, "ripped")
         _encoded = Path.Combine(_root, "encoded")
         For Each folder In {_disc, _ripped, _encoded}
@@ -30,9 +31,14 @@ Public Class CDRipperEncoderTests
         WriteTrack(Path.Combine(_disc, "02.wav"), 1)
         WriteEntry(_freedb, "misc", "Test Artist / Test Album")
         Environment.SetEnvironmentVariable("VIRTUAL_CD", _disc)
+        ' Drive D:'s root: links named D: and D:\ to the disc in the working folder, as the README gives it.
+        _folder = Environment.CurrentDirectory
+        Environment.CurrentDirectory = _root
+        For Each name In {"D:", "'D:\'"}
+            Process.Start(New ProcessStartInfo("ln", "-s disc " & name) With {.UseShellExecute = False}).WaitForExit()
+        Next
         CompanyInfo.SetCompany()
         InitializeApp.InitApp()
-        Settings.MainFreeDBSiteAddress = _freedb
         Settings.Temp = _root
         Settings.FileNameTemplate = "Artist - SongTitle"
         Settings.RippedTrackFolder = _ripped
@@ -47,11 +53,13 @@ Public Class CDRipperEncoderTests
     Public Sub TearDown()
         _user.Dispose()
         Environment.SetEnvironmentVariable("VIRTUAL_CD", Nothing)
+        Environment.CurrentDirectory = _folder
         Directory.Delete(_root, True)
+        Directory.Delete(_freedb, True)
     End Sub
 
-    ''' <summary>A CD-format (44.1 kHz, 16-bit, stereo) wave file of a tone.</summary>
-    Private Shared Sub WriteTrack(path As String, seconds As Double)
+    ''' <summary>A CD-format (44.1 kHz, 16-bit, stereo) wave file of a tone, the right channel at the given share.</summary>
+    Private Shared Sub WriteTrack(path As String, seconds As Double, Optional right As Double = 1)
         Dim samples = CInt(44100 * seconds)
         Using w As New BinaryWriter(File.Create(path))
             w.Write("RIFF".ToCharArray()) : w.Write(36 + samples * 4) : w.Write("WAVEfmt ".ToCharArray())
@@ -59,7 +67,7 @@ Public Class CDRipperEncoderTests
             w.Write("data".ToCharArray()) : w.Write(samples * 4)
             For i = 0 To samples - 1
                 Dim v = CShort(8000 * Math.Sin(2 * Math.PI * 440 * i / 44100))
-                w.Write(v) : w.Write(v)
+                w.Write(v) : w.Write(CShort(v * right))
             Next
         End Using
     End Sub
@@ -89,24 +97,6 @@ Public Class CDRipperEncoderTests
 
     Private Shared Function Field(form As MainForm, name As String) As Object
         Return GetType(MainForm).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form)
-    End Function
-
-    ''' <summary>
-    ''' The rows GetCDTracks makes from the drive's Track*.cda entries, which no folder holds here:
-    ''' one CreateRipperListViewItem row per track of the identified disc.
-    ''' </summary>
-    Private Shared Function ListTracks(form As MainForm) As ListView
-        Dim list = Find(Of ListView)(form, "ListViewRipper")
-        Dim entry As New Virtual.FreeDB.CDEntry()
-        Dim freedb = CType(Field(form, "_FreeDB"), Virtual.FreeDB.FreeDBHelper)
-        Dim result As Virtual.FreeDB.QueryResult = Nothing
-        freedb.Query(DiscId, result, Nothing)
-        freedb.Read(result, entry)
-        Dim create = GetType(MainForm).GetMethod("CreateRipperListViewItem", BindingFlags.NonPublic Or BindingFlags.Instance)
-        For i = 0 To entry.NumberOfTracks - 1
-            list.Items.Add(CType(create.Invoke(form, {"Track0" & (i + 1) & ".cda", i, entry}), ListViewItem))
-        Next
-        Return list
     End Function
 
     <Test>
@@ -176,13 +166,17 @@ Public Class CDRipperEncoderTests
 
     <Test>
     Public Sub IdentifiesTheDiscFromTheSiteFolder()
-        Using form = Open()
-            Item(form, "ToolStripButtonIdentifyTracks").PerformClick()
-            Assert.That(Find(Of TextBox)(form, "TextBoxAlbumArtist").Text, [Is].EqualTo("Test Artist"))
-            Assert.That(Find(Of TextBox)(form, "TextBoxAlbumTitle").Text, [Is].EqualTo("Test Album"))
-            Assert.That(Find(Of TextBox)(form, "TextBoxDiskID").Text, [Is].EqualTo(DiscId))
-            Assert.That(Find(Of TextBox)(form, "TextBoxNumberOfTracks").Text, [Is].EqualTo("2"))
-        End Using
+        ' On the first start and on a second one, after the close has saved the settings.
+        For Each start In {1, 2}
+            Using form = Open()
+                Item(form, "ToolStripButtonIdentifyTracks").PerformClick()
+                Assert.That(Find(Of TextBox)(form, "TextBoxAlbumArtist").Text, [Is].EqualTo("Test Artist"), "start " & start)
+                Assert.That(Find(Of TextBox)(form, "TextBoxAlbumTitle").Text, [Is].EqualTo("Test Album"))
+                Assert.That(Find(Of TextBox)(form, "TextBoxDiskID").Text, [Is].EqualTo(DiscId))
+                Assert.That(Find(Of TextBox)(form, "TextBoxNumberOfTracks").Text, [Is].EqualTo("2"))
+                form.Close()
+            End Using
+        Next
     End Sub
 
     <Test>
@@ -208,7 +202,7 @@ Public Class CDRipperEncoderTests
     Public Sub PlaysAndStopsTheSelectedTrack()
         Using form = Open()
             Item(form, "ToolStripButtonIdentifyTracks").PerformClick()
-            ListTracks(form).Items(1).Selected = True
+            Find(Of ListView)(form, "ListViewRipper").Items(1).Selected = True
             Dim device = CType(Field(form, "_CDDevice"), Virtual.CDDrive.CDDevice)
             Item(form, "ToolStripButtonPlay").PerformClick()
             Assert.That(device.Status, [Is].EqualTo(Virtual.CDDrive.CDDevice.PlayStatus.Play))
@@ -222,7 +216,7 @@ Public Class CDRipperEncoderTests
     Public Sub RipsTheCheckedTracksAndRefusesToCloseMeanwhile()
         Using form = Open(), closer As New Timer With {.Interval = 1}
             Item(form, "ToolStripButtonIdentifyTracks").PerformClick()
-            For Each row As ListViewItem In ListTracks(form).Items
+            For Each row As ListViewItem In Find(Of ListView)(form, "ListViewRipper").Items
                 row.Checked = True
             Next
             AddHandler closer.Tick, Sub()
@@ -251,7 +245,7 @@ Public Class CDRipperEncoderTests
                        End Sub
         Using form = Open()
             Item(form, "ToolStripButtonIdentifyTracks").PerformClick()
-            ListTracks(form).Items(1).Selected = True
+            Find(Of ListView)(form, "ListViewRipper").Items(1).Selected = True
             Item(form, "ToolStripButtonRipTo").PerformClick()
         End Using
         Assert.That(proposed, [Is].EqualTo("Test Artist - Second-Song.wav"))
@@ -265,7 +259,7 @@ Public Class CDRipperEncoderTests
     <Test>
     Public Sub EncodesTheRippedWavesToMp3AndDeletesThem()
         Dim wave = Path.Combine(_ripped, "Test Artist - First Song.wav")
-        WriteTrack(wave, 1)
+        WriteTrack(wave, 1, right:=0)
         Using form = Open()
             Item(form, "ToolStripButtonMode").PerformClick()
             Dim list = Find(Of ListView)(form, "ListViewRipper")
@@ -281,6 +275,13 @@ Public Class CDRipperEncoderTests
         Assert.That(mp3(1) And &HFE, [Is].EqualTo(&HFA))
         Assert.That(mp3(2) >> 4, [Is].EqualTo(11))
         Assert.That(File.Exists(wave), [Is].False)
+        ' The tone was in the left channel only, and stays there.
+        Dim decoded = Path.Combine(_root, "decoded.wav")
+        Process.Start(New ProcessStartInfo("lame", "--quiet --decode """ & Path.Combine(_encoded, "Test Artist - First Song.mp3") & """ " & decoded) With {.UseShellExecute = False}).WaitForExit()
+        Dim pcm = File.ReadAllBytes(decoded)
+        Dim rms = Function(channel As Integer) Math.Sqrt(Enumerable.Range(0, (pcm.Length - 44) \ 4).Average(Function(i) (BitConverter.ToInt16(pcm, 44 + i * 4 + channel * 2) / 32768.0) ^ 2))
+        Assert.That(rms(0), [Is].GreaterThan(0.1))
+        Assert.That(rms(1), [Is].LessThan(0.001))
     End Sub
 
     <Test>
