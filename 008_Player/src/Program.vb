@@ -107,10 +107,12 @@ Friend Module Program
     ''' <summary>
     ''' The current process matches its own name, so a count above one means another copy is
     ''' running. The match is exact, so a copy started from a renamed executable is not counted.
+    ''' Only the processes of that name are asked for: Mono reads a name when it is asked, and a
+    ''' stranger process that exits meanwhile would throw.
     ''' </summary>
     Private Function CheckForDuplicateProcess(ByVal processName As String) As Boolean
         Dim x As Integer
-        Dim p() As Process = System.Diagnostics.Process.GetProcesses
+        Dim p() As Process = System.Diagnostics.Process.GetProcessesByName(processName)
         Dim p1 As Process
 
         'Get number of processes.
