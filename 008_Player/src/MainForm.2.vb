@@ -51,6 +51,10 @@ Partial Friend Class MainForm
 
     Private Sub MainForm_Load(sender As Object, e As System.EventArgs) Handles Me.Load
 
+        ' Mono runs Load again when the hidden form is shown again; the players made below mark
+        ' that this one-time work has run.
+        If _MediaPlayer1 IsNot Nothing Then Exit Sub
+
         Try
 
             ' Set the Program Priority

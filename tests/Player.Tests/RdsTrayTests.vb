@@ -35,13 +35,19 @@ Public Class RdsTrayTests
         Station.Build(weatherValid:=False)
         g_SoundPlayer.MinToNotifyArea = True
         g_SoundPlayer.CloseToNotifyArea = True
-        Station.Playlist(Song("One", 30), Song("Two", 30))
+        Station.Playlist(Song("One", 4), Song("Two", 30))
+        Dim rows As Integer
         Using form As New MainForm()
-            Dim steps = Station.Script(form, 10,
+            Dim steps = Station.Script(form, 15,
                 [Step](Function() Logged("One") = 1, Sub() form.Close()),
                 [Step](Function() form.NotifyIconTray.Visible AndAlso Not form.ShowInTaskbar, Sub() form.ContextMenuTrayShow.PerformClick()),
-                [Step](Function() form.ShowInTaskbar AndAlso form.WindowState = FormWindowState.Normal))
-            Assert.That(steps, [Is].EqualTo(3))
+                [Step](Function() form.ShowInTaskbar AndAlso form.WindowState = FormWindowState.Normal),
+                [Step](Function()
+                           rows = form.ListViewPlaylist.Items.Count
+                           Return Logged("Two") = 1
+                       End Function))
+            Assert.That(steps, [Is].EqualTo(4), "playback goes on through the return")
         End Using
+        Assert.That(rows, [Is].EqualTo(2), "the list is as it was")
     End Sub
 End Class
