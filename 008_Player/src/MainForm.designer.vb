@@ -1385,7 +1385,7 @@ Partial Class MainForm
         Me.LabelTemperature.Location = New System.Drawing.Point(239, 28)
         Me.LabelTemperature.Name = "LabelTemperature"
         Me.LabelTemperature.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.LabelTemperature.Size = New System.Drawing.Size(100, 19)
+        Me.LabelTemperature.Size = New System.Drawing.Size(100, 23)
         Me.LabelTemperature.TabIndex = 50
         Me.LabelTemperature.Tag = ""
         Me.LabelTemperature.Text = "100.9°F"
@@ -1401,7 +1401,7 @@ Partial Class MainForm
         Me.LabelTime.Location = New System.Drawing.Point(11, 28)
         Me.LabelTime.Name = "LabelTime"
         Me.LabelTime.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.LabelTime.Size = New System.Drawing.Size(137, 19)
+        Me.LabelTime.Size = New System.Drawing.Size(137, 23)
         Me.LabelTime.TabIndex = 47
         Me.LabelTime.Tag = ""
         Me.LabelTime.Text = "12:00:00 AM"
