@@ -894,7 +894,7 @@ Partial Class MainForm
                     ' Is player 1 playing?
                     ' Does player 1 have less time remaining than the overlap for that play?
                     ' Is so, start playing player 2
-                    If g_ListViewIndex > ListViewPlaylist.Items.Count - 1 Then
+                    If g_ListViewIndex >= ListViewPlaylist.Items.Count - 1 Then
 
                         ' Sleep system
                         Thread.Sleep(100)
@@ -947,7 +947,7 @@ Partial Class MainForm
                     ' Is player 2 playing?
                     ' Does player 2 have less time remaining than the overlap for that play?
                     ' Is so, start playing player 1
-                    If g_ListViewIndex > ListViewPlaylist.Items.Count - 1 Then
+                    If g_ListViewIndex >= ListViewPlaylist.Items.Count - 1 Then
 
                         ' Sleep system
                         Thread.Sleep(100)
