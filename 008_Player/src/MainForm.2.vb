@@ -94,6 +94,10 @@ Partial Friend Class MainForm
 
             SetOptions()
 
+            ' A temperature row of the first playlist needs the temperature before the main loop
+            ' reads it.
+            ReadWeather.ReadTWCWeather()
+
             ' Set the default display length
             g_DisplayLength = 120
 

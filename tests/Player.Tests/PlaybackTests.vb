@@ -23,17 +23,21 @@ Public Class PlaybackTests
                                                If played.LastOrDefault() <> form.StatusLabelFileName.Text Then played.Add(form.StatusLabelFileName.Text)
                                                headers.Add(form.LabelPlayer1Header.Text.Trim() & ": " & form.LabelTitlePlayer1.Text)
                                                headers.Add(form.LabelPlayer2Header.Text.Trim() & ": " & form.LabelTitlePlayer2.Text)
-                                               Return Station.ProgramLog().Any(Function(line) line = "Three")
+                                               Return Logged("One") = 2
                                            End Function)
-            Assert.That(ok, "the last row was not reached")
+            Assert.That(ok, "the playlist did not start again after its last row")
             Assert.That(form.Text, Does.EndWith("(30 Trial Days Remaining)"))
             Assert.That(form.LabelTime.Text, [Is].Not.Empty)
+            Assert.That(form.LabelTime.Height, [Is].AtLeast(form.LabelTime.PreferredHeight), "the time is tall enough to be drawn")
+            Assert.That(form.LabelTemperature.Height, [Is].AtLeast(form.LabelTemperature.PreferredHeight), "the temperature is tall enough to be drawn")
         End Using
 
         Assert.That(Station.ProgramLog(), [Is].EqualTo({
             "First Playlist Started: " & Date.Now.ToLongDateString() & " " & New Date(Date.Now.Year, Date.Now.Month, Date.Now.Day, Date.Now.Hour, 0, 0).ToShortTimeString(),
             "One", "Announcement: Current Time (Local): " & Date.Now.ToString(Globalization.CultureInfo.CurrentCulture.DateTimeFormat.ShortTimePattern),
-            "Two", "Announcement: Current Temperature: 72 ºF", "Three"}).Using(New TimeLineComparer()))
+            "Two", "Announcement: Current Temperature: 72 ºF", "Three", "One"}).Using(New TimeLineComparer()))
+        ' Running past the last row reloads the playlist.
+        Assert.That(File.ReadAllText(Path.Combine(Station.Root, "Logs", "Error.log")), Does.Contain("Message: Restarted because playlist was too short or user has skipped too many selections."))
         Assert.That(played.Any(Function(file) file.StartsWith(Path.Combine(Station.Root, "Time12"))), "the :Time12 row played this minute's file")
         Assert.That(played, Has.Member(Path.Combine(Station.Root, "Fahrenheit") & "\72.wav"))
         Assert.That(headers, Has.Member("Player 1 - Now Playing: One").And.Member("Player 1 - Now Playing: Two").And.Member("Player 2 - Now Playing: 72"))
@@ -58,6 +62,16 @@ Public Class PlaybackTests
                                   End Function)
         End Using
         Assert.That(played, Has.Member(Path.Combine(Station.Root, "Fahrenheit") & "\00.wav").And.No.Member(Path.Combine(Station.Root, "Fahrenheit") & "\72.wav"))
+    End Sub
+
+    <Test>
+    Public Sub ATemperatureRowNearTheTopOfTheFirstPlaylistPlays()
+        Station.Build(weatherValid:=True, temperature:="65")
+        Wav(Path.Combine(Station.Root, "Fahrenheit", "65.wav"), 1)
+        Station.Playlist(Song("One", 1), Special(":Fahrenheit"), Song("Two", 1))
+        Using form As New MainForm()
+            Assert.That(Station.Run(form, 10, Function() Logged("Two") = 1), "the rows after the temperature did not play")
+        End Using
     End Sub
 
     <Test>
