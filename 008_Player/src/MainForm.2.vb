@@ -51,6 +51,10 @@ Partial Friend Class MainForm
 
     Private Sub MainForm_Load(sender As Object, e As System.EventArgs) Handles Me.Load
 
+        ' Mono runs Load again when the hidden form is shown again; the players made below mark
+        ' that this one-time work has run.
+        If _MediaPlayer1 IsNot Nothing Then Exit Sub
+
         Try
 
             ' Set the Program Priority
@@ -89,6 +93,10 @@ Partial Friend Class MainForm
             End Try
 
             SetOptions()
+
+            ' A temperature row of the first playlist needs the temperature before the main loop
+            ' reads it.
+            ReadWeather.ReadTWCWeather()
 
             ' Set the default display length
             g_DisplayLength = 120
