@@ -98,18 +98,13 @@ Module Program
 
     ''' <summary>
     ''' Counts processes with the same name on the local machine, across all sessions. The current
-    ''' process is one of them, so more than one means another copy. Matching is by exact,
-    ''' case-sensitive name, so any program with the same executable name also counts.
+    ''' process is one of them, so more than one means another copy. Matching is by name,
+    ''' ignoring case, so any program with the same executable name also counts.
     ''' </summary>
     Private Function CheckForDuplicateProcess(ByVal processName As String) As Boolean
 
-        Dim Count As Integer
-
-        For Each Process As Diagnostics.Process In Diagnostics.Process.GetProcesses()
-            If Process.ProcessName.ToString().Equals(processName) Then
-                Count += 1
-            End If
-        Next
+        ' GetProcessesByName skips a process that exits while the names are read.
+        Dim Count As Integer = Diagnostics.Process.GetProcessesByName(processName).Length
 
         If Count > 1 Then
             Return True
