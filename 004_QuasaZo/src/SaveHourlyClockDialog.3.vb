@@ -47,6 +47,8 @@ Partial Friend Class SaveHourlyClockDialog
          ButtonClose.Enabled = True
          Return
       End If
+      ' The toolbar Save and Next/Back work on the clock saved last.
+      LastFileOpened = clockFileName
       If IsFileDefaultClock(clockFileName) Then
          ' default clock
          _PreviousEnabled = False

@@ -36,6 +36,31 @@ Public Class ManagerTests
     End Sub
 
     <Test>
+    Public Sub SaveAndNextAfterSaveAsHourlyClockWorkOnThatClock()
+        For Each f In Directory.GetFiles(GlobalMembers.ClocksFolder)
+            File.Delete(f)
+        Next
+        File.WriteAllText(Path.Combine(GlobalMembers.ClocksFolder, "Wed0900.clk"), "Music" & vbCrLf)
+        File.WriteAllText(GlobalMembers.DefaultClockFile, "Music" & vbCrLf)
+        GlobalMembers.LastFileOpened = GlobalMembers.DefaultClockFile ' the default clock is open
+        Dim clock = Clocks.CreateInstance()
+        clock.RichTextBoxEdit.Text = "Jingles"
+        Using dialog As New SaveHourlyClockDialog With {.EditText = clock.RichTextBoxEdit.Text}
+            dialog.Show()
+            dialog.CheckBoxTue0800.Checked = True
+            dialog.ButtonSave.PerformClick()
+        End Using
+
+        clock.RichTextBoxEdit.Text = "Jingles" & vbLf & "Music"
+        Global.QuasaZo.My.MyProject.Forms.MainForm.ToolStripButtonSave.PerformClick()
+        Assert.That(File.ReadAllLines(Path.Combine(GlobalMembers.ClocksFolder, "Tue0800.clk")), [Is].EqualTo({"Jingles", "Music"}))
+        Assert.That(File.ReadAllText(GlobalMembers.DefaultClockFile), [Is].EqualTo("Music" & vbCrLf))
+
+        clock.ButtonNext.PerformClick()
+        Assert.That(clock.TextBoxEditHeader.Text, [Is].EqualTo("Wednesday 09:00"))
+    End Sub
+
+    <Test>
     Public Sub BackupCopiesTheDefaultClockTheCategoriesAndTheZippedClocks()
         File.WriteAllText(GlobalMembers.DefaultClockFile, "Music" & vbCrLf)
         File.WriteAllText(GlobalMembers.CategoryFile, "<Categories />")
