@@ -437,7 +437,7 @@ Partial Friend Class CreatePlaylists
 
     Dim days As Integer = Math.Max(PlaylistDays, 1)
     DateTimePickerStartDate.Value = If(UseTodayAsStartDate, Date.Today, LastPlaylistDate.AddDays(1))
-    DateTimePickerStartDate.Enabled = Not UseTodayAsStartDate
+    EnableControls(True)
     DateTimePickerEndDate.Value = DateTimePickerStartDate.Value.AddDays(days - 1)
     _StartDate = DateTimePickerStartDate.Value.Date
     _EndDate = DateTimePickerEndDate.Value.Date

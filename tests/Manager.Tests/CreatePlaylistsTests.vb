@@ -33,16 +33,14 @@ Public Class CreatePlaylistsTests
         GeneratePlaylist.Cancel = False
     End Sub
 
-    ' Runs Create Playlists from the panel, as the user does, for the days given. An error box
-    ' (a failed run) is closed after a while, so that the test fails instead of waiting.
-    Private Shared Sub CreateDays(first As Date, last As Date, Optional done As String = "completed sucessfully", Optional cancelAfter As Integer = 0)
-        Using host As New Form, panel As New CreatePlaylists, watchdog As New Timer With {.Interval = 20000}, canceller As New Timer With {.Interval = Math.Max(cancelAfter, 1)}
-            AddHandler canceller.Tick, Sub()
-                                           canceller.Stop()
-                                           panel.ButtonCancel.PerformClick()
-                                           watchdog.Interval = 500
-                                       End Sub
-            If cancelAfter > 0 Then canceller.Start()
+    ' Runs Create Playlists from the panel, as the user does, for the days given; Cancel is pressed
+    ' when the panel names the playlist cancelAt. An error box (a failed run) is closed after a
+    ' while, so that the test fails instead of waiting.
+    Private Shared Sub CreateDays(first As Date, last As Date, Optional done As String = "completed sucessfully", Optional cancelAt As String = Nothing)
+        Using host As New Form, panel As New CreatePlaylists, watchdog As New Timer With {.Interval = 20000}
+            AddHandler panel.LabelCurrentPlaylist.TextChanged, Sub()
+                                                                   If cancelAt IsNot Nothing AndAlso panel.LabelCurrentPlaylist.Text.Contains(cancelAt) Then panel.ButtonCancel.PerformClick()
+                                                               End Sub
             AddHandler watchdog.Tick, Sub()
                                           For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
                                               If f IsNot host Then f.Close()
@@ -51,6 +49,7 @@ Public Class CreatePlaylistsTests
             watchdog.Start()
             host.Controls.Add(panel)
             host.Show()
+            Assert.That(panel.DateTimePickerEndDate.Enabled, [Is].True)
             panel.CheckBoxUseTodayAsStartDate.Checked = False
             panel.DateTimePickerStartDate.Value = first
             panel.DateTimePickerEndDate.Value = last
@@ -105,8 +104,10 @@ Public Class CreatePlaylistsTests
     <Test>
     Public Sub CancelStopsARunInProgress()
         Dim day = New Date(2031, 3, 4)
-        CreateDays(day, day.AddDays(59), "did not complete", cancelAfter:=2000)
-        Assert.That(Directory.GetFiles(GlobalMembers.PlaylistsFolder, "E*.xml").Length, [Is].GreaterThan(0).And.LessThan(60 * 24))
+        CreateDays(day, day.AddDays(1), "did not complete", cancelAt:="E203103050300")
+        ' The hours before the cancelled one (2031-03-05 03:00) are written, none after it.
+        Dim written = Enumerable.Range(0, 27).Select(Function(h) day.AddHours(h).ToString("'E'yyyyMMddHH'00.xml'"))
+        Assert.That(Directory.GetFiles(GlobalMembers.PlaylistsFolder).Select(Function(f) Path.GetFileName(f)), [Is].EquivalentTo(written))
     End Sub
 
     <Test>
