@@ -76,7 +76,8 @@ Friend NotInheritable Class Settings
         My.Settings.LastSaveFolder = GlobalMembers.LastSaveFolder
         My.Settings.MaximumArtistSelectionAttempts = GlobalMembers.MaximumArtistSelectionAttempts
         My.Settings.MaximumSelectionAttempts = GlobalMembers.MaximumSelectionAttempts
-        My.Settings.PrinterSettings = GlobalMembers.PrinterSettings
+        ' PrinterSettings is not written back (Mono can serialize it neither as Binary nor as Xml, and
+        ' the whole Save would fail): the printer chosen in a print dialog lasts for the session.
         My.Settings.PlaylistDays = GlobalMembers.PlaylistDays
         My.Settings.TimeTolerance = GlobalMembers.TimeTolerance
         My.Settings.UseBalloonTips = GlobalMembers.UseBalloonTips

@@ -18,6 +18,7 @@ Public Class OptionsTests
             main.ToolStripMenuItemDisableStartupCategoryCheck.PerformClick()
             Assert.That(main.ToolStripMenuItemEnableDragAndDrop.Checked And main.ToolStripMenuItemDisableStartupCategoryCheck.Checked, [Is].True)
         End Using
+        GlobalMembers.PrinterSettings = New Printing.PrinterSettings ' as a print dialog's OK leaves it
         Settings.SaveSettings() ' as Exit does
         GlobalMembers.EnableDragAndDrop = False
         GlobalMembers.DisableStartupCategoryCheck = False
