@@ -107,39 +107,31 @@ Public Class PodcastDownloaderTests
         Assert.That(QuasaZo.My.MySettings.Default.FeedDownloadMinute(0), [Is].EqualTo("15"))
         Assert.That(QuasaZo.My.MySettings.Default.FeedActive(0), [Is].EqualTo("True"))
 
-        setup = QuasaZo.My.MyProject.Forms.SetupDialog
-        setup.Show()
-        WhenShown(Function() QuasaZo.My.MyProject.Forms.AddRemoveDialog,
-                  Sub()
-                      With QuasaZo.My.MyProject.Forms.AddRemoveDialog
-                          .ListViewFeeds.Items(0).Selected = True
-                          .ButtonRemoveFeed.PerformClick()
-                          .ButtonCancel.PerformClick()
-                      End With
-                  End Sub)
-        setup.ButtonAddRemoveManageFeed.PerformClick()
-        setup.ButtonOK.PerformClick()
-        QuasaZo.My.MySettings.Default.Reload()
-        Assert.That(QuasaZo.My.MySettings.Default.FeedName.Cast(Of String), [Is].EqualTo({"News"}))
-        Assert.That(QuasaZo.My.MySettings.Default.FeedActive.Cast(Of String), [Is].EqualTo({"True"}))
+        ' A removal dropped by the dialog's Cancel, then one dropped by Setup's Cancel: the feed stays stored.
+        For Each dialogOk In {False, True}
+            setup = QuasaZo.My.MyProject.Forms.SetupDialog
+            setup.Show()
+            WhenShown(Function() QuasaZo.My.MyProject.Forms.AddRemoveDialog,
+                      Sub()
+                          With QuasaZo.My.MyProject.Forms.AddRemoveDialog
+                              .ListViewFeeds.Items(0).Selected = True
+                              .ButtonRemoveFeed.PerformClick()
+                              If dialogOk Then .ButtonOK.PerformClick() Else .ButtonCancel.PerformClick()
+                          End With
+                      End Sub)
+            setup.ButtonAddRemoveManageFeed.PerformClick()
+            If dialogOk Then
+                Assert.That(setup.ListViewPodcasts.Items.Count, [Is].EqualTo(0))
+                setup.ButtonCancel.PerformClick()
+            Else
+                setup.ButtonOK.PerformClick()
+            End If
 
-        setup = QuasaZo.My.MyProject.Forms.SetupDialog
-        setup.Show()
-        WhenShown(Function() QuasaZo.My.MyProject.Forms.AddRemoveDialog,
-                  Sub()
-                      With QuasaZo.My.MyProject.Forms.AddRemoveDialog
-                          .ListViewFeeds.Items(0).Selected = True
-                          .ButtonRemoveFeed.PerformClick()
-                          .ButtonOK.PerformClick()
-                      End With
-                  End Sub)
-        setup.ButtonAddRemoveManageFeed.PerformClick()
-        Assert.That(setup.ListViewPodcasts.Items.Count, [Is].EqualTo(0))
-        setup.ButtonCancel.PerformClick()
-
-        Assert.That(QuasaZo.Program.g_FeedName.Cast(Of String), [Is].EqualTo({"News"}))
-        QuasaZo.My.MySettings.Default.Reload()
-        Assert.That(QuasaZo.My.MySettings.Default.FeedName.Cast(Of String), [Is].EqualTo({"News"}))
+            Assert.That(QuasaZo.Program.g_FeedName.Cast(Of String), [Is].EqualTo({"News"}))
+            QuasaZo.My.MySettings.Default.Reload()
+            Assert.That(QuasaZo.My.MySettings.Default.FeedName.Cast(Of String), [Is].EqualTo({"News"}))
+            Assert.That(QuasaZo.My.MySettings.Default.FeedActive.Cast(Of String), [Is].EqualTo({"True"}))
+        Next
     End Sub
 
     <Test, Order(3)>
