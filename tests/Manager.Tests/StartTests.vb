@@ -48,18 +48,7 @@ Public Class StartTests
     ' stream of short-lived ones) must not fail the start.
     <Test>
     Public Sub TheDuplicateCheckOutlivesProcessesThatExit()
-        Dim check = GetType(Program).GetMethod("CheckForDuplicateProcess", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)
-        Dim until = Date.Now.AddSeconds(1)
-        Dim spawner As New Thread(Sub()
-                                      Do While Date.Now < until
-                                          Process.Start(New ProcessStartInfo("true") With {.UseShellExecute = False}).WaitForExit()
-                                      Loop
-                                  End Sub)
-        spawner.Start()
-        Do While Date.Now < until
-            Assert.That(Sub() check.Invoke(Nothing, {"Manager"}), Throws.Nothing)
-        Loop
-        spawner.Join()
+        AssertTheDuplicateCheckOutlivesExitingProcesses(GetType(Program), "Manager")
     End Sub
 
 End Class

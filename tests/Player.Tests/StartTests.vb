@@ -42,15 +42,6 @@ Public Class StartTests
 
     <Test>
     Public Sub TheDuplicateCheckSurvivesProcessesThatExitMeanwhile()
-        ' Two shells start and end short processes all the time, as on a busy machine.
-        Dim busy = Enumerable.Range(0, 2).Select(Function(i) Process.Start(New ProcessStartInfo("sh", "-c ""while :; do /bin/true; done""") With {.UseShellExecute = False})).ToList()
-        Dim check = GetType(Global.Player.Program).GetMethod("CheckForDuplicateProcess", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)
-        Try
-            For attempt As Integer = 1 To 20
-                Assert.That(Sub() check.Invoke(Nothing, {Process.GetCurrentProcess().ProcessName}), Throws.Nothing)
-            Next
-        Finally
-            busy.ForEach(Sub(p) p.Kill())
-        End Try
+        AssertTheDuplicateCheckOutlivesExitingProcesses(GetType(Global.Player.Program), Process.GetCurrentProcess().ProcessName)
     End Sub
 End Class
