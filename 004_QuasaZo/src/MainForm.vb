@@ -77,6 +77,19 @@ Public Class MainForm
 
     End Sub
 
+    ' The panels shown in SplitContainer1.Panel2, which Controls.Clear() takes out without
+    ' disposing them: disposed when the window closes, before Mono's finalizers would release
+    ' their buffers after the X connection is gone.
+    Private ReadOnly _PanelsShown As New List(Of Control)
+
+    Private Sub SplitContainer1_Panel2_ControlAdded(ByVal sender As Object, ByVal e As ControlEventArgs) Handles SplitContainer1.Panel2.ControlAdded
+        If Not _PanelsShown.Contains(e.Control) Then _PanelsShown.Add(e.Control)
+    End Sub
+
+    Private Sub MainForm_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        _PanelsShown.ForEach(Sub(panel) panel.Dispose())
+    End Sub
+
     Private Sub MainForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
 
         ' The Locations values that Exit writes back (WriteRegistry) are read first.

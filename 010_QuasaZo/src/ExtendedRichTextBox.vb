@@ -25,21 +25,36 @@ Public Class ExtendedRichTextBox
         If charFrom >= charTo Then Return charTo
         If _PageFormat Is Nothing Then
             _PageFormat = New StringFormat(StringFormat.GenericTypographic)
-            _PageFormat.FormatFlags = _PageFormat.FormatFlags Or StringFormatFlags.LineLimit Or StringFormatFlags.MeasureTrailingSpaces
+            _PageFormat.FormatFlags = _PageFormat.FormatFlags Or StringFormatFlags.LineLimit Or StringFormatFlags.MeasureTrailingSpaces Or StringFormatFlags.NoClip
         End If
         Dim pageText As String = Text.Substring(charFrom, charTo - charFrom)
         Dim margins As RectangleF = e.MarginBounds
         Dim pageFont As Font = FontAt(charFrom)
         Dim charsFitted As Integer
         Dim linesFilled As Integer
+        Dim pageState As Drawing2D.GraphicsState = e.Graphics.Save()
+        ' Mono's printing hands over the Graphics of a PostScript page (it has no pixels, so no
+        ' visible bounds), which draws and measures text in the screen's pixels, each drawn as one
+        ' point, and would clip it to the layout rectangle scaled once more (hence NoClip; LineLimit
+        ' keeps to whole lines). Drawn at 72 / dpi, a pixel is 1/dpi inch again, and the margins (in
+        ' hundredths of an inch) are turned into pixels.
+        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso e.Graphics.VisibleClipBounds.IsEmpty Then
+            Dim dpi As Single
+            Using screen As Graphics = CreateGraphics()
+                dpi = screen.DpiX
+            End Using
+            e.Graphics.ScaleTransform(72 / dpi, 72 / dpi)
+            margins = New RectangleF(margins.X * dpi / 100, margins.Y * dpi / 100, margins.Width * dpi / 100, margins.Height * dpi / 100)
+        End If
         e.Graphics.MeasureString(pageText, pageFont, margins.Size, _PageFormat, charsFitted, linesFilled)
-        ' A page that takes nothing would never end the print run.
-        If charsFitted < 1 Then Return charTo
-        If Not measureOnly Then
+        If charsFitted > 0 AndAlso Not measureOnly Then
             Using brush As New SolidBrush(ForeColor)
                 e.Graphics.DrawString(pageText.Substring(0, charsFitted), pageFont, brush, margins, _PageFormat)
             End Using
         End If
+        e.Graphics.Restore(pageState)
+        ' A page that takes nothing would never end the print run.
+        If charsFitted < 1 Then Return charTo
         Return charFrom + charsFitted
     End Function
 

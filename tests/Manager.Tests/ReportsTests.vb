@@ -1,8 +1,10 @@
 Imports System.Drawing.Printing
 Imports System.Reflection
+Imports System.Runtime.InteropServices
+Imports System.Text.RegularExpressions
 
 ' Issue 7, job 6: the artist, selection and category reports over a day of playlists; the artist
-' report saved as text and printed (no printer here: Mono's preview controller runs the pages).
+' report saved as text and printed (on a PostScript page as Mono's printing makes it).
 <TestFixture>
 Public Class ReportsTests
 
@@ -60,8 +62,26 @@ Public Class ReportsTests
         Assert.That(Report(New CreateCategoryReport), Does.Contain("Music"))
     End Sub
 
+    <DllImport("gdiplus")>
+    Private Shared Function GdipGetPostScriptGraphicsContext(file As String, width As Integer, height As Integer, dpiX As Double, dpiY As Double, ByRef graphics As IntPtr) As Integer
+    End Function
+
+    <DllImport("gdiplus")>
+    Private Shared Function GdipGetPostScriptSavePage(graphics As IntPtr) As Integer
+    End Function
+
+    ' The text of a PostScript file, by ghostscript's txtwrite device.
+    Private Shared Function Ghostscript(file As String, options As String) As String
+        Using gs = Process.Start(New ProcessStartInfo("gs", "-q -dNOPAUSE -dBATCH -sDEVICE=txtwrite " & options & " -sOutputFile=- " & file) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Return gs.StandardOutput.ReadToEnd()
+        End Using
+    End Function
+
     <Test>
     Public Sub TheArtistReportIsSavedAsTextAndPrinted()
+        ' A long report: 100 more artists in one more hour of the day.
+        File.WriteAllText(Path.Combine(GlobalMembers.PlaylistsFolder, _day.AddHours(5).ToString("'E'yyyyMMddHH'00'") & ".xml"),
+                          "<Playlist>" & String.Concat(Enumerable.Range(100, 100).Select(Function(i) "<Selection><Artist>Long Artist " & i & "</Artist></Selection>")) & "</Playlist>")
         Dim panel As New CreateArtistReport, saved = Path.Combine(Path.GetDirectoryName(_music), "report.txt")
         Dim text = Report(panel)
         Using host As New Form, answer As New Timer With {.Interval = 300}
@@ -78,19 +98,29 @@ Public Class ReportsTests
             panel.ToolStripButtonSaveAsTextFile.PerformClick()
             Assert.That(File.ReadAllText(saved), Does.Contain("Artist 1"))
 
-            ' No printer can be had here (Mono's PrintDocument.Print refuses even a preview), so
-            ' the page handler is run as a print would, on a page-sized bitmap: FormatRange lays
-            ' out the report and asks for a second page while text is left.
-            Dim pages = 0
-            Using page As New Bitmap(850, 1100), g = Graphics.FromImage(page)
+            ' No printer is used here: the page handler runs as Mono's printing runs it, on the
+            ' Graphics of a PostScript page (A4, 1-inch margins), which ghostscript reads back.
+            Dim ps = Path.Combine(Path.GetDirectoryName(_music), "report.ps"), native As IntPtr, pages = 0
+            GdipGetPostScriptGraphicsContext(ps, 595, 842, 300, 300, native)
+            Using g = Graphics.FromHdc(native)
                 Dim e As PrintPageEventArgs
                 Do
-                    e = New PrintPageEventArgs(g, New Rectangle(100, 100, 650, 900), New Rectangle(0, 0, 850, 1100), Nothing)
+                    e = New PrintPageEventArgs(g, New Rectangle(100, 100, 627, 969), New Rectangle(0, 0, 827, 1169), Nothing)
                     GetType(CreateArtistReport).GetMethod("PrintDocument1_PrintPage", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(panel, {panel.PrintDocument1, e})
+                    GdipGetPostScriptSavePage(native)
                     pages += 1
                 Loop While e.HasMorePages AndAlso pages < 50
             End Using
-            Assert.That(pages, [Is].InRange(1, 49))
+            Dim printed = Ghostscript(ps, "")
+            Assert.That(pages, [Is].InRange(2, 49))
+            Assert.That(printed, Does.Contain(text.Split({vbLf, vbCr}, StringSplitOptions.None)(0))) ' the title, whole
+            For i = 100 To 199
+                Assert.That(Regex.Matches(printed, "Long Artist " & i).Count, [Is].EqualTo(1), "Long Artist " & i)
+            Next
+            ' The first line at the 1-inch margin (72 pt), in the report's 9 pt.
+            Dim first = Regex.Match(Ghostscript(ps, "-dTextFormat=0"), "<span bbox=""(\d+) \d+ \d+ \d+"" font=""[^""]*"" size=""([\d.]+)""")
+            Assert.That(CDbl(first.Groups(1).Value), [Is].InRange(71, 73))
+            Assert.That(Double.Parse(first.Groups(2).Value, Globalization.CultureInfo.InvariantCulture), [Is].InRange(8.5, 9.5))
         End Using
         panel.Dispose()
     End Sub

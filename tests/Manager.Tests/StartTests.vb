@@ -17,6 +17,12 @@ Public Class StartTests
                                            Dim box = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                                            If box IsNot Nothing Then seen.Add(CStr(box.GetValue(f)))
                                            seen.AddRange(f.Controls.Cast(Of Control).Select(Function(c) c.Text))
+                                           ' In the main window the user opens the artist, then the selection report page.
+                                           If TypeOf f Is MainForm Then
+                                               For Each link In {"LinkLabelCreateArtistReport_LinkClicked", "LinkLabelCreateSelectionReport_LinkClicked"}
+                                                   GetType(MainForm).GetMethod(link, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {Nothing, Nothing})
+                                               Next
+                                           End If
                                            f.Close()
                                        Next
                                    End Sub
@@ -42,6 +48,9 @@ Public Class StartTests
         Assert.That(seen, Has.Member("Initializing... Restart application before use."))
         Assert.That(seen, Has.Some.EndsWith("Manager (30 Trial Days Remaining)"))
         Assert.That(File.Exists(GlobalMembers.CategoryFile), [Is].True)
+        ' The page taken out of the window is disposed as it closes, before Mono's finalizers
+        ' would release its buffers after the X connection is gone.
+        Assert.That(CreateArtistReport.CreateInstance().IsDisposed, [Is].True)
     End Sub
 
     ' The duplicate check reads the names of all processes; one that exits meanwhile (here a
