@@ -214,16 +214,17 @@ Public Class CDRipperEncoderTests
 
     <Test>
     Public Sub RipsTheCheckedTracksAndRefusesToCloseMeanwhile()
-        Using form = Open(), closer As New Timer With {.Interval = 1}
+        Using form = Open()
             Item(form, "ToolStripButtonIdentifyTracks").PerformClick()
             For Each row As ListViewItem In Find(Of ListView)(form, "ListViewRipper").Items
                 row.Checked = True
             Next
-            AddHandler closer.Tick, Sub()
-                                        closer.Stop()
-                                        form.Close()
-                                    End Sub
-            closer.Start()
+            ' Once the status says the first track is being ripped, the user closes the window (a
+            ' message that the rip's own DoEvents takes).
+            Dim status = Find(Of StatusStrip)(form, "StatusStripMain").Items("ToolStripStatusLabelStatus")
+            AddHandler status.TextChanged, Sub()
+                                               If status.Text.StartsWith("Ripping track 1 ") Then form.BeginInvoke(New Action(AddressOf form.Close))
+                                           End Sub
             Item(form, "ToolStripButtonRip").PerformClick()
 
             Assert.That(_user.Messages, Has.Member("Do you want to cancel the current rip?"))

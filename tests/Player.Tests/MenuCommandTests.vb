@@ -8,6 +8,17 @@ Public Class MenuCommandTests
         End Get
     End Property
 
+    ''' <summary>
+    ''' The program's own window, which the dialogs address, is never shown here, so Load never makes
+    ''' its players; its play-state timer, which reads them, is stopped before any message loop runs.
+    ''' Left running, it threw once, from whichever window's DoEvents came next (now and then the
+    ''' playlist load of a test's player, which then played nothing).
+    ''' </summary>
+    <SetUp>
+    Public Sub StopTheHiddenWindowsPlayStateTimer()
+        Main.TimerPlayState.Stop()
+    End Sub
+
     <TearDown>
     Public Sub RemoveStation()
         Station.Remove()
