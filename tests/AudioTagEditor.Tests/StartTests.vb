@@ -56,7 +56,8 @@ End Class
 
 ''' <summary>
 ''' Acts as the user at the Registration window: once Registration.exe is up (Loaded and the trial
-''' days written) it presses Continue, which clears Loaded, and the window is closed.
+''' days written) it presses Continue: the window is closed (Registration.exe has exited), and
+''' only then is Loaded cleared, so the program goes on with no Registration window left to vanish.
 ''' </summary>
 Friend Class RegistrationUser
     Implements IDisposable
@@ -78,11 +79,12 @@ Friend Class RegistrationUser
                 _SeenLoaded = True
                 Exit Sub
             End If
+            For Each child As Process In Children()
+                child.Kill()
+                child.WaitForExit()
+            Next
             key.SetValue("Loaded", "False")
         End Using
-        For Each child As Process In Children()
-            child.Kill()
-        Next
         _Timer.Stop()
     End Sub
 

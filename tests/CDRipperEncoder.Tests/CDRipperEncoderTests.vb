@@ -111,9 +111,10 @@ Public Class CDRipperEncoderTests
                     Dim key = Registry.CurrentUser.CreateSubKey("Software\System Software\Quartz\DJP3")
                     If CStr(key.GetValue("Loaded")) = "True" AndAlso shown = Date.MaxValue Then shown = Date.Now
                     If Date.Now - shown > TimeSpan.FromSeconds(2) Then
-                        ' Continue at the Registration window a moment after it shows, then that window ends.
-                        key.SetValue("Loaded", "False")
+                        ' Continue at the Registration window a moment after it shows: that window
+                        ' ends, and once it has exited Loaded goes back to False.
                         EndRegistration()
+                        key.SetValue("Loaded", "False")
                         shown = Date.MaxValue
                     End If
                     ' The warning comes from Load; the window is closed a moment after it (or after 15 s).
@@ -134,7 +135,7 @@ Public Class CDRipperEncoderTests
         Assert.That(title, Does.EndWith("CD Ripper / Encoder (30 Trial Days Remaining)"))
     End Sub
 
-    ''' <summary>Ends the Registration.exe that the start launched: a child of this process.</summary>
+    ''' <summary>Ends the Registration.exe that the start launched (a child of this process) and waits until it has exited.</summary>
     Private Shared Sub EndRegistration()
         Dim parent = Process.GetCurrentProcess().Id.ToString()
         For Each folder In Directory.GetDirectories("/proc")
@@ -143,7 +144,9 @@ Public Class CDRipperEncoderTests
                 Try
                     Dim stat = File.ReadAllText(Path.Combine(folder, "stat"))
                     If stat.Substring(stat.LastIndexOf(")"c) + 2).Split(" "c)(1) = parent AndAlso File.ReadAllText(Path.Combine(folder, "cmdline")).Contains("Registration.exe") Then
-                        Process.GetProcessById(id).Kill()
+                        Dim registration = Process.GetProcessById(id)
+                        registration.Kill()
+                        registration.WaitForExit()
                     End If
                 Catch ex As Exception When TypeOf ex Is IOException OrElse TypeOf ex Is ArgumentException OrElse TypeOf ex Is InvalidOperationException OrElse TypeOf ex Is ComponentModel.Win32Exception
                 End Try

@@ -6,7 +6,8 @@ Friend Module TrialStart
 
     ''' <summary>
     ''' Once the Registration.exe this process started has loaded (Loaded and the trial days
-    ''' written), presses Continue as the user does (Loaded goes back to False) and closes it.
+    ''' written), presses Continue as the user does: closes it, and once it has exited sets Loaded
+    ''' back to False, so the program goes on with no Registration window left to vanish.
     ''' </summary>
     Friend Function ContinueAtRegistration() As Thread
         Dim parent = Process.GetCurrentProcess().Id
@@ -20,10 +21,13 @@ Friend Module TrialStart
                                        Thread.Sleep(200)
                                    Loop
                                    Thread.Sleep(1500)
+                                   Children(parent, "Registration").ForEach(Sub(p)
+                                                                                p.Kill()
+                                                                                p.WaitForExit()
+                                                                            End Sub)
                                    Using key = Registry.CurrentUser.CreateSubKey(licence) ' closed, or Mono keeps this process's copy
                                        key.SetValue("Loaded", "False")
                                    End Using
-                                   Children(parent, "Registration").ForEach(Sub(p) p.Kill())
                                End Sub)
         user.Start()
         Return user

@@ -5,8 +5,8 @@ Imports System.Threading
 Public Class StartTests
 
     ' Runs Program.Main as the user starts the Manager: at the Registration window the user
-    ' presses Continue once it has loaded (Loaded back to False) and the window is closed; every
-    ' window of the Manager is read and closed. Returns the titles and texts seen.
+    ' presses Continue once it has loaded (the window is closed, then Loaded goes back to False);
+    ' every window of the Manager is read and closed. Returns the titles and texts seen.
     Private Shared Function Start() As List(Of String)
         Dim user = ContinueAtRegistration()
         Dim seen As New List(Of String)
