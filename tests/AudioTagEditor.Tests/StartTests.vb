@@ -79,31 +79,11 @@ Friend Class RegistrationUser
                 _SeenLoaded = True
                 Exit Sub
             End If
-            For Each child As Process In Children()
-                child.Kill()
-                child.WaitForExit()
-            Next
+            EndRegistration()
             key.SetValue("Loaded", "False")
         End Using
         _Timer.Stop()
     End Sub
-
-    ''' <summary>The Registration.exe processes this test process started.</summary>
-    Private Shared Function Children() As List(Of Process)
-        Dim result As New List(Of Process)
-        Dim self As Integer = Process.GetCurrentProcess().Id
-        For Each folder As String In Directory.GetDirectories("/proc")
-            Dim id As Integer
-            If Not Integer.TryParse(Path.GetFileName(folder), id) Then Continue For
-            Try
-                Dim stat As String = File.ReadAllText(folder & "/stat")
-                Dim parent As Integer = CInt(stat.Substring(stat.LastIndexOf(")"c) + 2).Split(" "c)(1))
-                If parent = self AndAlso File.ReadAllText(folder & "/cmdline").Contains("Registration.exe") Then result.Add(Process.GetProcessById(id))
-            Catch ex As IOException
-            End Try
-        Next
-        Return result
-    End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
         _Timer.Dispose()

@@ -135,25 +135,6 @@ Public Class CDRipperEncoderTests
         Assert.That(title, Does.EndWith("CD Ripper / Encoder (30 Trial Days Remaining)"))
     End Sub
 
-    ''' <summary>Ends the Registration.exe that the start launched (a child of this process) and waits until it has exited.</summary>
-    Private Shared Sub EndRegistration()
-        Dim parent = Process.GetCurrentProcess().Id.ToString()
-        For Each folder In Directory.GetDirectories("/proc")
-            Dim id As Integer
-            If Integer.TryParse(Path.GetFileName(folder), id) Then
-                Try
-                    Dim stat = File.ReadAllText(Path.Combine(folder, "stat"))
-                    If stat.Substring(stat.LastIndexOf(")"c) + 2).Split(" "c)(1) = parent AndAlso File.ReadAllText(Path.Combine(folder, "cmdline")).Contains("Registration.exe") Then
-                        Dim registration = Process.GetProcessById(id)
-                        registration.Kill()
-                        registration.WaitForExit()
-                    End If
-                Catch ex As Exception When TypeOf ex Is IOException OrElse TypeOf ex Is ArgumentException OrElse TypeOf ex Is InvalidOperationException OrElse TypeOf ex Is ComponentModel.Win32Exception
-                End Try
-            End If
-        Next
-    End Sub
-
     <Test>
     Public Sub ListsTheDriveAndLoadsAndEjectsTheDisc()
         Using form = Open()

@@ -10,7 +10,6 @@ Friend Module TrialStart
     ''' back to False, so the program goes on with no Registration window left to vanish.
     ''' </summary>
     Friend Function ContinueAtRegistration() As Thread
-        Dim parent = Process.GetCurrentProcess().Id
         Dim licence = "Software\System Software\Quartz\DJP3"
         Dim user As New Thread(Sub()
                                    Dim deadline = Date.Now.AddSeconds(40)
@@ -21,10 +20,7 @@ Friend Module TrialStart
                                        Thread.Sleep(200)
                                    Loop
                                    Thread.Sleep(1500)
-                                   Children(parent, "Registration").ForEach(Sub(p)
-                                                                                p.Kill()
-                                                                                p.WaitForExit()
-                                                                            End Sub)
+                                   EndRegistration()
                                    Using key = Registry.CurrentUser.CreateSubKey(licence) ' closed, or Mono keeps this process's copy
                                        key.SetValue("Loaded", "False")
                                    End Using
@@ -32,6 +28,14 @@ Friend Module TrialStart
         user.Start()
         Return user
     End Function
+
+    ''' <summary>Ends the Registration.exe this process started, as its window closes, and waits until it has exited.</summary>
+    Friend Sub EndRegistration()
+        Children(Process.GetCurrentProcess().Id, "Registration").ForEach(Sub(registration)
+                                                                             registration.Kill()
+                                                                             registration.WaitForExit()
+                                                                         End Sub)
+    End Sub
 
     ''' <summary>Processes running name.exe started by the given one (Linux /proc; Mono names them mono-sgen).</summary>
     Friend Function Children(parent As Integer, name As String) As List(Of Process)
