@@ -7,7 +7,7 @@ Module InitializeApp
     Public Sub InitApp()
         g_Company = My.Application.Info.CompanyName
         g_Product = My.Application.Info.ProductName
-        g_Version = My.Application.Info.Version.Major & "." & My.Application.Info.Version.Minor & My.Application.Info.Version.Revision
+        g_Version = My.Application.Info.Version.Major & "." & My.Application.Info.Version.Minor & "." & My.Application.Info.Version.Revision
     End Sub
 
 End Module
