@@ -4,6 +4,8 @@
 ''' </summary>
 Public Class AlbumArtForm
 
+    Private _AlbumArtStream As System.IO.MemoryStream = Nothing
+
     Private Sub AlbumArtForm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Every close reports OK, so the caller gets the same result whether the window is closed
         ' by its title bar button, Escape or Enter.
@@ -19,6 +21,16 @@ Public Class AlbumArtForm
 
 
     Private Sub AlbumArtForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' The picture of the last showing is released before this file's picture is read.
+        If PictureBoxAlbumArt.Image IsNot Nothing Then
+            Dim oldImage As System.Drawing.Image = PictureBoxAlbumArt.Image
+            PictureBoxAlbumArt.Image = Nothing
+            oldImage.Dispose()
+        End If
+        If _AlbumArtStream IsNot Nothing Then
+            _AlbumArtStream.Dispose()
+            _AlbumArtStream = Nothing
+        End If
 
         Try
             'Get Album Art
@@ -67,6 +79,7 @@ Public Class AlbumArtForm
                             PictureBoxAlbumArt.Visible = False
                         End If
                     End If
+                    _AlbumArtStream = stream
                 Catch ex As Exception
                     If stream IsNot Nothing Then
                         stream.Dispose()
