@@ -159,6 +159,7 @@ Partial Public Class MainForm
             Dim msgBox As MsgBoxResult
             msgBox = MessageBox.Show("An error has occurred in Tag Editor. The system returned the following information:" & ex.Message & vbNewLine & vbNewLine & _
                     "Click ""OK"" to ignore, ""Cancel"" to close the application.", CompanyInfo.g_DisplayProductTitle & " Tag Editor", MessageBoxButtons.OKCancel, MessageBoxIcon.Error)
+            If msgBox = MsgBoxResult.Cancel Then Application.Exit()
         End Try
     End Sub
     Private Sub ButtonSave_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ButtonSaveTag.Click
@@ -342,10 +343,10 @@ Partial Public Class MainForm
         Dim NewString As String, Temp() As String
 
         NewString = Path.GetFileNameWithoutExtension(g_FileName)
-        ' Text from " [" onward is dropped, then "~c" is removed wherever it occurs. "Blue Sun -
+        ' Text from " [" onward is dropped, then a trailing "~c" is removed. "Blue Sun -
         ' Dawn [live]~c" becomes "Blue Sun - Dawn".
         If NewString.Contains(" [") Then NewString = NewString.Substring(0, NewString.IndexOf(" ["))
-        If NewString.Contains("~c") Then NewString = NewString.Replace("~c", "")
+        If NewString.EndsWith("~c") Then NewString = NewString.Substring(0, NewString.Length - 2)
 
         ' A single hyphen always means artist - title, whatever the options say. With more
         ' hyphens, the options are tried in this order, and if none is set the fields stay as they
@@ -424,7 +425,7 @@ Partial Public Class MainForm
                     fileName = folderPath & "\" & trackDigit & " - " & fileName & ext
                 ElseIf _AssumeArtistTitleTrack Then
                     fileName = folderPath & "\" & fileName & " - " & trackDigit & ext
-                ElseIf _AssumeArtistTitle Then
+                Else
                     fileName = folderPath & "\" & fileName & ext
                 End If
             Else
@@ -542,6 +543,10 @@ Partial Public Class MainForm
             ' exceptions.
             If Not String.IsNullOrEmpty(error_) Then
                 MessageBox.Show("Unable to remove picture from """ & Path.GetFileName(g_FileName) & """" & vbNewLine & "Additional information: " & error_, CompanyInfo.g_DisplayProductTitle & " Tag Editor", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End If
+            If ReadOnlyFile = True AndAlso Not String.IsNullOrEmpty(error_) AndAlso File.Exists(currentFile) _
+                AndAlso (File.GetAttributes(currentFile) And FileAttributes.ReadOnly) <> FileAttributes.ReadOnly Then
+                File.SetAttributes(currentFile, File.GetAttributes(currentFile) Or FileAttributes.ReadOnly)
             End If
         End Try
     End Sub
