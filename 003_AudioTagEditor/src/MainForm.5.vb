@@ -8,6 +8,9 @@ Imports System.Management
 
 Partial Public Class MainForm
 
+    Private _AlbumArtImage As Drawing.Image
+    Private _AlbumArtStream As MemoryStream
+
 #Region "Event Handlers"
 
     'Populate tag info when item is selected
@@ -109,13 +112,17 @@ Partial Public Class MainForm
                             If Genie.ID3V2GetPictures > 0 Then
                                 ' Image.FromStream needs its stream to stay open for the life of
                                 ' the Image, so on success this stream is left open for
-                                ' PictureBoxAlbumArt to use. It is disposed only in the Catch
-                                ' below.
+                                ' PictureBoxAlbumArt to use. It is disposed in the Catch
+                                ' below, or when the next picture replaces it.
                                 ImageStream = New MemoryStream(Genie.ID3V2GetPictureArray(1))
                                 Image = Drawing.Image.FromStream(ImageStream, True)
 
                                 Try
                                     PictureBoxAlbumArt.Image = Image
+                                    If Not _AlbumArtImage Is Nothing Then _AlbumArtImage.Dispose()
+                                    If Not _AlbumArtStream Is Nothing Then _AlbumArtStream.Dispose()
+                                    _AlbumArtImage = Image
+                                    _AlbumArtStream = ImageStream
                                     EnableAlbumArt(True)
 
                                 Catch ex As Exception
@@ -133,6 +140,10 @@ Partial Public Class MainForm
 
                             Try
                                 PictureBoxAlbumArt.Image = Image
+                                If Not _AlbumArtImage Is Nothing Then _AlbumArtImage.Dispose()
+                                If Not _AlbumArtStream Is Nothing Then _AlbumArtStream.Dispose()
+                                _AlbumArtImage = Image
+                                _AlbumArtStream = ImageStream
                                 EnableAlbumArt(True)
 
                             Catch ex As Exception
@@ -142,9 +153,8 @@ Partial Public Class MainForm
                             EnableAlbumArt(False)
                         End If
                     Catch ex As Exception
-                        ' This is the only place the picture stream is disposed. It is reached
-                        ' when the picture data cannot be read as an image, because FromStream
-                        ' throws on invalid data.
+                        ' A stream whose data cannot be read as an image is disposed here at once,
+                        ' because FromStream throws on invalid data.
                         If Not ImageStream Is Nothing Then ImageStream.Dispose()
 
                     End Try
