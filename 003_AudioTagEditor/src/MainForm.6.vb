@@ -13,6 +13,7 @@ Partial Public Class MainForm
     Private Sub GetFiles(ByVal folder As String)
 
         Dim AudioFormat As AudioFormats
+        Dim bUpdating As Boolean
 
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -42,6 +43,7 @@ Partial Public Class MainForm
             Application.DoEvents()
 
             Me.ListViewObjects.BeginUpdate()
+            bUpdating = True
 
             Me.EnableTextBoxes(False)
             Me.EnableButtons(False)
@@ -208,6 +210,9 @@ Partial Public Class MainForm
 
         Catch ex As Exception
 
+            If bUpdating Then
+                Me.ListViewObjects.EndUpdate()
+            End If
             MessageBox.Show(String.Format("An error occurred in GetFiles: {0}", ex.Message), CompanyInfo.g_DisplayProductTitle & " Tag Editor", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
@@ -744,20 +749,21 @@ Partial Public Class MainForm
                 End If
 
 
-                Dim p As New Process
+                Using p As New Process
 
-                p.StartInfo.FileName = _AudioEditor
-                ' Quoted so a path with spaces reaches the editor as one argument.
-                p.StartInfo.Arguments = " """ & g_FileName & """"
-                p.StartInfo.CreateNoWindow = True
-                p.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
-                p.Start()
+                    p.StartInfo.FileName = _AudioEditor
+                    ' Quoted so a path with spaces reaches the editor as one argument.
+                    p.StartInfo.Arguments = " """ & g_FileName & """"
+                    p.StartInfo.CreateNoWindow = True
+                    p.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
+                    p.Start()
 
-                ' Polls every 500 ms and pumps messages, so the form keeps repainting while the
-                ' editor runs and this method returns only after it exits.
-                While p.WaitForExit(500) = False
-                    Application.DoEvents()
-                End While
+                    ' Polls every 500 ms and pumps messages, so the form keeps repainting while the
+                    ' editor runs and this method returns only after it exits.
+                    While p.WaitForExit(500) = False
+                        Application.DoEvents()
+                    End While
+                End Using
 
                 If _AutoSizeColumns Then
                     ResizeListView()
@@ -809,6 +815,11 @@ Partial Public Class MainForm
             ' of this method.
             If Not String.IsNullOrEmpty(sErrorMsg) Then
                 MessageBox.Show("Unable to edit file """ & Path.GetFileName(g_FileName) & ControlChars.CrLf & "Additional information: " & sErrorMsg, CompanyInfo.g_DisplayProductTitle & " Tag Editor", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End If
+
+            If bReadOnlyFlag AndAlso File.Exists(g_FileName) _
+                AndAlso (File.GetAttributes(g_FileName) And FileAttributes.ReadOnly) <> FileAttributes.ReadOnly Then
+                File.SetAttributes(g_FileName, File.GetAttributes(g_FileName) Or FileAttributes.ReadOnly)
             End If
 
         End Try
