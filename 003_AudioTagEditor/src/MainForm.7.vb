@@ -52,9 +52,9 @@ Partial Public Class MainForm
                     Exit Sub
                 Else
                     If g_NewFileName.EndsWith("~c") = True Then
-                        g_NewFileName = g_NewFileName.Replace("~c", "")
+                        g_NewFileName = g_NewFileName.Substring(0, g_NewFileName.Length - 2)
                     ElseIf g_NewFileName.EndsWith("~C") = True Then
-                        g_NewFileName = g_NewFileName.Replace("~C", "")
+                        g_NewFileName = g_NewFileName.Substring(0, g_NewFileName.Length - 2)
                     End If
                 End If
             Else
@@ -267,7 +267,7 @@ Partial Public Class MainForm
                     MessageBox.Show("File name already starts with ""The"".", CompanyInfo.g_DisplayProductTitle & " Tag Editor", MessageBoxButtons.OK)
                     Exit Sub
                 Else
-                    If g_NewFileName.StartsWith("The ") = True Then
+                    If g_NewFileName.StartsWith("The ") = True Or g_NewFileName.StartsWith("the ") = True Then
                         ' The 4 is the length of "The " including its space, so "The Beatles"
                         ' becomes "Beatles".
                         g_NewFileName = g_NewFileName.Substring(4)
@@ -391,7 +391,7 @@ Partial Public Class MainForm
                     ElseIf g_NewFileName.EndsWith("~C") = True Then
                         ' A marker that survived as "~C" is written back in lower case, so
                         ' preserved markers always end up as "~c".
-                        g_NewFileName = g_NewFileName.Replace("~C", "~c")
+                        g_NewFileName = g_NewFileName.Substring(0, g_NewFileName.Length - 2) & "~c"
                     End If
                 End If
             End If

@@ -117,9 +117,10 @@ Partial Friend Class MainForm
                 Dim minutes As Integer
                 Dim seconds As Integer
                 Dim hours As Integer
-                hours = Date.Now.ToUniversalTime.Hour
-                minutes = Date.Now.ToUniversalTime.Minute
-                seconds = Date.Now.ToUniversalTime.Second
+                Dim current As Date = Date.Now.ToUniversalTime
+                hours = current.Hour
+                minutes = current.Minute
+                seconds = current.Second
                 If seconds > 30 Then minutes = minutes + 1
                 If minutes > 59 Then
                     minutes = 0
@@ -152,9 +153,10 @@ Partial Friend Class MainForm
                 Dim minutes As Integer
                 Dim seconds As Integer
                 Dim hours As Integer
-                hours = Date.Now.ToLocalTime.Hour
-                minutes = Date.Now.ToLocalTime.Minute
-                seconds = Date.Now.ToLocalTime.Second
+                Dim current As Date = Date.Now.ToLocalTime
+                hours = current.Hour
+                minutes = current.Minute
+                seconds = current.Second
                 If seconds > 30 Then minutes = minutes + 1
                 If minutes > 59 Then
                     minutes = 0
@@ -172,9 +174,10 @@ Partial Friend Class MainForm
                 Dim minutes As Integer
                 Dim seconds As Integer
                 Dim hours As Integer
-                hours = Date.Now.ToUniversalTime.Hour
-                minutes = Date.Now.ToUniversalTime.Minute
-                seconds = Date.Now.ToUniversalTime.Second
+                Dim current As Date = Date.Now.ToUniversalTime
+                hours = current.Hour
+                minutes = current.Minute
+                seconds = current.Second
                 ' Same rounding as the local branch. For example, 09:14:31 UTC gives "0915".
                 If seconds > 30 Then minutes = minutes + 1
                 If minutes > 59 Then
