@@ -143,6 +143,8 @@ Public Class ToolStripTrackBar
 
         t.TickStyle = TickStyle.None
 
+        t.Maximum = 100
+
         t.Anchor = (AnchorStyles.Left Or AnchorStyles.Right)
 
         Return t
