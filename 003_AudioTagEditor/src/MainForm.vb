@@ -5,12 +5,12 @@ Partial Public Class MainForm
 #Region "Constants and Variables"
 #Region "Constants"
     'Set Column Width
-    Private Const AUTO_SIZE_HEADER As Integer = -1 'Columns width will be resized to fit column header width.
+    Private Const AUTO_SIZE_HEADER As Integer = -2 'Columns width will be resized to fit column header width.
     ''' <summary>
     ''' Negative widths are not pixel counts: a ListView column given a negative Width sizes itself
     ''' automatically, so these values must not be used as real widths.
     ''' </summary>
-    Private Const AUTO_SIZE_DATA As Integer = -2  'Columns width will be resized to data
+    Private Const AUTO_SIZE_DATA As Integer = -1  'Columns width will be resized to data
 #End Region
 
 #Region ".Net Source"
