@@ -33,10 +33,10 @@ Public Class PropertiesDialog
             ioFileInfo = New FileInfo(PublicMethods.g_FileName)
 
             TextBoxLocation.Text = ioFileInfo.DirectoryName.Trim()
-            ' "#,#" groups thousands, so 1234567 shows as "1,234,567". For a zero-byte file it
-            ' prints no digits, giving "( bytes)".
+            ' "#,0" groups thousands, so 1234567 shows as "1,234,567". For a zero-byte file it
+            ' prints "0", giving "(0 bytes)".
             LabelSize.Text = PublicMethods.FormatBytes(ioFileInfo.Length) & " (" & _
-                ioFileInfo.Length.ToString("#,#") & " bytes)"
+                ioFileInfo.Length.ToString("#,0") & " bytes)"
 
             LabelAccessed.Text = ioFileInfo.LastAccessTime.ToLongDateString & ", " & _
                 ioFileInfo.LastAccessTime.ToLongTimeString
