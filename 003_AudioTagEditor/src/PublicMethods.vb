@@ -249,7 +249,7 @@ Module PublicMethods
         DocumentExts = ".bmp .png .jpg .jpeg .wma .mp3 .wav .wmv .mov .htm .html .txt .pdf"
         If Not String.IsNullOrEmpty(filename) Then
             If File.Exists(filename) Then
-                If DocumentExts.Contains(Path.GetExtension(filename).ToLower) Then
+                If Array.IndexOf(DocumentExts.Split(" "c), Path.GetExtension(filename).ToLower) >= 0 Then
                     Return True
                 Else
                     Return False
@@ -295,18 +295,17 @@ Module PublicMethods
     End Function
 
     ''' <summary>
-    ''' The band edges are binary values but the divisors are decimal. For example, 44100 gives
-    ''' "44.1 KHz" and 500 gives "500 Hz". A negative rate returns "".
+    ''' For example, 44100 gives "44.1 KHz" and 500 gives "500 Hz". A negative rate returns "".
     ''' </summary>
     Public Function FormatHertz(ByVal hertz As Double) As String
         Dim gigaHertz, megaHertz, kiloHertz, converted As Double
         If hertz >= 1000000000 Then
             gigaHertz = hertz / 1000000000
             Return String.Format("{0:N1}", gigaHertz) & " GHz"
-        ElseIf hertz >= 1048576 And hertz <= 1073741823 Then
+        ElseIf hertz >= 1000000 And hertz < 1000000000 Then
             megaHertz = hertz / 1000000
             Return String.Format("{0:N1}", megaHertz) & " MHz"
-        ElseIf hertz >= 1024 And hertz <= 1048575 Then
+        ElseIf hertz >= 1000 And hertz < 1000000 Then
             kiloHertz = hertz / 1000
             Return String.Format("{0:N1}", kiloHertz) & " KHz"
         ElseIf hertz >= 0 And hertz <= 1023 Then
@@ -326,10 +325,10 @@ Module PublicMethods
         If bps >= 1000000000 Then
             gigaBits = bps / 1000000000
             Return String.Format("{0:N0}", gigaBits) & " Gbps"
-        ElseIf bps >= 1048576 And bps <= 1073741823 Then
+        ElseIf bps >= 1000000 And bps <= 999999999 Then
             megaBits = bps / 1000000
             Return String.Format("{0:N0}", megaBits) & " Mbps"
-        ElseIf bps >= 1024 And bps <= 1048575 Then
+        ElseIf bps >= 1000 And bps <= 999999 Then
             kiloBits = bps / 1000
             Return String.Format("{0:N0}", kiloBits) & " Kbps"
         ElseIf bps >= 0 And bps <= 1023 Then
