@@ -90,6 +90,7 @@ Friend Class AverageTime
         Try
             If Not Directory.Exists(_Folder) Then
                 RaiseEvent ErrorMessage(Me, New AverageTimeErrorEventArgs("Folder: """ + _Folder + """ cannot be found."))
+                Exit Sub
             End If
 
             Dim diskFolder As DirectoryInfo
