@@ -460,13 +460,19 @@ Friend Class BackupRestore
                 Application.DoEvents()
             End While
 
-            Return True
+            Return Not _ZipError
 
         Catch ex As NotSupportedException
             Return False
         Catch ex As PathTooLongException
             Return False
         Catch ex As FileNotFoundException
+            Return False
+        Catch ex As IOException
+            Return False
+        Catch ex As UnauthorizedAccessException
+            Return False
+        Catch ex As ArgumentException
             Return False
         End Try
 
@@ -519,12 +525,14 @@ Friend Class BackupRestore
             'Delete existing clk files
             Dim ClocksDirInfo As New DirectoryInfo(ClocksFolder)
             ' Every existing clock file is deleted before the unzip. If Clocks.zip is absent, the
-            ' Clocks folder is left with no .clk files.
-            For Each clk In ClocksDirInfo.GetFiles("*.clk")
-                LabelProgress.Text = "Deleting existing clock file " & clk.Name
-                My.Computer.FileSystem.DeleteFile(clk.FullName)
-                Application.DoEvents()
-            Next
+            ' existing clock files are kept.
+            If File.Exists(restorePath & "Clocks.zip") Then
+                For Each clk In ClocksDirInfo.GetFiles("*.clk")
+                    LabelProgress.Text = "Deleting existing clock file " & clk.Name
+                    My.Computer.FileSystem.DeleteFile(clk.FullName)
+                    Application.DoEvents()
+                Next
+            End If
 
 
             'Unzip the clocks file
@@ -545,7 +553,7 @@ Friend Class BackupRestore
             End If
 
 
-            Return True
+            Return Not _ZipError
 
         Catch ex As NotSupportedException
             ' These catches follow the same rule as in Backup. Any other exception leaves Restore
@@ -554,6 +562,12 @@ Friend Class BackupRestore
         Catch ex As PathTooLongException
             Return False
         Catch ex As FileNotFoundException
+            Return False
+        Catch ex As IOException
+            Return False
+        Catch ex As UnauthorizedAccessException
+            Return False
+        Catch ex As ArgumentException
             Return False
         End Try
 
@@ -586,7 +600,7 @@ Friend Class BackupRestore
         ' The cases -1, -2 and -3 match the SHFMT_ERROR, SHFMT_CANCEL and SHFMT_NOFORMAT results
         ' of SHFormatDrive.
         Select Case iFormatType
-            Case 0
+            Case Is >= 0
                 Return ""
             Case -1
                 Return "Format was attempted, but did not complete successfully."
