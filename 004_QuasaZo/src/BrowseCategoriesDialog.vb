@@ -29,7 +29,7 @@ Public Class BrowseCategoriesDialog
             If CategoryIndex <= ComboBoxFavorites.Items.Count - 1 Then
                 ComboBoxFavorites.SelectedIndex = CategoryIndex
             Else
-                ComboBoxFavorites.SelectedIndex = 0
+                If ComboBoxFavorites.Items.Count > 0 Then ComboBoxFavorites.SelectedIndex = 0
                 CategoryIndex = 0
             End If
         End If
@@ -38,8 +38,13 @@ Public Class BrowseCategoriesDialog
     Private Sub ButtonOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonOK.Click
         ' Needs LastSelectedCategoryListViewIndex to point into the current ListViewFolder items;
         ' SubItems(1) is the full path from FillListView.
-        BrowsedCategoryFileName = ListViewFolder.Items(LastSelectedCategoryListViewIndex).SubItems(1).Text
-        Me.DialogResult = System.Windows.Forms.DialogResult.OK
+        If LastSelectedCategoryListViewIndex >= 0 AndAlso LastSelectedCategoryListViewIndex < ListViewFolder.Items.Count Then
+            BrowsedCategoryFileName = ListViewFolder.Items(LastSelectedCategoryListViewIndex).SubItems(1).Text
+            Me.DialogResult = System.Windows.Forms.DialogResult.OK
+        Else
+            BrowsedCategoryFileName = ""
+            Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        End If
         Me.Close()
     End Sub
 
@@ -55,7 +60,8 @@ Public Class BrowseCategoriesDialog
         index = ComboBoxFavorites.SelectedIndex
         ' Only a missing folder or a caught error returns an empty string; an existing folder with
         ' no matching files returns "0".
-        If String.IsNullOrEmpty(FillListView(Folder(index))) Then
+        Dim fileCount As String = FillListView(Folder(index))
+        If String.IsNullOrEmpty(fileCount) OrElse fileCount = "0" Then
             MessageBox.Show("This folder contains no .wav, .wma,  or .mp3 files or cannot be found.", CompanyInfo.g_DisplayProductTitle & " Manager", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
     End Sub
@@ -86,13 +92,13 @@ Public Class BrowseCategoriesDialog
 
     Private Sub ListViewCategories_ItemSelectionChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ListViewItemSelectionChangedEventArgs) Handles ListViewCategories.ItemSelectionChanged
         Dim index As Integer = e.ItemIndex
+        If Not e.IsSelected Then Exit Sub
         ' When the index changes, this raises ComboBoxFavorites_SelectedIndexChanged, which also
         ' fills ListViewFolder.
+        Dim sameIndex As Boolean = (ComboBoxFavorites.SelectedIndex = index)
         ComboBoxFavorites.SelectedIndex = index
         BrowsedCategoryCategoryName = e.Item.Text
-        If String.IsNullOrEmpty(FillListView(Folder(index))) Then
-            MessageBox.Show("This folder contains no .wav, .wma,  or .mp3 files or cannot be found.", CompanyInfo.g_DisplayProductTitle & " Manager", MessageBoxButtons.OK, MessageBoxIcon.Information)
-        End If
+        If sameIndex Then ComboBoxFavorites_SelectedIndexChanged(ComboBoxFavorites, EventArgs.Empty)
     End Sub
 
     Private Function FillListView(ByVal folder As String) As String
@@ -100,6 +106,7 @@ Public Class BrowseCategoriesDialog
         Dim quickList As ListViewItem = Nothing
         Try
             Me.ListViewFolder.Items.Clear()
+            LastSelectedCategoryListViewIndex = -1
             If Directory.Exists(folder) Then
                 Dim subFolder As DirectoryInfo = New DirectoryInfo(folder)
                 ' Every file is listed and filtered by lower-cased extension; the number passed
