@@ -426,7 +426,7 @@ Friend Class CreateArtistReport
 
             ' build list of artist and start counter for each
             For index = 0 To topArtist.Length - 1
-                If topArtist(index) <> "" And Not _Artist.Contains(topArtist(index)) Then
+                If topArtist(index) <> "" And GetArtistIndex(topArtist(index)) < 0 Then
                     _Artist.Add(topArtist(index))
                     _ArtistCount.Add(0)
                 End If
@@ -478,13 +478,13 @@ Friend Class CreateArtistReport
             Next
 
             ' add 4 to allow for border
-            margin = maxLen + 4
+            margin = Math.Max(maxLen, "Artist".Length) + 4
 
             ' build report
             ExtendedRichTextBox1.Text += "Artist" + Space(margin - "Artist".Length) + "Times Used" + vbCrLf + vbCrLf
 
-            ' Padding to margin, the longest name plus 4, lines up the counts: with a 10-character
-            ' longest name, counts start at column 14.
+            ' Padding to margin, the longest name (or the heading) plus 4, lines up the counts: with a
+            ' 10-character longest name, counts start at column 14.
             For Each row1 In _Artist
 
                 ' add artist name
@@ -499,11 +499,10 @@ Friend Class CreateArtistReport
                 End If
 
             Next
-        Catch ex As ArgumentException
+        Catch ex As Exception
 
-            ' Reached for ArgumentException and its subclasses only, such as the
-            ' ArgumentNullException from an empty artist list or an out-of-range progress value;
-            ' other exceptions are not caught here.
+            ' Reached for any exception, such as the ArgumentNullException from an empty artist
+            ' list, an out-of-range progress value or a playlist in range that cannot be read.
             MessageBox.Show("Unable to display report because of an unexpected error.", g_DisplayProductTitle & " Manager", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
 
         End Try
