@@ -371,7 +371,7 @@ Friend Class CreateCategoryReport
             Next
 
             '6) Set the length of the first line in the report with the correct spacing.
-            catLineLength = catLength + 4
+            catLineLength = Math.Max(catLength, "Category".Length) + 4
             ExtendedRichTextBox1.Text &= "Category" & Space(catLineLength - "Category".Length) & "Times Used" & vbNewLine & vbNewLine
 
             '7) Build report.
@@ -386,7 +386,7 @@ Friend Class CreateCategoryReport
                 End If
             Next
 
-        Catch argEx As ArgumentException
+        Catch ex As Exception
             MessageBox.Show("Unable to display report because of an unexpected error.", CompanyInfo.g_DisplayProductTitle & " Manager", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
@@ -455,11 +455,11 @@ Friend Class CreateCategoryReport
 
     ''' <summary>
     ''' Returns the first matching index and -1 when there is no match. When the list is empty the
-    ''' loop never runs and 0 is returned.
+    ''' loop never runs and -1 is returned.
     ''' </summary>
     Private Function GetCategoryIndex(ByVal category As String) As Int32
 
-        GetCategoryIndex = 0
+        GetCategoryIndex = -1
         For i As Int32 = 0 To _Category.Count - 1
             If (_Category.Item(i) = category) Then
                 GetCategoryIndex = i
