@@ -281,7 +281,7 @@ Partial Friend Class CreateSelectionReport
             ' Sorting first keeps _Selection in alphabetical order, so the report rows come out
             ' sorted.
             For i As Integer = 0 To selections.Length - 1
-                If Not String.IsNullOrEmpty(selections(i)) And Not _Selection.Contains(selections(i)) Then
+                If Not String.IsNullOrEmpty(selections(i)) And (_Selection.Count = 0 OrElse GetSelectionIndex(selections(i)) = -1) Then
                     _Selection.Add(selections(i))
                     _SelectionCount.Add(0)
                 End If
@@ -322,7 +322,7 @@ Partial Friend Class CreateSelectionReport
             ' Pads each name to a common column. Example: a longest name of 20 characters gives
             ' tabLength 24, so an 8-character name gets 16 spaces. Alignment only holds in a
             ' fixed-pitch font.
-            Dim tabLength As Integer = maxLength + 4
+            Dim tabLength As Integer = Math.Max(maxLength, "Selection".Length) + 4
             ExtendedRichTextBox1.Text &= "Selection" & Space(tabLength - "Selection".Length) & "Times Used" & vbCrLf & vbCrLf
             For Each selectionName As String In _Selection
                 Dim index As Integer = GetSelectionIndex(selectionName)
@@ -332,7 +332,7 @@ Partial Friend Class CreateSelectionReport
                         _SelectionCount(GetSelectionIndex(selectionName)).ToString("#,#") & vbCrLf
                 End If
             Next
-        Catch ex As ArgumentException
+        Catch ex As Exception
             MessageBox.Show("Unable to display report because of an unexpected error.", CompanyInfo.g_DisplayProductTitle & " Manager", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End Try
