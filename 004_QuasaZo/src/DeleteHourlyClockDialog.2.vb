@@ -33,12 +33,17 @@ Partial Friend Class DeleteHourlyClockDialog
 
         ' Create a DirectoryInfo object for the clocks folder so that we can count
         ' the number of files in the folder
-        Dim cdir As New DirectoryInfo(ClocksFolder)
-        ' get number of clock files
-        _ClockFileCount = cdir.GetFiles("*.clk").Count
+        Try
+            Dim cdir As New DirectoryInfo(ClocksFolder)
+            ' get number of clock files
+            _ClockFileCount = cdir.GetFiles("*.clk").Count
 
-        ' get the number of backup files
-        _BackupFileCount = cdir.GetFiles("*.bak").Count
+            ' get the number of backup files
+            _BackupFileCount = cdir.GetFiles("*.bak").Count
+        Catch ex As Exception
+            _ClockFileCount = 0
+            _BackupFileCount = 0
+        End Try
 
         ' enable delete backup files checkbox?
         If _BackupFileCount > 0 Then
@@ -77,16 +82,21 @@ Partial Friend Class DeleteHourlyClockDialog
 
         Dim Plistbdir As DirectoryInfo
         Dim bakFile As FileInfo
+        Dim deleteErrors As String = ""
 
-        ' Any exception stops both loops where it happens. Files removed before it stay removed.
+        ' A file that cannot be deleted is recorded and the loop moves on to the next file.
         Try
 
             ' The paths were built from checkbox names. File.Exists skips any file that is already
             ' gone.
             For Each c As String In _ClocksToDelete
-                If File.Exists(c) Then
-                    File.Delete(c)
-                End If
+                Try
+                    If File.Exists(c) Then
+                        File.Delete(c)
+                    End If
+                Catch ex As Exception
+                    deleteErrors &= c & ": " & ex.Message & vbCrLf
+                End Try
             Next
 
             ' delete the backup files if selected
@@ -95,14 +105,22 @@ Partial Friend Class DeleteHourlyClockDialog
                 ' also deleted.
                 Plistbdir = New DirectoryInfo(ClocksFolder)
                 For Each bakFile In Plistbdir.GetFiles("*.bak")
-                    File.Delete(bakFile.FullName)
+                    Try
+                        File.Delete(bakFile.FullName)
+                    Catch ex As Exception
+                        deleteErrors &= bakFile.FullName & ": " & ex.Message & vbCrLf
+                    End Try
                 Next
             End If
 
         Catch ex As Exception
-            ' The same fixed message is shown for any exception from either loop.
+            ' This message is shown when the clock folder itself cannot be scanned.
             MessageBox.Show("Delete Hourly Clock File: " & LastFileOpened & vbCrLf & "cannot be located. Make sure Clock Folder is set.", CompanyInfo.g_DisplayProductTitle & " Manager", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
+
+        If deleteErrors.Length > 0 Then
+            MessageBox.Show("Delete Hourly Clock Files: some files could not be deleted." & vbCrLf & deleteErrors, CompanyInfo.g_DisplayProductTitle & " Manager", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
 
         ' This is also reached after the Catch, so the caller gets OK even when some deletes
         ' failed.
