@@ -195,6 +195,10 @@ Partial Friend Class EditPlaylists
             MessageBox.Show("Audio Genie license not accepted.", CompanyInfo.g_DisplayProductTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
+        If _MediaPlayer IsNot Nothing Then
+            _MediaPlayer.StopPlay()
+            _MediaPlayer.Close()
+        End If
         _MediaPlayer = New MediaPlayer(0)
 
         'system options used for creation
@@ -362,6 +366,7 @@ Partial Friend Class EditPlaylists
             ' ignored.
             My.Computer.Clipboard.SetText(ListViewEditor.FocusedItem.SubItems(SubItems.Path).Text)
         Catch ex As NullReferenceException
+        Catch ex As ArgumentOutOfRangeException
         End Try
 
     End Sub
@@ -378,6 +383,7 @@ Partial Friend Class EditPlaylists
             _FileSaved = False
             LabelRefresh.Visible = True
         Catch ex As NullReferenceException
+        Catch ex As ArgumentOutOfRangeException
         End Try
 
     End Sub
@@ -544,6 +550,7 @@ Partial Friend Class EditPlaylists
                           MessageBoxButtons.OK, MessageBoxIcon.Error)
                         _FileSaved = False
                         LabelRefresh.Visible = True
+                        Exit Sub
                     End If
 
                 Case DialogResult.No
@@ -551,8 +558,8 @@ Partial Friend Class EditPlaylists
                     LabelRefresh.Visible = False
             End Select
 
-            ' Any answer other than Cancel ends with the flag set to saved before moving on,
-            ' whatever SavePlaylist returned.
+            ' A failed save stops above. Any other answer except Cancel ends with the flag set
+            ' to saved before moving on.
             _FileSaved = True
             LabelRefresh.Visible = False
 
@@ -561,8 +568,8 @@ Partial Friend Class EditPlaylists
         Dim n As Integer
 
         Try
-            ' GetNextFileName returns "" when the next hour has no file, so the message shows as
-            ' soon as the very next hour is missing.
+            ' GetNextFileName returns the next hour's name whether or not the file exists, so
+            ' missing hours are skipped by the search below.
             Dim NewFileName As String = GetNextFileName(_LastPlaylistOpened)
             If String.IsNullOrEmpty(NewFileName) Then
                 MessageBox.Show("No next playlist was found.", CompanyInfo.g_DisplayProductTitle & " Manager", MessageBoxButtons.OK)
@@ -617,14 +624,15 @@ Partial Friend Class EditPlaylists
                           CompanyInfo.g_DisplayProductTitle & " Manager", MessageBoxButtons.OK, MessageBoxIcon.Error)
                         _FileSaved = False
                         LabelRefresh.Visible = True
+                        Exit Sub
                     End If
                 Case DialogResult.No
                     _FileSaved = True
                     LabelRefresh.Visible = False
             End Select
 
-            ' Any answer other than Cancel ends with the flag set to saved before moving on,
-            ' whatever SavePlaylist returned.
+            ' A failed save stops above. Any other answer except Cancel ends with the flag set
+            ' to saved before moving on.
             _FileSaved = True
             LabelRefresh.Visible = False
 
@@ -695,6 +703,7 @@ Partial Friend Class EditPlaylists
                                 MessageBoxButtons.OK, MessageBoxIcon.Error)
                                 _FileSaved = False
                                 LabelRefresh.Visible = True
+                                Exit Sub
                             End If
                         Case DialogResult.No
                             _FileSaved = True
@@ -752,6 +761,7 @@ Partial Friend Class EditPlaylists
                                 MessageBoxButtons.OK, MessageBoxIcon.Error)
                                 _FileSaved = False
                                 LabelRefresh.Visible = True
+                                Exit Sub
                             Else
                                 _FileSaved = True
                                 LabelRefresh.Visible = False
@@ -1085,6 +1095,7 @@ Partial Friend Class EditPlaylists
                   & " Manager", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
         Catch ex As NullReferenceException
+        Catch ex As ArgumentOutOfRangeException
         End Try
 
     End Sub
@@ -1220,7 +1231,7 @@ Partial Friend Class EditPlaylists
                         If .SubItems.Count > SubItems.Category Then
                             .SubItems(SubItems.Category).Text = CategoryFolder
                         Else
-                            .SubItems.Insert(SubItems.Category, New ListViewItem.ListViewSubItem(Nothing, ""))
+                            .SubItems.Insert(SubItems.Category, New ListViewItem.ListViewSubItem(Nothing, CategoryFolder))
                         End If
                     End If
 
@@ -1236,9 +1247,9 @@ Partial Friend Class EditPlaylists
                     End If
 
                     If .SubItems.Count > SubItems.Seconds Then
-                        .SubItems(SubItems.Seconds).Text = _Genie.AUDIOGetDuration.ToString.Trim
+                        .SubItems(SubItems.Seconds).Text = Duration.ToString.Trim
                     Else
-                        .SubItems.Insert(SubItems.Seconds, New ListViewItem.ListViewSubItem(Nothing, _Genie.AUDIOGetDuration.ToString.Trim))
+                        .SubItems.Insert(SubItems.Seconds, New ListViewItem.ListViewSubItem(Nothing, Duration.ToString.Trim))
                     End If
 
                     If .SubItems.Count > SubItems.TotalSeconds Then
@@ -1501,6 +1512,7 @@ Partial Friend Class EditPlaylists
             ToolStripButtonPreviousPlaylist.Enabled = True
             ToolStripButtonNextPlaylist.Enabled = True
             ToolStripStatusLabelTotalTime.Text = FormatLongTime(n)
+            MainForm.ToolStripMenuItemExit.Enabled = True
             _NoExit = False
             ToolStripStatusLabelFileName.Text = Shortener.PathShortener(fileName, _PathDisplayLength)
 
@@ -1905,13 +1917,10 @@ Partial Friend Class EditPlaylists
         Try
             PlaylistDate = TranslateEnhancedFileNameToDate(Path.GetFileNameWithoutExtension(fileName))
             ' AddHours carries across day, month and year boundaries, so 23:00 steps to 00:00 of
-            ' the next day. The name is returned only if that file exists, otherwise "".
+            ' the next day. The name is returned whether or not that file exists.
             PlaylistDate = PlaylistDate.AddHours(1)
             NextFileName = PlaylistsFolder & "\" & TranslateDateToEnhancedFileName(PlaylistDate) & ".xml"
-            If File.Exists(NextFileName) Then
-                Return NextFileName
-            End If
-            Return ""
+            Return NextFileName
 
         Catch ex As Exception
             MessageBox.Show("GetNextFileName: " & ex.Message, CompanyInfo.g_DisplayProductTitle & " Manager", _
@@ -1928,15 +1937,12 @@ Partial Friend Class EditPlaylists
 
         Try
             PlaylistDate = TranslateEnhancedFileNameToDate(Path.GetFileNameWithoutExtension(fileName))
-            ' One hour back, carrying across midnight and month ends. The name is returned only if
-            ' that file exists, otherwise "".
+            ' One hour back, carrying across midnight and month ends. The name is returned whether
+            ' or not that file exists.
             PlaylistDate = PlaylistDate.AddHours(-1)
             PreviousFileName = PlaylistsFolder & "\" & TranslateDateToEnhancedFileName(PlaylistDate) & ".xml"
 
-            If File.Exists(PreviousFileName) Then
-                Return PreviousFileName
-            End If
-            Return ""
+            Return PreviousFileName
 
         Catch ex As Exception
             MessageBox.Show("GetPreviousFileName: " & ex.Message, CompanyInfo.g_DisplayProductTitle & " Manager", _
