@@ -510,14 +510,14 @@ Friend Class FormatMethods
             Return String.Format("{0:N2}", CDbl(size)) & " GHz"
 
             ' Format to MHz
-        ElseIf hertz >= 1048576 And hertz <= 1073741823 Then
+        ElseIf hertz >= 1000000 And hertz < 1000000000 Then
 
             Dim size As Double = hertz / 1000000
 
             Return String.Format("{0:N2}", CDbl(size)) & " MHz"
 
             ' Format to KHz
-        ElseIf hertz >= 1024 And hertz <= 1048575 Then
+        ElseIf hertz >= 1000 And hertz < 1000000 Then
 
             Dim size As Double = hertz / 1000
 
@@ -533,7 +533,7 @@ Friend Class FormatMethods
 
             ' nothing to format
         Else
-            ' Negative values, and fractional values between the listed ranges, give "".
+            ' Only negative values give "".
             Return ""
         End If
 
@@ -557,14 +557,14 @@ Friend Class FormatMethods
             Return String.Format("{0:N0}", CDbl(size)) & " Gbps"
 
             ' Format to Mbps
-        ElseIf bps >= 1048576 And bps <= 1073741823 Then
+        ElseIf bps >= 1000000 And bps <= 999999999 Then
 
             Dim size As Double = bps / 1000000
 
             Return String.Format("{0:N0}", CDbl(size)) & " Mbps"
 
             ' Format to Kbps
-        ElseIf bps >= 1024 And bps <= 1048575 Then
+        ElseIf bps >= 1000 And bps <= 999999 Then
 
             Dim size As Double = bps / 1000
 
@@ -580,7 +580,7 @@ Friend Class FormatMethods
 
             ' negative value so nothing to format
         Else
-            ' Only negative values and values not covered by the ranges above reach this branch.
+            ' Only negative values reach this branch.
             Return ""
         End If
 
