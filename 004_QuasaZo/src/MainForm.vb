@@ -439,6 +439,7 @@ Public Class MainForm
             Dim dr As DialogResult = MessageBox.Show("Do you wish to save the current text?", g_DisplayProductTitle & " Manager", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
             If dr = DialogResult.Yes Then
                 op.SaveFileAs()
+                If op.FileSaved = False Then Exit Sub
             End If
             op.RichTextBoxEdit.Clear()
         End If
