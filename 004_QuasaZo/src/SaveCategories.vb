@@ -114,6 +114,7 @@ Class SaveCategories
     ''' </summary>
     Friend Function SaveSettings() As Boolean
         Dim writer As Xml.XmlWriter = Nothing
+        Dim writeStream As StreamWriter = Nothing
         Dim Index As Integer
 
         ' The folder is never created; a missing parent folder returns False before any file is
@@ -130,7 +131,7 @@ Class SaveCategories
             End If
 
             ' Save a new settings file.
-            Dim writeStream As New StreamWriter(_FileName, False, System.Text.Encoding.UTF8)
+            writeStream = New StreamWriter(_FileName, False, System.Text.Encoding.UTF8)
             Dim xmlwritersetting As New System.Xml.XmlWriterSettings
             xmlwritersetting.Indent = True
 
@@ -252,6 +253,7 @@ Class SaveCategories
             ' Runs on success and after a caught exception, so the writer is released on both
             ' paths.
             If Not IsNothing(writer) Then writer.Close()
+            If Not IsNothing(writeStream) Then writeStream.Close()
         End Try
 
     End Function
