@@ -32,12 +32,11 @@ Partial Class SaveClassicPlaylistDialog
             If TypeOf oControls Is CheckBox Then
                 Dim oCheckBox As CheckBox = DirectCast(oControls, CheckBox)
                 ' Skip 'Week' check boxes. The assoiciation handles these automatically.
-                If oCheckBox.Name.Contains("Week") Then
+                If oCheckBox.Name.Contains("Week") Or Not oCheckBox.Enabled Then
                 Else
-                    ' "All" boxes are not skipped. Checking one raises
-                    ' CheckBoxAll_CheckStateChanged, which disables that hour's Weekday/Weekend
-                    ' boxes. Setting CheckState from code also works on a disabled box and still
-                    ' raises the event.
+                    ' "All" boxes are not skipped unless a ticked Weekday or Weekend box has
+                    ' disabled them. Checking one raises CheckBoxAll_CheckStateChanged, which
+                    ' disables that hour's Weekday/Weekend boxes.
                     oCheckBox.CheckState = CheckState.Checked
                 End If
             End If
@@ -46,7 +45,7 @@ Partial Class SaveClassicPlaylistDialog
             If TypeOf oControls Is CheckBox Then
                 Dim oCheckBox As CheckBox = DirectCast(oControls, CheckBox)
                 ' Skip 'Week' check boxes. The assoiciation handles these automatically.
-                If oCheckBox.Name.Contains("Week") Then
+                If oCheckBox.Name.Contains("Week") Or Not oCheckBox.Enabled Then
                 Else
                     oCheckBox.CheckState = CheckState.Checked
                 End If
@@ -149,6 +148,10 @@ Partial Class SaveClassicPlaylistDialog
             ' Any exception from counting or saving ends here. _Result is cleared and _FileSaved
             ' is left as it was.
             _Result = False
+            Me.ButtonClose.Enabled = True
+            Me.ButtonSelectAll.Enabled = True
+            Me.ButtonClear.Enabled = True
+            Me.TabControlSavePlaylists.Enabled = True
             MessageBox.Show("Error while saving playlists: " & ex.Message, CompanyInfo.g_DisplayProductTitle & " Manager", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
