@@ -40,7 +40,7 @@ Partial Class SaveHourlyClockDialog
                 ' Boxes with "Week" in their names are skipped. That way only the All handler runs
                 ' for each hour, and it disables that hour's Weekday and Weekend boxes. Checking
                 ' those boxes as well would run their handlers, which disable the All box.
-                If Not cb.Name.Contains("Week") Then
+                If Not cb.Name.Contains("Week") And cb.Enabled Then
                     cb.CheckState = CheckState.Checked
                 End If
             End If
@@ -49,7 +49,7 @@ Partial Class SaveHourlyClockDialog
         For Each ctrl As Control In PanelPM.Controls
             If TypeOf ctrl Is CheckBox Then
                 Dim cb As CheckBox = DirectCast(ctrl, CheckBox)
-                If Not cb.Name.Contains("Week") Then
+                If Not cb.Name.Contains("Week") And cb.Enabled Then
                     cb.CheckState = CheckState.Checked
                 End If
             End If
@@ -60,8 +60,8 @@ Partial Class SaveHourlyClockDialog
     Private Sub ButtonSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSave.Click
 
         Try
-            ' These controls stay disabled for the whole save. Only the early exit below and, for
-            ' Close, a successful run turn them back on.
+            ' These controls stay disabled for the whole save. The early exit below and the Catch
+            ' block turn them back on, and for Close, a successful run does too.
             Me.ButtonClose.Enabled = False
             Me.ButtonSelectAll.Enabled = False
             Me.ButtonClear.Enabled = False
@@ -159,6 +159,10 @@ Partial Class SaveHourlyClockDialog
                             g_DisplayProductTitle & " Manager", _
                             MessageBoxButtons.OK, _
                             MessageBoxIcon.Error)
+            Me.ButtonClose.Enabled = True
+            Me.ButtonSelectAll.Enabled = True
+            Me.ButtonClear.Enabled = True
+            Me.TabControlSaveAsHourlyClock.Enabled = True
         End Try
 
 
