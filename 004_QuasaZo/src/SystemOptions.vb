@@ -323,6 +323,16 @@ Friend Class SystemOptions
             Loop
 #End Region
 
+            Selection = "descendant::ShutdownWeather"
+            XPathNodeIterator = Nav.Select(Selection)
+            Do While XPathNodeIterator.MoveNext
+                If Not String.IsNullOrEmpty(XPathNodeIterator.Current.Value) Then
+                    _ShutdownWeather = CBool(XPathNodeIterator.Current.Value)
+                Else
+                    _ShutdownWeather = False
+                End If
+            Loop
+
             Return True
         Catch FNF As FileNotFoundException
             Return False
@@ -361,14 +371,16 @@ Friend Class SystemOptions
         'Get the location where the file holding the class's saved options is located.
         XmlFileAndPath = _SystemOptionsFileFolder + "\SystemsOptions.xml"
 
+        Dim FileWrite As StreamWriter = Nothing
+
         Try
-            ' Once the old file is deleted, a failure further on leaves either no file or a
-            ' partial one in its place.
-            If IO.File.Exists(XmlFileAndPath) Then IO.File.Delete(XmlFileAndPath)
+            ' The options are written to a temporary file first, so a failure further on leaves
+            ' the earlier file in place.
+            Dim TempFileAndPath As String = XmlFileAndPath + ".tmp"
 
             ' Encoding.UTF8 writes a byte order mark, and the XML declaration names UTF-8 to
             ' match.
-            Dim FileWrite As New StreamWriter(XmlFileAndPath, False, Encoding.UTF8)
+            FileWrite = New StreamWriter(TempFileAndPath, False, Encoding.UTF8)
 
             Dim Xset As New XmlWriterSettings
             Xset.Indent = True
@@ -454,6 +466,8 @@ Friend Class SystemOptions
             ' The XmlWriter was created from the StreamWriter without CloseOutput, so closing it
             ' leaves the stream open. This call releases the file.
             FileWrite.Close()
+            If IO.File.Exists(XmlFileAndPath) Then IO.File.Delete(XmlFileAndPath)
+            IO.File.Move(TempFileAndPath, XmlFileAndPath)
 
             Return True
 
@@ -469,6 +483,7 @@ Friend Class SystemOptions
             ' Closing an XmlWriter that is already closed has no effect, so this matters only when
             ' an exception came before the normal close.
             If Not XWriter Is Nothing Then XWriter.Close()
+            If Not FileWrite Is Nothing Then FileWrite.Close()
 
 
         End Try
@@ -570,11 +585,12 @@ Friend Class WritePlaylists
         Dim PlaylistFileAndPath As String = _PlaylistFolder + "\" + _PlaylistName + ".xml"
 
         Dim XWriter As XmlWriter = Nothing
+        Dim FileWrite As StreamWriter = Nothing
 
         Try
             If IO.File.Exists(PlaylistFileAndPath) Then IO.File.Delete(PlaylistFileAndPath)
 
-            Dim FileWrite As New StreamWriter(PlaylistFileAndPath, False, Encoding.UTF8)
+            FileWrite = New StreamWriter(PlaylistFileAndPath, False, Encoding.UTF8)
 
             Dim Xset As New XmlWriterSettings
             Xset.Indent = True
@@ -679,6 +695,7 @@ Friend Class WritePlaylists
             Return False
         Finally
             If Not XWriter Is Nothing Then XWriter.Close()
+            If Not FileWrite Is Nothing Then FileWrite.Close()
 
 
         End Try
