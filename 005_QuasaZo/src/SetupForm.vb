@@ -253,9 +253,10 @@ Public Class SetupForm
             'Variable Declarations
             Dim i As Integer
             ' MultiSelect is off, so this holds at most one index. With nothing selected (the
-            ' event also fires on deselection) the loop does nothing and _SelectedIndex keeps the
-            ' previous row.
+            ' event also fires on deselection) the handler returns and the previous options are
+            ' kept.
             Dim lvi As ListView.SelectedIndexCollection = lvwStations.SelectedIndices
+            If lvi.Count = 0 Then Exit Sub
 
             'Get selected index
             For Each i In lvi
