@@ -22,7 +22,7 @@ Public Module ShellCalls
         Return 1
     End Function
 
-    ''' <summary>Frees a handle from ExtractIconEx; non-zero on success.</summary>
+    ''' <summary>Frees a handle from ExtractIconEx or Bitmap.GetHicon; non-zero on success.</summary>
     Public Function DestroyIcon(ByVal hIcon As IntPtr) As Integer
         If hIcon = IntPtr.Zero Then Return 0
         Return If(GdipDisposeImage(hIcon) = 0, 1, 0)

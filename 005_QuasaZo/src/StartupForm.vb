@@ -136,6 +136,7 @@ Public Class StartupForm
             If intIconColor < -9 Then intIconColor = Math.Abs(intIconColor)
 
             strWeatherDisplay = Options.IconColor
+            Dim oldIcon As System.Drawing.Icon = myNotifyIcon.Icon
 
             ' A colour name matching no case leaves the icon unchanged.
             Select Case strWeatherDisplay
@@ -164,6 +165,7 @@ Public Class StartupForm
                     iconImage = iimageListWhite.Images.Item(intIconColor)
                     myNotifyIcon.Icon = CreateIcon(iconImage)
             End Select
+            If oldIcon IsNot Nothing AndAlso oldIcon IsNot myNotifyIcon.Icon Then oldIcon.Dispose()
         End If
 
         If CurWX.TempF = "" Or CurWX.TempF = "NA" Then
@@ -172,9 +174,9 @@ Public Class StartupForm
             strTemperature = "Temperature: " & CurWX.TempF & "°F"
         End If
 
-        ' This keeps the end of the conditions text, not the start, when it is longer than 63
-        ' characters.
-        strCurrentConditions = Strings.Right(CurWX.StationWeather, 63)
+        ' This keeps the end of the conditions text, not the start, cut so that it and the
+        ' temperature line fit the tooltip's 63 characters.
+        strCurrentConditions = Strings.Right(CurWX.StationWeather, 63 - Len(vbNewLine & strTemperature))
 
         If CurWX.StationWeather = "" Or CurWX.StationWeather = "NA" Then
             myNotifyIcon.Text = "Current Conditions Not Available"
@@ -190,7 +192,11 @@ Public Class StartupForm
         ' The cast requires the list image to be a Bitmap.
         bmp = CType(Img, Bitmap)
         hIcon = bmp.GetHicon
-        Return System.Drawing.Icon.FromHandle(hIcon)
+        Dim tmpIcon As System.Drawing.Icon = System.Drawing.Icon.FromHandle(hIcon)
+        Dim result As System.Drawing.Icon = CType(tmpIcon.Clone(), System.Drawing.Icon)
+        tmpIcon.Dispose()
+        ShellCalls.DestroyIcon(hIcon)
+        Return result
     End Function
 
 End Class
