@@ -219,6 +219,7 @@ Module WeatherModule
             regKey.SetValue(OptionsDescriptions.StateDescription, Options.State)
             regKey.SetValue(OptionsDescriptions.StationDescription, Options.Station)
             regKey.SetValue(OptionsDescriptions.URLDescription, Options.URL)
+            regKey.Close()
             ' The message is shown only after every value is written; a failed write goes to the
             ' handler instead.
             MessageBox.Show(strMessage, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -559,10 +560,11 @@ Module WeatherModule
             ' setting it in the handler, lets only the first of those runs show the message.
             mblnCompleted = False
             Dim WebFile As New Uri("http://www.weather.gov/data/current_obs/index.xml")
-            ' This writes to the same index.xml path that GetStates and GetStations read.
+            ' The list is written beside index.xml, and the completed handler copies it over the
+            ' index.xml that GetStates and GetStations read only when it arrived whole.
             ' WebClient allows one operation at a time, so calling this while a download is still
             ' running raises an exception, which is caught below.
-            Client.DownloadFileAsync(WebFile, My.Application.Info.DirectoryPath & "\index.xml")
+            Client.DownloadFileAsync(WebFile, My.Application.Info.DirectoryPath & "\index.xml.part")
             AddHandler Client.DownloadProgressChanged, AddressOf DownloadProgressChangedHandler
             AddHandler Client.DownloadFileCompleted, AddressOf DownloadFileCompletedHandler
         Catch ex As Exception
@@ -588,7 +590,14 @@ Module WeatherModule
             Else
                 mblnCompleted = True
             End If
-            MessageBox.Show("Station List Updated", My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            If e.Cancelled Then
+                MessageBox.Show("Station List Not Updated", My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            ElseIf e.Error IsNot Nothing Then
+                MessageBox.Show("Station List Not Updated" & vbCrLf & "Description: " & e.Error.Message, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Else
+                IO.File.Copy(My.Application.Info.DirectoryPath & "\index.xml.part", My.Application.Info.DirectoryPath & "\index.xml", True)
+                MessageBox.Show("Station List Updated", My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End If
             SetupForm.prgUpdate.Value = 0
         Catch ex As Exception
             MessageBox.Show("An error has occurred in procedure" & Chr(34) & "DownloadFileCompletedHandler" & Chr(34) & vbCrLf & "The system returned the following information:" & vbCrLf & "Source: " & ex.Source & vbCrLf & "Description: " & ex.Message, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -603,6 +612,7 @@ Module WeatherModule
             If regKey.GetValue(My.Application.Info.Title) Is Nothing Then
                 regKey.SetValue(My.Application.Info.Title, (My.Application.Info.DirectoryPath & "\" & My.Application.Info.AssemblyName & ".exe"))
             End If
+            regKey.Close()
         Catch ex As Exception
             MessageBox.Show("An error has occurred in procedure" & Chr(34) & "SetStartWindows" & Chr(34) & vbCrLf & "The system returned the following information:" & vbCrLf & "Source: " & ex.Source & vbCrLf & "Description: " & ex.Message, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
@@ -614,6 +624,7 @@ Module WeatherModule
             If regKey.GetValue(My.Application.Info.Title) IsNot Nothing Then
                 regKey.DeleteValue(My.Application.Info.Title)
             End If
+            regKey.Close()
         Catch ex As Exception
             MessageBox.Show("An error has occurred in procedure" & Chr(34) & "SetNoStartWindows" & Chr(34) & vbCrLf & "The system returned the following information:" & vbCrLf & "Source: " & ex.Source & vbCrLf & "Description: " & ex.Message, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
