@@ -184,17 +184,17 @@ Friend Class AudioGenie
   ''' Convert the given integer, which represents hertz, to its equivalent string.
   ''' </summary>
   Private Shared Function FormatHertz(ByVal hertz As Integer) As String
-    ' The GHz test runs first, so the MHz branch only sees values below 1,000,000,000. Values from
-    ' 1,000,000 to 1,048,575 fall in the KHz branch. Negative input returns "".
+    ' The GHz test runs first, so the MHz branch only sees values below 1,000,000,000. Negative
+    ' input returns "".
     Dim d As Double
 
     If hertz >= 1000000000 Then
       d = hertz / 1000000000
       Return String.Format("{0:N1}", d) & " GHz"
-    ElseIf hertz >= 1048576 And hertz <= 1073741823 Then
+    ElseIf hertz >= 1000000 And hertz < 1000000000 Then
       d = hertz / 1000000
       Return String.Format("{0:N1}", d) & " MHz"
-    ElseIf hertz >= 1024 And hertz <= 1048575 Then
+    ElseIf hertz >= 1000 And hertz < 1000000 Then
       ' The / operator divides as Double, so the fraction is kept. For example, 44100 becomes 44.1
       ' and formats as "44.1 KHz".
       d = hertz / 1000
@@ -218,10 +218,10 @@ Friend Class AudioGenie
     If bps >= 1000000000 Then
       d = bps / 1000000000
       Return String.Format("{0:N0}", d) & " Gbps"
-    ElseIf bps >= 1048576 And bps <= 1073741823 Then
+    ElseIf bps >= 1000000 And bps <= 999999999 Then
       d = bps / 1000000
       Return String.Format("{0:N0}", d) & " Mbps"
-    ElseIf bps >= 1024 And bps <= 1048575 Then
+    ElseIf bps >= 1000 And bps <= 999999 Then
       ' For example, 128000 becomes 128 and formats as "128 Kbps". A value of 128500 rounds to
       ' "128 Kbps" as well.
       d = bps / 1000
@@ -647,6 +647,8 @@ Friend Class AudioGenie
           Else
             _Title = IO.Path.GetFileNameWithoutExtension(_FileName)
           End If
+        Else
+          _Title = IO.Path.GetFileNameWithoutExtension(_FileName)
         End If
       Case "WAV"
         _Title = IO.Path.GetFileNameWithoutExtension(_FileName)
