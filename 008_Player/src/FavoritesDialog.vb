@@ -105,6 +105,7 @@ Public Class FavoritesDialog
     Private Sub ComboBoxFavorites_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBoxFavorites.SelectedIndexChanged
         Dim selectedFolder As Integer
         selectedFolder = ComboBoxFavorites.SelectedIndex
+        HighlightLinkLabel(selectedFolder)
 
         ' Only the empty result matters here. The file count itself is not used.
         If String.IsNullOrEmpty(FillListView(g_FavoriteFolders(selectedFolder))) Then
@@ -253,7 +254,10 @@ Public Class FavoritesDialog
         ' When the index really changes, the combo box handler has already filled the list view.
         ' This call also covers clicking the favourite that is already selected, where no change
         ' event fires.
-        ComboBoxFavorites.SelectedIndex = 0
+        If ComboBoxFavorites.SelectedIndex <> 0 Then
+            ComboBoxFavorites.SelectedIndex = 0
+            Exit Sub
+        End If
 
         'Fill listview with files in selected directory.
         If String.IsNullOrEmpty(FillListView(g_FavoriteFolders(0))) Then
@@ -262,7 +266,10 @@ Public Class FavoritesDialog
     End Sub
     Private Sub LinkLabelFavorite02_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabelFavorite02.LinkClicked
         HighlightLinkLabel(1)
-        ComboBoxFavorites.SelectedIndex = 1
+        If ComboBoxFavorites.SelectedIndex <> 1 Then
+            ComboBoxFavorites.SelectedIndex = 1
+            Exit Sub
+        End If
 
         'Fill listview with files in selected directory.
         If String.IsNullOrEmpty(FillListView(g_FavoriteFolders(1))) Then
@@ -271,7 +278,10 @@ Public Class FavoritesDialog
     End Sub
     Private Sub LinkLabelFavorite03_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabelFavorite03.LinkClicked
         HighlightLinkLabel(2)
-        ComboBoxFavorites.SelectedIndex = 2
+        If ComboBoxFavorites.SelectedIndex <> 2 Then
+            ComboBoxFavorites.SelectedIndex = 2
+            Exit Sub
+        End If
 
         'Fill listview with files in selected directory.
         If String.IsNullOrEmpty(FillListView(g_FavoriteFolders(2))) Then
@@ -280,7 +290,10 @@ Public Class FavoritesDialog
     End Sub
     Private Sub LinkLabelFavorite04_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabelFavorite04.LinkClicked
         HighlightLinkLabel(3)
-        ComboBoxFavorites.SelectedIndex = 3
+        If ComboBoxFavorites.SelectedIndex <> 3 Then
+            ComboBoxFavorites.SelectedIndex = 3
+            Exit Sub
+        End If
 
         'Fill listview with files in selected directory.
         If String.IsNullOrEmpty(FillListView(g_FavoriteFolders(3))) Then
@@ -289,7 +302,10 @@ Public Class FavoritesDialog
     End Sub
     Private Sub LinkLabelFavorite05_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabelFavorite05.LinkClicked
         HighlightLinkLabel(4)
-        ComboBoxFavorites.SelectedIndex = 4
+        If ComboBoxFavorites.SelectedIndex <> 4 Then
+            ComboBoxFavorites.SelectedIndex = 4
+            Exit Sub
+        End If
 
         'Fill listview with files in selected directory.
         If String.IsNullOrEmpty(FillListView(g_FavoriteFolders(4))) Then
@@ -298,7 +314,10 @@ Public Class FavoritesDialog
     End Sub
     Private Sub LinkLabelFavorite06_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabelFavorite06.LinkClicked
         HighlightLinkLabel(5)
-        ComboBoxFavorites.SelectedIndex = 5
+        If ComboBoxFavorites.SelectedIndex <> 5 Then
+            ComboBoxFavorites.SelectedIndex = 5
+            Exit Sub
+        End If
 
         'Fill listview with files in selected directory.
         If String.IsNullOrEmpty(FillListView(g_FavoriteFolders(5))) Then
@@ -307,7 +326,10 @@ Public Class FavoritesDialog
     End Sub
     Private Sub LinkLabelFavorite07_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabelFavorite07.LinkClicked
         HighlightLinkLabel(6)
-        ComboBoxFavorites.SelectedIndex = 6
+        If ComboBoxFavorites.SelectedIndex <> 6 Then
+            ComboBoxFavorites.SelectedIndex = 6
+            Exit Sub
+        End If
 
         'Fill listview with files in selected directory.
         If String.IsNullOrEmpty(FillListView(g_FavoriteFolders(6))) Then
@@ -316,7 +338,10 @@ Public Class FavoritesDialog
     End Sub
     Private Sub LinkLabelFavorite08_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabelFavorite08.LinkClicked
         HighlightLinkLabel(7)
-        ComboBoxFavorites.SelectedIndex = 7
+        If ComboBoxFavorites.SelectedIndex <> 7 Then
+            ComboBoxFavorites.SelectedIndex = 7
+            Exit Sub
+        End If
 
         'Fill listview with files in selected directory.
         If String.IsNullOrEmpty(FillListView(g_FavoriteFolders(7))) Then
@@ -325,7 +350,10 @@ Public Class FavoritesDialog
     End Sub
     Private Sub LinkLabelFavorite09_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabelFavorite09.LinkClicked
         HighlightLinkLabel(8)
-        ComboBoxFavorites.SelectedIndex = 8
+        If ComboBoxFavorites.SelectedIndex <> 8 Then
+            ComboBoxFavorites.SelectedIndex = 8
+            Exit Sub
+        End If
 
         'Fill listview with files in selected directory.
         If String.IsNullOrEmpty(FillListView(g_FavoriteFolders(8))) Then
@@ -334,7 +362,10 @@ Public Class FavoritesDialog
     End Sub
     Private Sub LinkLabelFavorite10_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabelFavorite10.LinkClicked
         HighlightLinkLabel(9)
-        ComboBoxFavorites.SelectedIndex = 9
+        If ComboBoxFavorites.SelectedIndex <> 9 Then
+            ComboBoxFavorites.SelectedIndex = 9
+            Exit Sub
+        End If
 
         'Fill listview with files in selected directory.
         If String.IsNullOrEmpty(FillListView(g_FavoriteFolders(9))) Then
@@ -389,7 +420,11 @@ Public Class FavoritesDialog
             g_LastSelectedFavoriteListViewIndex = e.ItemIndex
             ' Selecting a file stores its full path at once. OK can then return it without a
             ' double click.
-            g_FavoriteFileName = ListViewFolder.Items(e.ItemIndex).SubItems(1).Text
+            If e.IsSelected Then
+                g_FavoriteFileName = ListViewFolder.Items(e.ItemIndex).SubItems(1).Text
+            Else
+                g_FavoriteFileName = ""
+            End If
         Catch indexEx As IndexOutOfRangeException
             errorMessage = indexEx.Message
         Catch argEx As ArgumentException
@@ -482,9 +517,13 @@ Public Class FavoritesDialog
                 fileNumTotal = ""
             End If
         Catch ex As ObjectDisposedException
-            ' Only ObjectDisposedException is caught here. Any other exception from reading the
-            ' folder reaches the caller.
+            ' ObjectDisposedException is reported here. Access and I/O errors from reading the
+            ' folder leave the result empty, so the caller shows its message.
             MessageBox.Show("ListView Error: " & ex.Message)
+        Catch ex As UnauthorizedAccessException
+            fileNumTotal = ""
+        Catch ex As IOException
+            fileNumTotal = ""
         End Try
 
         Return fileNumTotal
@@ -495,10 +534,14 @@ Public Class FavoritesDialog
     ''' </summary>
     Private Sub UpdateComboBox()
         'Clear and load user favorites in combobox
+        Dim selectedIndex As Integer = ComboBoxFavorites.SelectedIndex
         ComboBoxFavorites.Items.Clear()
         For index As Integer = 0 To 9
             ComboBoxFavorites.Items.Add(g_FavoriteFolders(index))
         Next index
+        If selectedIndex >= 0 Then
+            ComboBoxFavorites.SelectedIndex = selectedIndex
+        End If
     End Sub
 
     Private Sub HighlightLinkLabel(ByVal index As Integer)

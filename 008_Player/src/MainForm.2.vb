@@ -409,8 +409,8 @@ Partial Friend Class MainForm
         ' Show the favorites dialog.
         Dim _Result As DialogResult = FavoritesDialog.ShowDialog()
 
-        ' Check if the value is correct
-        If _Result = DialogResult.OK Then
+        ' Check if the value is correct: OK with no file selected inserts nothing.
+        If _Result = DialogResult.OK AndAlso g_FavoriteFileName <> "" Then
             ' Get the previous item total seconds.
             Dim _Prev As Integer = ListViewPlaylist.FocusedItem.Index - 1
             ' This uses the same preconditions as the file insert: there must be an item above the
