@@ -382,11 +382,11 @@ Partial Friend Class MainForm
         OpenFileDialog.Filter = "Sound Files (*.mp3;*.wav;*.wma)|*.mp3;*.wav;*.wma"
         Dim _Result As DialogResult = OpenFileDialog.ShowDialog()
         If _Result = DialogResult.OK Then
-            ' The focused item must not be the first one. Index 0 gives a previous index of -1,
-            ' and reading it throws. The Total Seconds text of the previous item must parse as an
-            ' integer.
+            ' When the focused item is the first one there is no previous item, and the seed is 0.
+            ' The Total Seconds text of the previous item must parse as an integer.
             Dim _Prev As Integer = ListViewPlaylist.FocusedItem.Index - 1
-            Dim _SB As Integer = CInt(ListViewPlaylist.Items.Item(_Prev).SubItems.Item(8).Text)
+            Dim _SB As Integer = 0
+            If _Prev >= 0 Then _SB = CInt(ListViewPlaylist.Items.Item(_Prev).SubItems.Item(8).Text)
             ' The new entry goes after the focused item and is seeded from the item above it. For
             ' example, focused index 5 reads the total seconds of item 4 and inserts at 6.
             InsertListViewItem(ListViewPlaylist.FocusedItem.Index + 1, OpenFileDialog.FileName, _SB)
@@ -413,9 +413,10 @@ Partial Friend Class MainForm
         If _Result = DialogResult.OK AndAlso g_FavoriteFileName <> "" Then
             ' Get the previous item total seconds.
             Dim _Prev As Integer = ListViewPlaylist.FocusedItem.Index - 1
-            ' This uses the same preconditions as the file insert: there must be an item above the
-            ' focused one, and its column 8 must be numeric.
-            Dim _SB As Integer = CInt(ListViewPlaylist.Items.Item(_Prev).SubItems.Item(8).Text)
+            ' This uses the same rules as the file insert: with no item above the focused one the
+            ' seed is 0, and otherwise its column 8 must be numeric.
+            Dim _SB As Integer = 0
+            If _Prev >= 0 Then _SB = CInt(ListViewPlaylist.Items.Item(_Prev).SubItems.Item(8).Text)
             ' TimeCheck and TemperatureCheck are passed on as the special value as well as the
             ' file name. Every other favourite is inserted with no special value.
             If g_FavoriteFileName = "TimeCheck" Then
@@ -467,7 +468,7 @@ Partial Friend Class MainForm
         ' Get the selected index.
         Dim _Index As Integer = ListViewPlaylist.FocusedItem.Index
         ' Only allow to move down if its not at the end of the playlist.
-        If _Index + 1 < ListViewPlaylist.Items.Count - 1 Then
+        If _Index + 1 < ListViewPlaylist.Items.Count Then
             ' Get the indexed item.
             Dim _ListViewItem As ListViewItem = ListViewPlaylist.FocusedItem
             ' Remove the selected item.
