@@ -136,15 +136,17 @@ Partial Friend Class MainForm
 
             If LoadXmlPopulateListView() Then
                 ' The row at g_ListViewIndex goes to player one and the next row to player two,
-                ' then player one is started. Each call is repeated until it returns True, with
-                ' messages pumped between tries.
-                While Not LoadSelection(g_ListViewIndex, PlayerNo.One)
-                    DoEvents()
-                End While
+                ' then player one is started. If player one cannot be cued, the playlist is not
+                ' loaded. Player two is tried once. Starting is repeated until it returns True,
+                ' with messages pumped between tries.
+                If Not LoadSelection(g_ListViewIndex, PlayerNo.One) Then
+                    _PlayListLoaded = False
+                    Return False
+                End If
+                DoEvents()
 
-                While Not LoadSelection(g_ListViewIndex + 1, PlayerNo.Two)
-                    DoEvents()
-                End While
+                LoadSelection(g_ListViewIndex + 1, PlayerNo.Two)
+                DoEvents()
 
                 While Not PlaySelection(PlayerNo.One)
                     DoEvents()
@@ -173,6 +175,9 @@ Partial Friend Class MainForm
             LogError(CompanyInfo.g_ProgramName, "LoadCurrentPlaylist", ex.Message)
             Return False
         Catch ex As InvalidCastException
+            LogError(CompanyInfo.g_ProgramName, "LoadCurrentPlaylist", ex.Message)
+            Return False
+        Catch ex As Exception
             LogError(CompanyInfo.g_ProgramName, "LoadCurrentPlaylist", ex.Message)
             Return False
         End Try
@@ -412,9 +417,9 @@ Partial Friend Class MainForm
 
             Select Case playerNumber
                 Case PlayerNo.One
-                    LoadPlayerOne(filename, listViewIndex)
+                    If Not LoadPlayerOne(filename, listViewIndex) Then Return False
                 Case PlayerNo.Two
-                    LoadPlayerTwo(filename, listViewIndex)
+                    If Not LoadPlayerTwo(filename, listViewIndex) Then Return False
             End Select
 
             Return True
@@ -441,6 +446,10 @@ Partial Friend Class MainForm
             album = g_SoundTag.Album.Trim()
 
             ' Album art is kept per player slot, 0 for player one and 1 for player two.
+            If _AlbumArt(0) IsNot Nothing Then
+                PictureBoxPlayer1AlbumArt.Image = Nothing
+                _AlbumArt(0).Dispose()
+            End If
             _AlbumArt(0) = Nothing
             _AlbumArt(0) = ReturnAlbumArtImage(fileName)
             If _AlbumArt(0) Is Nothing Then
@@ -465,16 +474,8 @@ Partial Friend Class MainForm
                 LabelCategoryPlayer1.Text = "Category - " & category
             ElseIf Not String.IsNullOrEmpty(comment) Then
                 LabelCategoryPlayer1.Text = "Comment - " & comment
-                ' Only in this method, showing a comment instead of a category also hides album
-                ' art, even when art was found.
-                PictureBoxPlayer1AlbumArt.Visible = False
-                PictureBoxPlayer1AlbumArt.Enabled = False
-                PictureBoxPlayer1AlbumArt.Image = Nothing
             Else
                 LabelCategoryPlayer1.Text = ""
-                PictureBoxPlayer1AlbumArt.Visible = False
-                PictureBoxPlayer1AlbumArt.Enabled = False
-                PictureBoxPlayer1AlbumArt.Image = Nothing
             End If
 
             If Not String.IsNullOrEmpty(album) Then
@@ -520,6 +521,10 @@ Partial Friend Class MainForm
             Dim comment As String = g_SoundTag.Comment.Trim()
             album = g_SoundTag.Album.Trim()
 
+            If _AlbumArt(1) IsNot Nothing Then
+                PictureBoxPlayer2AlbumArt.Image = Nothing
+                _AlbumArt(1).Dispose()
+            End If
             _AlbumArt(1) = Nothing
             _AlbumArt(1) = ReturnAlbumArtImage(fileName)
             If _AlbumArt(1) Is Nothing Then

@@ -429,6 +429,10 @@ Partial Friend Class MainForm
         If _Player1Playing Then
           LabelArtistPlayer2.Text = Artist
           LabelTitlePlayer2.Text = Title
+          If _AlbumArt(1) IsNot Nothing Then
+            PictureBoxPlayer2AlbumArt.Image = Nothing
+            _AlbumArt(1).Dispose()
+          End If
           _AlbumArt(1) = Nothing
           _AlbumArt(1) = ReturnAlbumArtImage(NextFileName)
           If _AlbumArt(1) Is Nothing Then
@@ -461,6 +465,10 @@ Partial Friend Class MainForm
         ElseIf _Player2Playing Then
           LabelArtistPlayer1.Text = Artist
           LabelTitlePlayer1.Text = Title
+          If _AlbumArt(0) IsNot Nothing Then
+            PictureBoxPlayer1AlbumArt.Image = Nothing
+            _AlbumArt(0).Dispose()
+          End If
           _AlbumArt(0) = Nothing
           _AlbumArt(0) = ReturnAlbumArtImage(NextFileName)
           If _AlbumArt(0) Is Nothing Then
