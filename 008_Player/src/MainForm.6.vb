@@ -386,7 +386,7 @@ Partial Class MainForm
             Catch ex As Exception
                 albumImage = Nothing
             Finally
-                If (Not imageMemStream Is Nothing) Then
+                If (albumImage Is Nothing AndAlso Not imageMemStream Is Nothing) Then
                     imageMemStream.Dispose()
                 End If
             End Try
