@@ -93,9 +93,10 @@ Partial Friend Class MainForm
                 Dim minutes As Integer
                 Dim seconds As Integer
                 Dim hours As Integer
-                hours = Date.Now.ToLocalTime.Hour
-                minutes = Date.Now.ToLocalTime.Minute
-                seconds = Date.Now.ToLocalTime.Second
+                Dim current As Date = Date.Now.ToLocalTime
+                hours = current.Hour
+                minutes = current.Minute
+                seconds = current.Second
                 ' Rounds to the nearest minute and carries into the hour. For example, 14:59:45
                 ' becomes "1500", and 23:59:31 wraps to "0000".
                 If seconds > 30 Then minutes = minutes + 1
