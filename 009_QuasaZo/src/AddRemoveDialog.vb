@@ -119,6 +119,7 @@ Public Class AddRemoveDialog
                     End If
                 End If
                 PopulateListView()
+                ButtonAddFeed.Enabled = True
             Catch ex As NullReferenceException
 
             Catch ex As ArgumentOutOfRangeException
