@@ -21,6 +21,18 @@ Module Downloader
   ''' </summary>
   Public Sub DownloadFile(ByVal url As String, ByVal fileName As String)
 
+    If _BackgroundWorker IsNot Nothing AndAlso _BackgroundWorker.IsBusy Then
+
+      With StartupForm.NotifyIconNews
+        .BalloonTipIcon = ToolTipIcon.Error
+        .BalloonTipTitle = g_Downloader
+        .BalloonTipText = "File download failed. Another download is in progress."
+        .ShowBalloonTip(5000)
+      End With
+
+      Exit Sub
+    End If
+
     _FileDownloaded = False
     _ErrorMessage = ""
 
