@@ -38,8 +38,8 @@ Public NotInheritable Class StringLibrary
     End Function
 
     ''' <summary>
-    ''' Branch bounds are powers of 1024 while divisors are powers of 1000. For example, 1,000,000
-    ''' Hz is below 1048576 and shows as "1,000.00 KHz". Negative input gives "".
+    ''' Branch bounds and divisors are powers of 1000. For example, 1,000,000 Hz shows as
+    ''' "1.00 MHz". Negative input gives "".
     ''' </summary>
     Public Shared Function FormatHertz(ByVal hertz As Double) As String
         Dim frequency As Double
@@ -47,10 +47,10 @@ Public NotInheritable Class StringLibrary
         If hertz >= 1000000000 Then
             frequency = hertz / 1000000000
             Return String.Format("{0:N2}", frequency) & " GHz"
-        ElseIf hertz >= 1048576 And hertz <= (1024 * 1024 * 1024 - 1) Then
+        ElseIf hertz >= 1000000 And hertz < 1000000000 Then
             frequency = hertz / 1000000
             Return String.Format("{0:N2}", frequency) & " MHz"
-        ElseIf hertz >= 1024 And hertz <= ((1024 * 1024) - 1) Then
+        ElseIf hertz >= 1000 And hertz < 1000000 Then
             frequency = hertz / 1000
             Return String.Format("{0:N2}", frequency) & " KHz"
         ElseIf hertz >= 0 And hertz <= (1024 - 1) Then
@@ -62,7 +62,7 @@ Public NotInheritable Class StringLibrary
     End Function
 
     ''' <summary>
-    ''' Uses the same 1024-based bounds with 1000-based divisors. N0 rounds to whole units, so
+    ''' Uses the same 1000-based bounds and divisors. N0 rounds to whole units, so
     ''' 320000 gives "320 Kbps". Negative input gives "".
     ''' </summary>
     Public Shared Function FormatBitsPerSecond(ByVal bps As Long) As String
@@ -71,10 +71,10 @@ Public NotInheritable Class StringLibrary
         If bps >= 1000000000 Then
             bitRate = bps / 1000000000
             Return String.Format("{0:N0}", bitRate) & " Gbps"
-        ElseIf bps >= 1048576 And bps <= (1024 * 1024 * 1024 - 1) Then
+        ElseIf bps >= 1000000 And bps <= 999999999 Then
             bitRate = bps / 1000000
             Return String.Format("{0:N0}", bitRate) & " Mbps"
-        ElseIf bps >= 1024 And bps <= ((1024 * 1024) - 1) Then
+        ElseIf bps >= 1000 And bps <= 999999 Then
             bitRate = bps / 1000
             Return String.Format("{0:N0}", bitRate) & " Kbps"
         ElseIf bps >= 0 And bps <= (1024 - 1) Then
