@@ -746,6 +746,19 @@ Partial Friend Class ManageCategories
         GlobalCollections.SelectionMethod.Add(_SelectionMethod)
         GlobalCollections.TextColor.Add(_TextColor)
         If StoreCategories() Then Return True
+        ' The new entries are taken back out of every list so the lists match the file.
+        GlobalCollections.ArtistMinimumRepeatInterval.RemoveAt(GlobalCollections.ArtistMinimumRepeatInterval.Count - 1)
+        GlobalCollections.ArtistSelectionMethod.RemoveAt(GlobalCollections.ArtistSelectionMethod.Count - 1)
+        GlobalCollections.AverageTime.RemoveAt(GlobalCollections.AverageTime.Count - 1)
+        GlobalCollections.CategoryName.RemoveAt(GlobalCollections.CategoryName.Count - 1)
+        GlobalCollections.Description.RemoveAt(GlobalCollections.Description.Count - 1)
+        GlobalCollections.FileCount.RemoveAt(GlobalCollections.FileCount.Count - 1)
+        GlobalCollections.Folder.RemoveAt(GlobalCollections.Folder.Count - 1)
+        GlobalCollections.IconIndex.RemoveAt(GlobalCollections.IconIndex.Count - 1)
+        GlobalCollections.LastSelectedIndex.RemoveAt(GlobalCollections.LastSelectedIndex.Count - 1)
+        GlobalCollections.MinimumRepeatInterval.RemoveAt(GlobalCollections.MinimumRepeatInterval.Count - 1)
+        GlobalCollections.SelectionMethod.RemoveAt(GlobalCollections.SelectionMethod.Count - 1)
+        GlobalCollections.TextColor.RemoveAt(GlobalCollections.TextColor.Count - 1)
         Return False
     End Function
 
