@@ -1756,9 +1756,10 @@ Partial Friend Class EditPlaylists
         ' gives "1400", while exactly 30 seconds does not round. Past 23 the hour wraps to 00, and
         ' the hour digits run 00 to 23.
         If _SystemOptions.LocalTime Then
-            hourI = Date.Now.Hour
-            minuteI = Date.Now.Minute
-            Second = Date.Now.Second
+            Dim current As Date = Date.Now
+            hourI = current.Hour
+            minuteI = current.Minute
+            Second = current.Second
             If Second > 30 Then
                 minuteI += 1
             End If
@@ -1774,9 +1775,10 @@ Partial Friend Class EditPlaylists
             Return Time12Folder & "\" & Hour & Minute & _SystemOptions.Time12HourExtension
 
         ElseIf Not _SystemOptions.LocalTime Then
-            hourI = Date.UtcNow.Hour
-            minuteI = Date.UtcNow.Minute
-            Second = Date.UtcNow.Second
+            Dim current As Date = Date.UtcNow
+            hourI = current.Hour
+            minuteI = current.Minute
+            Second = current.Second
             If Second > 30 Then
                 minuteI += 1
             End If
@@ -1807,9 +1809,10 @@ Partial Friend Class EditPlaylists
         ' Same rounding as Return12HrFilename. The file comes from Time24Folder with the 24-hour
         ' extension.
         If _SystemOptions.LocalTime Then
-            hourI = Date.Now.Hour
-            minuteI = Date.Now.Minute
-            Second = Date.Now.Second
+            Dim current As Date = Date.Now
+            hourI = current.Hour
+            minuteI = current.Minute
+            Second = current.Second
             If Second > 30 Then
                 minuteI += 1
             End If
@@ -1825,9 +1828,10 @@ Partial Friend Class EditPlaylists
             Return Time24Folder & "\" & Hour & Minute & _SystemOptions.Time24HourExtension
 
         ElseIf Not _SystemOptions.LocalTime Then
-            hourI = Date.UtcNow.Hour
-            minuteI = Date.UtcNow.Minute
-            Second = Date.UtcNow.Second
+            Dim current As Date = Date.UtcNow
+            hourI = current.Hour
+            minuteI = current.Minute
+            Second = current.Second
             If Second > 30 Then
                 minuteI += 1
             End If
