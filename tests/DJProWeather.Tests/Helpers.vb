@@ -76,7 +76,9 @@ Friend Module Dialogs
     End Function
 
     Private Function Texts(control As Control) As String
-        Return control.Text & vbLf & String.Join(vbLf, control.Controls.Cast(Of Control)().Select(AddressOf Texts))
+        ' Mono's message box draws its message itself, so it is read from the form's field.
+        Dim message = control.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(control)
+        Return control.Text & vbLf & If(message Is Nothing, "", message & vbLf) & String.Join(vbLf, control.Controls.Cast(Of Control)().Select(AddressOf Texts))
     End Function
 
 End Module
