@@ -34,6 +34,7 @@ Public Class WeatherTests
         web.Add("obs/KHKA.xml", Observation("KHKA", "Partly Cloudy", "72"))
         web.Add("obs/KMEM.xml", Observation("KMEM", "Fog", "NA"))
         web.Add("obs/KNQA.xml", Observation("KNQA", "Light Rain", "58"))
+        web.Add("obs/KLIT.xml", Observation("KLIT", "Light Rain and Fog/Mist with Thunderstorms in the Vicinity", "72"))
         shippedIndex = File.ReadAllText(index)
     End Sub
 
@@ -89,6 +90,17 @@ Public Class WeatherTests
         Assert.That(Weather("TWC Current Conditions", "Temperature"), [Is].EqualTo("72"))
         Assert.That(Weather("Weather Valid", "TWC Weather Valid"), [Is].EqualTo("True"))
         Assert.That(Forms.WeatherForm.Visible, [Is].False)
+    End Sub
+
+    <Test>
+    Public Sub ALongWeatherTextIsCutSoTheTrayTextKeepsTheTemperatureWithinItsLimit()
+        Registry.CurrentUser.CreateSubKey(WeatherModule.strRegKey).SetValue("URL", web.Url("obs/KLIT.xml"))
+        WeatherModule.ReadRegistry()
+
+        Dim shown = CloseDialogs(AddressOf Forms.StartupForm.Show)
+
+        Assert.That(shown, [Is].Empty)
+        Assert.That(Forms.StartupForm.myNotifyIcon.Text, Does.EndWith(vbCrLf & "Temperature: 72°F").And.Length.AtMost(63))
     End Sub
 
     <Test>
@@ -169,6 +181,19 @@ Public Class WeatherTests
 
         Assert.That(shown, Has.Count.EqualTo(1))
         Assert.That(Forms.SetupForm.cboState.Items, [Is].EqualTo({"AR", "MO", "TN"}))
+    End Sub
+
+    <Test>
+    Public Sub SetupUpdateThatFindsNoStationListSaysSoAndKeepsIndexXml()
+        Using empty As New WebFolder()
+            WeatherModule.Client.Proxy = New Net.WebProxy(empty.Url(""))
+            Forms.StartupForm.menuTraySetup.PerformClick()
+
+            Dim shown = CloseDialogs(AddressOf Forms.SetupForm.btnUpdate.PerformClick, waitFor:=1)
+
+            Assert.That(shown.Single(), Does.Contain("Station List Not Updated"))
+            Assert.That(File.ReadAllText(index), [Is].EqualTo(shippedIndex))
+        End Using
     End Sub
 
     <Test>
