@@ -88,6 +88,8 @@ Public Class PodcastDownloaderTests
         WhenShown(Function() QuasaZo.My.MyProject.Forms.AddRemoveDialog,
                   Sub()
                       With QuasaZo.My.MyProject.Forms.AddRemoveDialog
+                          WhenShown(Function() Application.OpenForms.Cast(Of Form)().Last(), Sub() Application.OpenForms.Cast(Of Form)().Last().Close())
+                          .ButtonAddFeed.PerformClick()
                           .TextBoxFeedName.Text = "News"
                           .TextBoxFeedUrl.Text = _Server.Root & "feed.xml"
                           .TextBoxDownloadFolder.Text = _Folder
@@ -99,6 +101,7 @@ Public Class PodcastDownloaderTests
                       End With
                   End Sub)
         setup.ButtonAddRemoveManageFeed.PerformClick()
+        Assert.That(QuasaZo.My.MyProject.Forms.AddRemoveDialog.ButtonAddFeed.Enabled, [Is].True)
         setup.ButtonOK.PerformClick()
 
         QuasaZo.My.MySettings.Default.Reload()
