@@ -12,6 +12,7 @@ Public Class FileNameTests
         _Folder = MakeFolder()
         File.Copy(Path.Combine(_Folder, "Beta - Second.mp3"), Path.Combine(_Folder, "03 - Delta - Tune.mp3"))
         File.Copy(Path.Combine(_Folder, "Beta - Second.mp3"), Path.Combine(_Folder, "the_epsilon  band [live]~c.mp3"))
+        File.Copy(Path.Combine(_Folder, "Beta - Second.mp3"), Path.Combine(_Folder, "the Mi~crowave~c.mp3"))
         _Form = ShowFolder(_Folder)
     End Sub
 
@@ -105,6 +106,11 @@ Public Class FileNameTests
         _Form.ContextMenuAddLeadingTheToFileName.PerformClick()
         _Form.ContextMenuAddColdEndingIndicator.PerformClick()
         Assert.That(Names, Has.Member("The Epsilon Band~c.mp3"))
+
+        SelectFile(_Form, "the Mi~crowave~c.mp3")
+        _Form.ContextMenuRemoveColdEndingIndicator.PerformClick()
+        _Form.ContextMenuRemoveLeadingTheFromFileName.PerformClick()
+        Assert.That(Names, Has.Member("Mi~crowave.mp3"))
     End Sub
 
     <Test>
