@@ -107,6 +107,8 @@ Public Class MenuCommandTests
                                                           focus(3) : form.ContextMenuMoveUp.PerformClick() : seen.Add(order(form))
                                                           focus(2) : form.ContextMenuMoveDown.PerformClick() : seen.Add(order(form))
                                                           focus(4) : form.ContextMenuDelete.PerformClick() : seen.Add(order(form))
+                                                          focus(2) : form.ContextMenuMoveDown.PerformClick() : seen.Add(order(form))
+                                                          focus(2) : form.ContextMenuMoveDown.PerformClick() : seen.Add(order(form))
                                                           focus(2) : form.ContextMenuInsertFavorite.PerformClick() : seen.Add(order(form))
                                                       End Sub),
                 [Step](Function() Answer(Of FavoritesDialog)(Sub(dialog)
@@ -116,7 +118,7 @@ Public Class MenuCommandTests
                 [Step](Function() Logged("Four") = 1))
             Assert.That(steps, [Is].EqualTo(3))
         End Using
-        Assert.That(seen, [Is].EqualTo({"One Two Four Three Five", "One Two Three Four Five", "One Two Three Four", "One Two Three Time12 Four"}))
+        Assert.That(seen, [Is].EqualTo({"One Two Four Three Five", "One Two Three Four Five", "One Two Three Four", "One Two Four Three", "One Two Three Four", "One Two Three Time12 Four"}))
         Assert.That(ProgramLog()(4), Does.StartWith("Announcement: Current Time (Local): "))
     End Sub
 
