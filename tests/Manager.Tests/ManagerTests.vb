@@ -83,6 +83,28 @@ Public Class ManagerTests
     End Sub
 
     <Test>
+    Public Sub RestoreWithoutZippedClocksKeepsTheClockFiles()
+        File.WriteAllText(Path.Combine(GlobalMembers.ClocksFolder, "Mon0700.clk"), "Music" & vbCrLf)
+        GlobalMethods.StoreCategories()
+        GlobalMembers.UseRemovableDrive = False
+        GlobalMembers.BackupFolder = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "ManagerBackup" & Guid.NewGuid().ToString("N"))).FullName
+        File.WriteAllText(Path.Combine(GlobalMembers.BackupFolder, "Default.clk"), "Music" & vbCrLf)
+        File.Copy(GlobalMembers.CategoryFile, Path.Combine(GlobalMembers.BackupFolder, "Categories.xml"))
+        Using host As New Form, panel As New BackupRestore, yes As New Timer With {.Interval = 300}
+            AddHandler yes.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot host).SelectMany(Function(f) f.Controls.OfType(Of Button)()).Where(Function(b) b.Text.Replace("&", "") = "Yes").ToList().ForEach(Sub(b) b.PerformClick())
+            yes.Start()
+            host.Controls.Add(panel)
+            host.Show()
+            panel.RadioButtonRestore.Checked = True
+
+            panel.ButtonBackupRestore.PerformClick()
+
+            Assert.That(panel.LabelResults.Text, Does.Contain("Restore completed"))
+        End Using
+        Assert.That(File.Exists(Path.Combine(GlobalMembers.ClocksFolder, "Mon0700.clk")), [Is].True, "the clock file is kept")
+    End Sub
+
+    <Test>
     Public Sub SaveAsNamesThePlaylistForTheChosenDayAndTime()
         Using dialog As New SavePlaylistDialog
             dialog.Show()
