@@ -21,8 +21,8 @@ Public Class ReportsTests
         _music = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "ManagerReports" & Guid.NewGuid().ToString("N"), "Music")).FullName
         CopySongs(_music, 3)
         ClearCategories()
-        AddCategory("Music", _music, 0, SelectionMethod.Sequential, 0)
-        File.WriteAllLines(GlobalMembers.DefaultClockFile, {"Music", "Music", "Music", ""})
+        AddCategory("Pop", _music, 0, SelectionMethod.Sequential, 0)
+        File.WriteAllLines(GlobalMembers.DefaultClockFile, {"Pop", "Pop", "Pop", ""})
         For h = 0 To 2
             Dim generator As New GeneratePlaylist With {.Year = 2031, .Month = 3, .DayOfMonth = 4, .Hour = h,
                                                         .Clock = "Default", .PlaylistName = _day.AddHours(h).ToString("'E'yyyyMMddHH'00'")}
@@ -59,7 +59,16 @@ Public Class ReportsTests
     Public Sub TheThreeReportsCountTheDaysPlaylists()
         Assert.That(Report(New CreateArtistReport), Does.Contain("Artist 1").And.Contains("Artist 3"))
         Assert.That(Report(New CreateSelectionReport), Does.Contain("Song 2"))
-        Assert.That(Report(New CreateCategoryReport), Does.Contain("Music"))
+        Assert.That(Report(New CreateCategoryReport), Does.Contain("Pop")) ' a name shorter than the heading "Category"
+    End Sub
+
+    <Test>
+    Public Sub AReportOverAnUnreadablePlaylistLeavesItsToolbarEnabled()
+        File.WriteAllText(Path.Combine(GlobalMembers.PlaylistsFolder, _day.AddHours(5).ToString("'E'yyyyMMddHH'00'") & ".xml"), "<Playlist><Selection>")
+        For Each panel As UserControl In {New CreateArtistReport, New CreateSelectionReport, New CreateCategoryReport}
+            Report(panel)
+            Assert.That(panel.Controls.Find("ToolStripReport", True)(0).Enabled, [Is].True, panel.Name)
+        Next
     End Sub
 
     <DllImport("gdiplus")>
