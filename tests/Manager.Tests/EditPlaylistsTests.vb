@@ -87,6 +87,7 @@ Public Class EditPlaylistsTests
             host.Show()
             rows = Paths(panel)
             Assert.That(rows.Length, [Is].EqualTo(2), "this hour's playlist opens")
+            Assert.That(Global.QuasaZo.My.MyProject.Forms.MainForm.ToolStripMenuItemExit.Enabled, [Is].True, "Exit is enabled again")
             Focus(panel, 0) : Press(panel.ToolStripButtonCopy)
             Focus(panel, 1) : Press(panel.ToolStripButtonPaste)
             Assert.That(Paths(panel), [Is].EqualTo({rows(0), rows(0)}))
@@ -102,12 +103,14 @@ Public Class EditPlaylistsTests
                 Press(panel.ToolStripButtonBrowseCategoriesAndInsertSoundFile)
             End Using
             Focus(panel, 0) : Press(panel.ToolStripButtonInsertBlankLineAbove)
+            Focus(panel, 0) : Press(panel.ToolStripButtonCopy)
             Focus(panel, 0) : Press(panel.ToolStripButtonDelete)
             Assert.That(Paths(panel), [Is].EqualTo({rows(0), song3}))
             Press(panel.ToolStripButtonSave)
         End Using
         Dim saved = XDocument.Load(Path.Combine(GlobalMembers.PlaylistsFolder, _hour.ToString("'E'yyyyMMddHH'00.xml'")))
         Assert.That(saved.Root.Elements("Selection").Select(Function(s) s.Element("Path").Value), [Is].EqualTo({rows(0), song3}))
+        Assert.That(saved.Root.Elements("Selection").Select(Function(s) s.Element("Category").Value), [Is].EqualTo({"Music", "Music"}))
     End Sub
 
     <Test>
@@ -138,10 +141,11 @@ Public Class EditPlaylistsTests
             Press(panel.ToolStripButtonStop)
             Assert.That(player.Playing, [Is].False)
 
-            ' Saved, then Next and Previous step through the hours.
+            ' Saved, then Next and Previous step through the hours, over an hour with no playlist.
+            File.Move(Path.Combine(GlobalMembers.PlaylistsFolder, _hour.AddHours(1).ToString("'E'yyyyMMddHH'00.xml'")), Path.Combine(GlobalMembers.PlaylistsFolder, _hour.AddHours(2).ToString("'E'yyyyMMddHH'00.xml'")))
             Press(panel.ToolStripButtonSave)
             Press(panel.ToolStripButtonNextPlaylist)
-            Assert.That(panel.ToolStripStatusLabelDateTime.Text, Does.Contain(_hour.AddHours(1).ToString("t")))
+            Assert.That(panel.ToolStripStatusLabelDateTime.Text, Does.Contain(_hour.AddHours(2).ToString("t")))
             Press(panel.ToolStripButtonPreviousPlaylist)
             Assert.That(panel.ToolStripStatusLabelDateTime.Text, Does.Contain(_hour.ToString("t")))
 
