@@ -1,6 +1,6 @@
 Imports System.Reflection
 
-' Issue 7, job 2: the New Category wizard and Manage Categories, through their own panels.
+' The New Category wizard and Manage Categories, through their own panels.
 <TestFixture>
 Public Class CategoriesTests
 

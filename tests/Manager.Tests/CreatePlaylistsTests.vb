@@ -1,4 +1,4 @@
-' Issue 8: Create Playlists writes Playlists\EyyyyMMddHH00.xml for every hour from the clocks and
+' Create Playlists writes Playlists\EyyyyMMddHH00.xml for every hour from the clocks and
 ' the categories. The categories' folders hold the small tagged MP3 files in Data/.
 <TestFixture>
 Public Class CreatePlaylistsTests

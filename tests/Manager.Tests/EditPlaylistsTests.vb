@@ -1,6 +1,6 @@
 Imports System.Reflection
 
-' Issue 7, job 4: Edit Playlists through its toolbar, with the dialogs answered as the user does.
+' Edit Playlists through its toolbar, with the dialogs answered as the user does.
 <TestFixture>
 Public Class EditPlaylistsTests
 

@@ -1,4 +1,4 @@
-' Issue 7: the Manager's screens, through their own code.
+' The Manager's screens, through their own code.
 <TestFixture>
 Public Class ManagerTests
 

@@ -1,4 +1,4 @@
-' Issue 7, job 7: the Options menu's toggles persist through the settings Exit saves; Logs shows
+' The Options menu's toggles persist through the settings Exit saves; Logs shows
 ' the error log with the notepad stand-in and clears it.
 <TestFixture>
 Public Class OptionsTests

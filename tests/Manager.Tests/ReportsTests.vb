@@ -3,7 +3,7 @@ Imports System.Reflection
 Imports System.Runtime.InteropServices
 Imports System.Text.RegularExpressions
 
-' Issue 7, job 6: the artist, selection and category reports over a day of playlists; the artist
+' The artist, selection and category reports over a day of playlists; the artist
 ' report saved as text and printed (on a PostScript page as Mono's printing makes it).
 <TestFixture>
 Public Class ReportsTests

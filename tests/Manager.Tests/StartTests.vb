@@ -1,6 +1,6 @@
 Imports System.Threading
 
-' Issue 7, job 1: the start through Program.Main, behind the licence check (a trial).
+' The start through Program.Main, behind the licence check (a trial).
 <TestFixture, Apartment(ApartmentState.STA)>
 Public Class StartTests
 

@@ -1,4 +1,4 @@
-''' <summary>Issue 10, job 4: skip, restart, pause and resume, mute, silence auto-skip.</summary>
+''' <summary>Skip, restart, pause and resume, mute, silence auto-skip.</summary>
 <TestFixture, Apartment(Threading.ApartmentState.STA)>
 Public Class ControlsTests
 

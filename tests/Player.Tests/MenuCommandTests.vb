@@ -1,4 +1,4 @@
-''' <summary>Issue 11: options, appearance, editing the running playlist, tag info, logs.</summary>
+''' <summary>Options, appearance, editing the running playlist, tag info, logs.</summary>
 <TestFixture, Apartment(Threading.ApartmentState.STA)>
 Public Class MenuCommandTests
 

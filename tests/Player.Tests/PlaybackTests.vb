@@ -1,4 +1,4 @@
-''' <summary>Issue 10: automatic playback through the main window.</summary>
+''' <summary>Automatic playback through the main window.</summary>
 <TestFixture, Apartment(Threading.ApartmentState.STA)>
 Public Class PlaybackTests
 

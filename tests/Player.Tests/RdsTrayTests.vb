@@ -1,4 +1,4 @@
-''' <summary>Issue 10, jobs 5 and 6: RDS files, the notification area.</summary>
+''' <summary>RDS files, the notification area.</summary>
 <TestFixture, Apartment(Threading.ApartmentState.STA)>
 Public Class RdsTrayTests
 

@@ -1,6 +1,6 @@
 Imports System.Threading
 
-''' <summary>Issue 10, job 1: the start behind the licence check.</summary>
+''' <summary>The start behind the licence check.</summary>
 <TestFixture, Apartment(ApartmentState.STA)>
 Public Class StartTests
 
