@@ -86,7 +86,7 @@ Partial Public Class MainForm
             MenuIncludeTrackNumber.Checked = _IncludeTrackNumber
             MenuPreserveColdEndingIndicator.Checked = _PreserveColdEndingIndicator
             MenuPromptToCloseMediaPlayer.Checked = _PromptToCloseMediaPlayer
-            ' This menu item shows _SaveId3v2Tags. In ButtonSave_Click that flag decides whether
+            ' This menu item shows _SaveId3v2Tags. In ButtonSaveTag_Click that flag decides whether
             ' the ID3V1 tag is written or removed.
             MenuSaveID3V1Tags.Checked = _SaveId3v2Tags
             MenuHideFileName.Checked = _HideFileName
@@ -162,7 +162,7 @@ Partial Public Class MainForm
             If msgBox = MsgBoxResult.Cancel Then Application.Exit()
         End Try
     End Sub
-    Private Sub ButtonSave_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ButtonSaveTag.Click
+    Private Sub ButtonSaveTag_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ButtonSaveTag.Click
         ' The player must let go of the file before tags are written. Declining the prompt leaves
         ' the file untouched. With the prompt turned off, the player is closed without asking.
         If _MediaPlayer.Opened Then

@@ -6,7 +6,7 @@ Imports System.IO
 ''' </summary>
 Public Class BrowseCategoriesDialog
 
-    Private Sub FavoritesDialog_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub BrowseCategoriesDialog_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Saves the category for the next opening; with nothing selected it resets to 0.
         If ComboBoxFavorites.SelectedIndex >= 0 Then
             CategoryIndex = ComboBoxFavorites.SelectedIndex
@@ -15,7 +15,7 @@ Public Class BrowseCategoriesDialog
         End If
     End Sub
 
-    Private Sub FavoritesDialog_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub BrowseCategoriesDialog_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If CategoryName IsNot Nothing Then
             ListViewCategories.Items.Clear()
             ComboBoxFavorites.Items.Clear()

@@ -78,7 +78,7 @@ Partial Friend Class CreatePlaylists
 
   End Sub
 
-  Private Sub Playlists_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+  Private Sub CreatePlaylists_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
     Me.Initialize()
 
   End Sub

@@ -45,7 +45,7 @@ Partial Friend Class CreateSelectionReport
         End If
     End Sub
 
-    Private Sub BackupRestore_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub CreateSelectionReport_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Application.DoEvents()
         Initialize()
     End Sub

@@ -17,7 +17,7 @@ Partial Friend Class DeleteHourlyClockDialog
     '''<summary>
     ''' Handles loading the UI
     '''</summary>
-    Private Sub OpenPlaylistDialog_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub DeleteHourlyClockDialog_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' set tab control to first tab
         TabControlOpenPlaylist.SelectedIndex = 0
@@ -174,7 +174,7 @@ Partial Friend Class DeleteHourlyClockDialog
     ''' One handler serves all 168 hour boxes (7 days x 24 hours). The box name gives the file, e.g.
     ''' CheckBoxTue0900 maps to ClocksFolder &amp; "\Tue0900.clk".
     ''' </summary>
-    Private Sub CheckBoxAm_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+    Private Sub CheckBoxHour_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
          Handles CheckBoxTue0000.CheckStateChanged, CheckBoxWed0000.CheckStateChanged, CheckBoxThu0000.CheckStateChanged, CheckBoxFri0000.CheckStateChanged, _
          CheckBoxSat0000.CheckStateChanged, CheckBoxSun0000.CheckStateChanged, _
          CheckBoxTue0100.CheckStateChanged, CheckBoxWed0100.CheckStateChanged, CheckBoxThu0100.CheckStateChanged, CheckBoxFri0100.CheckStateChanged, _

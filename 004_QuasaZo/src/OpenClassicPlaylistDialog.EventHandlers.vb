@@ -1,7 +1,7 @@
 Partial Class OpenClassicPlaylistDialog
   Inherits System.Windows.Forms.Form
 
-  Private Sub OpenPlaylistDialog_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+  Private Sub OpenClassicPlaylistDialog_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
     Me.Text = CompanyInfo.g_DisplayProductTitle & " Open Classic Playlist"
 
@@ -34,7 +34,7 @@ Partial Class OpenClassicPlaylistDialog
 
   End Sub
 
-  Private Sub CheckBoxAm_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxMon0000.CheckStateChanged, _
+  Private Sub CheckBoxHour_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxMon0000.CheckStateChanged, _
         CheckBoxMon0100.CheckStateChanged, CheckBoxMon0200.CheckStateChanged, CheckBoxMon0300.CheckStateChanged, _
         CheckBoxMon0400.CheckStateChanged, CheckBoxMon0500.CheckStateChanged, CheckBoxMon0600.CheckStateChanged, _
         CheckBoxMon0700.CheckStateChanged, CheckBoxMon0800.CheckStateChanged, CheckBoxMon0900.CheckStateChanged, _

@@ -2,7 +2,7 @@ Partial Class SaveClassicPlaylistDialog
     Inherits System.Windows.Forms.Form
 
 #Region "Form event handlers"
-    Private Sub SavePlaylistDialog_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub SaveClassicPlaylistDialog_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = CompanyInfo.g_DisplayProductTitle & " Save Classic Playlist"
 
         ' The dialog always opens on the first tab.

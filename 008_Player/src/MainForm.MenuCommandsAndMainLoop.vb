@@ -402,7 +402,7 @@ Partial Class MainForm
     End Sub
 
     ' Display overlap adjustment dialog box
-    Public Sub MenuOverlapAdj_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuOverlapAdjust.Click
+    Public Sub MenuOverlapAdjust_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuOverlapAdjust.Click
 
         OpenOptions(_OpenOption.OverlapAdjust)
 

@@ -5,7 +5,7 @@ Public Class AddRemoveDialog
     Dim _FeedSelected As Boolean
     Dim _SelectedIndex As Integer
 
-    Private Sub AddRemoveForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub AddRemoveDialog_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         PopulateListView()
     End Sub
 

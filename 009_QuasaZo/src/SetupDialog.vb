@@ -14,7 +14,7 @@ Public Class SetupDialog
     Private _ShowBalloonTipsChanged As Boolean
     Private _Index As Integer
 
-    Private Sub SetupForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub SetupDialog_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Text = CompanyInfo.g_DisplayProductTitle & " Version " & g_Version & " Podcast Downloader"
         If Not g_Registered Then
             Text = Text & " (" & g_TrialDaysRemaining & " Trial Days Remaining)"
