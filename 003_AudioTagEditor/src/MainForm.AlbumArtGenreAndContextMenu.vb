@@ -232,7 +232,7 @@ Partial Public Class MainForm
     ''' the read-only flag. Then it refreshes the list item and resets the editing panel.
     ''' </summary>
     Private Sub ContextMenuId3V1Delete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ContextMenuId3V1Delete.Click
-        Dim error1 As String = String.Empty
+        Dim errorText As String = String.Empty
         Dim wasReadOnly As Boolean
         Try
             Dim dr As DialogResult
@@ -299,24 +299,24 @@ Partial Public Class MainForm
             End If
             ContextMenuId3V1Delete.Enabled = False
         Catch exPath As PathTooLongException
-            error1 = exPath.Message
+            errorText = exPath.Message
         Catch exAccess As UnauthorizedAccessException
-            error1 = exAccess.Message
+            errorText = exAccess.Message
         Catch exArg As ArgumentException
-            error1 = exArg.Message
+            errorText = exArg.Message
         Catch exFileNot As IO.FileNotFoundException
-            error1 = exFileNot.Message
+            errorText = exFileNot.Message
         Catch exDirectoryNot As IO.DirectoryNotFoundException
-            error1 = exDirectoryNot.Message
+            errorText = exDirectoryNot.Message
         Catch exIO As IO.IOException
-            error1 = exIO.Message
+            errorText = exIO.Message
         Catch exNotSupported As NotSupportedException
-            error1 = exNotSupported.Message
+            errorText = exNotSupported.Message
         Finally
-            ' The message is shown only when a caught exception set error1. A cancelled prompt
+            ' The message is shown only when a caught exception set errorText. A cancelled prompt
             ' shows nothing.
-            If Not String.IsNullOrEmpty(error1) Then
-                MessageBox.Show("Unable to remove tag """ & System.IO.Path.GetFileName(g_FileName) & vbCrLf & "Additional information: " & error1, CompanyInfo.g_DisplayProductTitle & " Tag Editor", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            If Not String.IsNullOrEmpty(errorText) Then
+                MessageBox.Show("Unable to remove tag """ & System.IO.Path.GetFileName(g_FileName) & vbCrLf & "Additional information: " & errorText, CompanyInfo.g_DisplayProductTitle & " Tag Editor", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         End Try
     End Sub
@@ -325,7 +325,7 @@ Partial Public Class MainForm
     ''' Same sequence as the ID3v1 delete, but it removes the ID3v2 tag.
     ''' </summary>
     Private Sub ContextMenuId3V2Delete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ContextMenuId3V2Delete.Click
-        Dim error1 As String = String.Empty
+        Dim errorText As String = String.Empty
         Dim wasReadOnly As Boolean
         Try
             Dim dr As DialogResult
@@ -383,22 +383,22 @@ Partial Public Class MainForm
             End If
             ContextMenuId3V2Delete.Enabled = False
         Catch exPath As PathTooLongException
-            error1 = exPath.Message
+            errorText = exPath.Message
         Catch exAccess As UnauthorizedAccessException
-            error1 = exAccess.Message
+            errorText = exAccess.Message
         Catch exArg As ArgumentException
-            error1 = exArg.Message
+            errorText = exArg.Message
         Catch exFileNot As IO.FileNotFoundException
-            error1 = exFileNot.Message
+            errorText = exFileNot.Message
         Catch exDirectoryNot As IO.DirectoryNotFoundException
-            error1 = exDirectoryNot.Message
+            errorText = exDirectoryNot.Message
         Catch exIO As IO.IOException
-            error1 = exIO.Message
+            errorText = exIO.Message
         Catch exNotSupported As NotSupportedException
-            error1 = exNotSupported.Message
+            errorText = exNotSupported.Message
         Finally
-            If Not String.IsNullOrEmpty(error1) Then
-                MessageBox.Show("Unable to remove tag """ & System.IO.Path.GetFileName(g_FileName) & vbCrLf & "Additional information: " & error1, CompanyInfo.g_DisplayProductTitle & " Tag Editor", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            If Not String.IsNullOrEmpty(errorText) Then
+                MessageBox.Show("Unable to remove tag """ & System.IO.Path.GetFileName(g_FileName) & vbCrLf & "Additional information: " & errorText, CompanyInfo.g_DisplayProductTitle & " Tag Editor", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         End Try
     End Sub

@@ -333,17 +333,17 @@ Friend Class CreateArtistReport
 
         ' With an empty namespace only unqualified elements match; a playlist using a default XML
         ' namespace yields no Selection elements.
-        Dim nsp As XNamespace = "" ' no namespace specified for reading XML document
-        Dim nam3 As XName = nsp.GetName(myArtists)
-        Dim nam4 As XName = nsp.GetName(Selection)
-        Dim nam5 As XName = nsp.GetName("Artist")
+        Dim noNamespace As XNamespace = "" ' no namespace specified for reading XML document
+        Dim artistsElementName As XName = noNamespace.GetName(myArtists)
+        Dim selectionElementName As XName = noNamespace.GetName(Selection)
+        Dim artistElementName As XName = noNamespace.GetName("Artist")
 
         Dim myCollection As XElement
-        Dim q1 As IEnumerable(Of IEnumerable(Of XElement))
-        Dim q2 As IEnumerable(Of XElement)
-        Dim q4 As XElement
+        Dim selectionArtists As IEnumerable(Of IEnumerable(Of XElement))
+        Dim artistElements As IEnumerable(Of XElement)
+        Dim artistElement As XElement
 
-        Dim xd As XDocument
+        Dim playlistDocument As XDocument
         Dim di As DirectoryInfo
         Dim pattern As String
         Dim f As FileInfo, topArtist() As String
@@ -377,27 +377,27 @@ Friend Class CreateArtistReport
                 ' the hour the picker holds, so on the end date only files up to that hour count.
                 If Path.GetFileNameWithoutExtension(f.FullName) >= startFilename And Path.GetFileNameWithoutExtension(f.FullName) <= endFilename Then
 
-                    xd = XDocument.Load(f.FullName)
-                    myCollection = New XElement(nam3)
+                    playlistDocument = XDocument.Load(f.FullName)
+                    myCollection = New XElement(artistsElementName)
 
                     ' Value on the Artist sequence is the first Artist child's text, and a missing
                     ' child also equals "", so Selections without a first artist are skipped; all
                     ' Artist children of the rest are selected.
-                    q1 = From s In xd.Descendants(nam4) _
-                                    Where Not s.Elements(nam5).Value = ""
-                         Select s.Elements(nam5)
+                    selectionArtists = From s In playlistDocument.Descendants(selectionElementName) _
+                                    Where Not s.Elements(artistElementName).Value = ""
+                         Select s.Elements(artistElementName)
 
-                    ' Adding the nested sequences flattens them, so q2 holds every Artist element
+                    ' Adding the nested sequences flattens them, so artistElements holds every Artist element
                     ' of the qualifying Selections, and a later empty Artist can still get
                     ' through.
-                    myCollection.Add(q1)
+                    myCollection.Add(selectionArtists)
 
-                    q2 = myCollection.Elements()
+                    artistElements = myCollection.Elements()
 
-                    For Each q4 In q2
+                    For Each artistElement In artistElements
 
                         ' get index to record in array
-                        index = GetArtistIndex(q4.Value)
+                        index = GetArtistIndex(artistElement.Value)
 
                         ' _Artist is empty during this first pass, so every artist occurrence,
                         ' duplicates included, is appended here; duplicates and empty names are
@@ -405,7 +405,7 @@ Friend Class CreateArtistReport
                         If index <= 0 Then
                             ' new artist, add and increment counter
                             ReDim Preserve topArtist(ctr)
-                            topArtist(ctr) = q4.Value
+                            topArtist(ctr) = artistElement.Value
                             ctr += 1
                         End If
                     Next
@@ -437,21 +437,21 @@ Friend Class CreateArtistReport
 
                 If Path.GetFileNameWithoutExtension(f.FullName) >= startFilename And Path.GetFileNameWithoutExtension(f.FullName) <= endFilename Then
 
-                    xd = XDocument.Load(f.FullName)
-                    myCollection = New XElement(nam3)
+                    playlistDocument = XDocument.Load(f.FullName)
+                    myCollection = New XElement(artistsElementName)
 
-                    q1 = From s In xd.Descendants(nam4) _
-                                    Where Not s.Elements(nam5).Value = ""
-                         Select s.Elements(nam5)
+                    selectionArtists = From s In playlistDocument.Descendants(selectionElementName) _
+                                    Where Not s.Elements(artistElementName).Value = ""
+                         Select s.Elements(artistElementName)
 
-                    myCollection.Add(q1)
+                    myCollection.Add(selectionArtists)
 
-                    q2 = myCollection.Elements()
+                    artistElements = myCollection.Elements()
 
-                    For Each q4 In q2
+                    For Each artistElement In artistElements
 
                         ' get index to record in array
-                        index2 = GetArtistIndex(q4.Value)
+                        index2 = GetArtistIndex(artistElement.Value)
 
                         ' Only names absent from _Artist, which are the empty ones, give -1 here.
                         If index2 >= 0 Then

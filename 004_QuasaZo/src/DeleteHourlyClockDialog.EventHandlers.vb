@@ -80,7 +80,7 @@ Partial Friend Class DeleteHourlyClockDialog
     ''' </summary>
     Private Sub ButtonDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonDelete.Click
 
-        Dim Plistbdir As DirectoryInfo
+        Dim clocksFolderInfo As DirectoryInfo
         Dim bakFile As FileInfo
         Dim deleteErrors As String = ""
 
@@ -103,8 +103,8 @@ Partial Friend Class DeleteHourlyClockDialog
             If _DeleteBackupFiles Then
                 ' The folder is scanned again at click time, so .bak files created after Load are
                 ' also deleted.
-                Plistbdir = New DirectoryInfo(ClocksFolder)
-                For Each bakFile In Plistbdir.GetFiles("*.bak")
+                clocksFolderInfo = New DirectoryInfo(ClocksFolder)
+                For Each bakFile In clocksFolderInfo.GetFiles("*.bak")
                     Try
                         File.Delete(bakFile.FullName)
                     Catch ex As Exception
@@ -312,36 +312,36 @@ Partial Friend Class DeleteHourlyClockDialog
         ' left. Load ignores the return value.
         Try
 
-            Dim PlistCheckBox As CheckBox
-            Dim PlistPath As String
+            Dim clockCheckBox As CheckBox
+            Dim clockPath As String
 
             For Each c As Control In PanelAM.Controls
                 If TypeOf c Is CheckBox Then
-                    PlistCheckBox = DirectCast(c, CheckBox)
+                    clockCheckBox = DirectCast(c, CheckBox)
                     ' The same name-to-path rule as the check handler, e.g. CheckBoxMon0000 maps
                     ' to ClocksFolder & "\Mon0000.clk".
-                    PlistPath = ClocksFolder & "\" & PlistCheckBox.Name.Replace("CheckBox", "") & ".clk"
-                    If File.Exists(PlistPath) Then
-                        PlistCheckBox.Enabled = True
+                    clockPath = ClocksFolder & "\" & clockCheckBox.Name.Replace("CheckBox", "") & ".clk"
+                    If File.Exists(clockPath) Then
+                        clockCheckBox.Enabled = True
                     Else
-                        PlistCheckBox.Enabled = False
+                        clockCheckBox.Enabled = False
                     End If
                     ' Every box starts unchecked, including disabled ones. A box that was checked
                     ' fires the handler and its path is removed.
-                    PlistCheckBox.Checked = False
+                    clockCheckBox.Checked = False
                 End If
             Next
 
             For Each c As Control In PanelPM.Controls
                 If TypeOf c Is CheckBox Then
-                    PlistCheckBox = DirectCast(c, CheckBox)
-                    PlistPath = ClocksFolder & "\" & PlistCheckBox.Name.Replace("CheckBox", "") & ".clk"
-                    If File.Exists(PlistPath) Then
-                        PlistCheckBox.Enabled = True
+                    clockCheckBox = DirectCast(c, CheckBox)
+                    clockPath = ClocksFolder & "\" & clockCheckBox.Name.Replace("CheckBox", "") & ".clk"
+                    If File.Exists(clockPath) Then
+                        clockCheckBox.Enabled = True
                     Else
-                        PlistCheckBox.Enabled = False
+                        clockCheckBox.Enabled = False
                     End If
-                    PlistCheckBox.Checked = False
+                    clockCheckBox.Checked = False
                 End If
             Next
 

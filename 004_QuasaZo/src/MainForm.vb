@@ -599,21 +599,21 @@ Public Class MainForm
     ''' </summary>
     Private Sub EnableToolStripButtons(ByVal value As Boolean)
 
-        For Each tsistring As ToolStripItem In ToolStripMain.Items
-            If TypeOf (tsistring) Is ToolStripButton Then
-                If tsistring.Name.Contains("New") _
-                Or tsistring.Name.Contains("Open") _
-                Or tsistring.Name.Contains("Save") _
-                Or tsistring.Name.Contains("SaveAs") _
-                Or tsistring.Name.Contains("Cut") _
-                Or tsistring.Name.Contains("Copy") _
-                Or tsistring.Name.Contains("Paste") _
-                Or tsistring.Name.Contains("Delete") _
-                Or tsistring.Name.Contains("SelectAll") _
-                Or tsistring.Name.Contains("Redo") _
-                Or tsistring.Name.Contains("Undo") Then
+        For Each toolItem As ToolStripItem In ToolStripMain.Items
+            If TypeOf (toolItem) Is ToolStripButton Then
+                If toolItem.Name.Contains("New") _
+                Or toolItem.Name.Contains("Open") _
+                Or toolItem.Name.Contains("Save") _
+                Or toolItem.Name.Contains("SaveAs") _
+                Or toolItem.Name.Contains("Cut") _
+                Or toolItem.Name.Contains("Copy") _
+                Or toolItem.Name.Contains("Paste") _
+                Or toolItem.Name.Contains("Delete") _
+                Or toolItem.Name.Contains("SelectAll") _
+                Or toolItem.Name.Contains("Redo") _
+                Or toolItem.Name.Contains("Undo") Then
 
-                    tsistring.Enabled = value
+                    toolItem.Enabled = value
 
                 End If
             End If

@@ -14,10 +14,10 @@ Module Program
         ' after which the application exits.
         Try
             ' This gets the currently running process.
-            Dim Process As String = Diagnostics.Process.GetCurrentProcess().ProcessName
+            Dim processName As String = Diagnostics.Process.GetCurrentProcess().ProcessName
 
             ' This checks for a duplicate instance of this program
-            If CheckForDuplicateProcess(Process) Then
+            If CheckForDuplicateProcess(processName) Then
                 ' A second copy exits silently and does not bring the first copy forward.
                 Exit Sub
             End If

@@ -102,9 +102,9 @@ Class ReadCategories
     ''' </summary>
     Friend Function GetCategories() As Boolean
 
-        Dim Directory As String = Path.GetDirectoryName(_FileName)
+        Dim categoryFolder As String = Path.GetDirectoryName(_FileName)
 
-        If Not System.IO.Directory.Exists(Directory) Then Return False
+        If Not System.IO.Directory.Exists(categoryFolder) Then Return False
 
         Dim Iterator As XPathNodeIterator
         Dim Expression As String

@@ -9,9 +9,9 @@ Module WeatherModule
     ''' number.
     ''' </summary>
     Structure CurConditions
-        Dim Devision As String
-        Dim DevisionURL As String
-        Dim DevisionImage As String
+        Dim Credit As String
+        Dim CreditURL As String
+        Dim CreditImage As String
         Dim SuggestedPickup As String
         Dim SuggestedPickupPeriod As String
         Dim StationLocation As String
@@ -281,11 +281,11 @@ Module WeatherModule
                                     ' passed ByRef and never cleared here.
                                     Select Case xmlDataNode.Name
                                         Case "credit"
-                                            CurCond.Devision = xmlValue
+                                            CurCond.Credit = xmlValue
                                         Case "credit_url"
-                                            CurCond.DevisionURL = xmlValue
+                                            CurCond.CreditURL = xmlValue
                                         Case "image"
-                                            CurCond.DevisionImage = xmlValue
+                                            CurCond.CreditImage = xmlValue
                                         Case "suggested_pickup"
                                             CurCond.SuggestedPickup = xmlValue
                                         Case "suggested_pickup_period"

@@ -830,18 +830,18 @@ Public Class MainForm
     ''' <summary>
     ''' Removes any AlbumArt.jpg left in _Temp before showing a new disc entry.
     ''' </summary>
-    Private Sub FillFreedbTab(ByVal cdentry1 As CDEntry)
+    Private Sub FillFreedbTab(ByVal discEntry As CDEntry)
         'Delete album art if it exists
         If File.Exists(_Temp & "\AlbumArt.jpg") Then File.Delete(_Temp & "\AlbumArt.jpg")
 
         'Display results
-        TextBoxAlbumArtist.Text = cdentry1.Artist
-        TextBoxAlbumGenre.Text = cdentry1.Genre
-        TextBoxAlbumTitle.Text = cdentry1.Title
-        TextBoxAlbumYear.Text = cdentry1.Year
-        TextBoxDiskID.Text = cdentry1.Discid
-        TextBoxNumberOfTracks.Text = cdentry1.NumberOfTracks.ToString
-        TextBoxExtendedData.Text = cdentry1.ExtendedData
+        TextBoxAlbumArtist.Text = discEntry.Artist
+        TextBoxAlbumGenre.Text = discEntry.Genre
+        TextBoxAlbumTitle.Text = discEntry.Title
+        TextBoxAlbumYear.Text = discEntry.Year
+        TextBoxDiskID.Text = discEntry.Discid
+        TextBoxNumberOfTracks.Text = discEntry.NumberOfTracks.ToString
+        TextBoxExtendedData.Text = discEntry.ExtendedData
     End Sub
 #End Region
 
@@ -1087,13 +1087,13 @@ Public Class MainForm
             End Try
 
             'Run Freedb Query
-            Dim qRes1 As QueryResult = Nothing
-            Dim qResCol1 As QueryResultCollection = Nothing
+            Dim exactMatch As QueryResult = Nothing
+            Dim matches As QueryResultCollection = Nothing
             result = String.Empty
             Try
                 ' result stays String.Empty if Query throws, so the error message may show an
                 ' empty code.
-                result = _FreeDB.Query(DiscID, qRes1, qResCol1)
+                result = _FreeDB.Query(DiscID, exactMatch, matches)
             Catch ex As Exception
                 MessageBox.Show("Unable to retrieve CD Information." & Microsoft.VisualBasic.vbCrLf & _
                                 "Code: " & result & " (" & _FreeDB.ReturnResponseCodeDescription(result) & _
@@ -1107,8 +1107,8 @@ Public Class MainForm
             ' matches that need the user to choose one.
             If result = "210" Or result = "211" Then
                 'Multiple entries found
-                Dim queryResultDialog1 As New QueryResultDialog(qResCol1)
-                Dim diagRes As DialogResult = queryResultDialog1.ShowDialog()
+                Dim matchesDialog As New QueryResultDialog(matches)
+                Dim diagRes As DialogResult = matchesDialog.ShowDialog()
                 If diagRes = Windows.Forms.DialogResult.Cancel Then
                     MessageBox.Show("Please select one of the entries. Press the Load button to try again.", _
                                     My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -1117,7 +1117,7 @@ Public Class MainForm
                 Else
                     ' Replaces the query result with the user's choice, and that choice is what
                     ' Read fetches.
-                    qRes1 = queryResultDialog1.SelectedQueryResult
+                    exactMatch = matchesDialog.SelectedQueryResult
                 End If
             ElseIf result <> "200" Then
                 'Show error message
@@ -1130,7 +1130,7 @@ Public Class MainForm
 
             'Run FreeDB Read
             _freedbData = Nothing
-            result = _FreeDB.Read(qRes1, _freedbData)
+            result = _FreeDB.Read(exactMatch, _freedbData)
             ' A successful read returns 210. Unlike the query step, this path does not exit early;
             ' the tab and track list are still filled.
             If result <> "210" Then
@@ -1255,7 +1255,7 @@ Public Class MainForm
     ''' <summary>
     ''' Adds no rows when the drive path is missing or has no .cda entries.
     ''' </summary>
-    Private Sub GetCDTracks(ByVal drivePath As String, ByVal cdEntry1 As CDEntry)
+    Private Sub GetCDTracks(ByVal drivePath As String, ByVal discEntry As CDEntry)
         'Get audio tracks. Mixed mode CDs are allowed
         Dim numAudioTracks As Integer = _Drive.GetNumAudioTracks()
 
@@ -1270,10 +1270,10 @@ Public Class MainForm
                     'Add tracks
                     Dim i As Integer = 0
                     Dim cdaFile As FileInfo
-                    Dim listViewItem1 As ListViewItem
+                    Dim trackItem As ListViewItem
                     For Each cdaFile In fileInfos
-                        listViewItem1 = CreateRipperListViewItem(cdaFile.Name, i, cdEntry1)
-                        ListViewRipper.Items.Add(listViewItem1)
+                        trackItem = CreateRipperListViewItem(cdaFile.Name, i, discEntry)
+                        ListViewRipper.Items.Add(trackItem)
                         i += 1
                     Next
                     ResizeListViewTracksColumns()
@@ -1288,33 +1288,33 @@ Public Class MainForm
     ''' <summary>
     ''' Builds one row per track. The "###,###" size format renders a size of 0 as an empty string.
     ''' </summary>
-    Private Function CreateRipperListViewItem(ByVal songPath As String, ByVal trackNumber As Integer, ByVal cdentry1 As CDEntry) As ListViewItem
+    Private Function CreateRipperListViewItem(ByVal songPath As String, ByVal trackNumber As Integer, ByVal discEntry As CDEntry) As ListViewItem
         ' Calulate the track number
         Dim trackItem As ListViewItem
-        ' trackNumber is the zero-based position in the .cda listing and indexes cdentry1.Tracks;
+        ' trackNumber is the zero-based position in the .cda listing and indexes discEntry.Tracks;
         ' the drive and player use the one-based trackNo. Example: index 0 reads Tracks(0) and
         ' drive track 1.
         Dim trackNo As Integer = trackNumber + 1
-        Dim trackdat As Track = cdentry1.Tracks(trackNumber)
+        Dim trackdat As Track = discEntry.Tracks(trackNumber)
 
         ' Subitems must be added in the column order of SetListViewTracksColumns. Rip and RipTo
         ' read index 1 as artist and index 2 as title, and the item text as the track number.
         trackItem = New ListViewItem(trackNo.ToString())
 
         ' Add the Artist from the album
-        trackItem.SubItems.Add(cdentry1.Artist)
+        trackItem.SubItems.Add(discEntry.Artist)
 
         ' Add the song title
         trackItem.SubItems.Add(trackdat.Title)
 
         ' Add the CD Title
-        trackItem.SubItems.Add(cdentry1.Title)
+        trackItem.SubItems.Add(discEntry.Title)
 
         'Add Album Year
-        trackItem.SubItems.Add(cdentry1.Year)
+        trackItem.SubItems.Add(discEntry.Year)
 
         'Adds Album Genre
-        trackItem.SubItems.Add(cdentry1.Genre)
+        trackItem.SubItems.Add(discEntry.Genre)
 
         'Adds Extended Data
         trackItem.SubItems.Add(trackdat.ExtendedData)
@@ -1327,7 +1327,7 @@ Public Class MainForm
         trackItem.SubItems.Add(_CDDevice.TrackDuration)
 
         'Add DiskID
-        trackItem.SubItems.Add(cdentry1.Discid)
+        trackItem.SubItems.Add(discEntry.Discid)
 
         ' The Song Location should always be displayed last since this data is hidden
         trackItem.SubItems.Add(songPath)

@@ -384,12 +384,12 @@ Partial Friend Class MainForm
         If _Result = DialogResult.OK Then
             ' When the focused item is the first one there is no previous item, and the seed is 0.
             ' The Total Seconds text of the previous item must parse as an integer.
-            Dim _Prev As Integer = ListViewPlaylist.FocusedItem.Index - 1
-            Dim _SB As Integer = 0
-            If _Prev >= 0 Then _SB = CInt(ListViewPlaylist.Items.Item(_Prev).SubItems.Item(8).Text)
+            Dim previousIndex As Integer = ListViewPlaylist.FocusedItem.Index - 1
+            Dim previousTotalSeconds As Integer = 0
+            If previousIndex >= 0 Then previousTotalSeconds = CInt(ListViewPlaylist.Items.Item(previousIndex).SubItems.Item(8).Text)
             ' The new entry goes after the focused item and is seeded from the item above it. For
             ' example, focused index 5 reads the total seconds of item 4 and inserts at 6.
-            InsertListViewItem(ListViewPlaylist.FocusedItem.Index + 1, OpenFileDialog.FileName, _SB)
+            InsertListViewItem(ListViewPlaylist.FocusedItem.Index + 1, OpenFileDialog.FileName, previousTotalSeconds)
 
             ' Update the item start times.
             UpdateListviewTimes()
@@ -412,19 +412,19 @@ Partial Friend Class MainForm
         ' Check if the value is correct: OK with no file selected inserts nothing.
         If _Result = DialogResult.OK AndAlso g_FavoriteFileName <> "" Then
             ' Get the previous item total seconds.
-            Dim _Prev As Integer = ListViewPlaylist.FocusedItem.Index - 1
+            Dim previousIndex As Integer = ListViewPlaylist.FocusedItem.Index - 1
             ' This uses the same rules as the file insert: with no item above the focused one the
             ' seed is 0, and otherwise its column 8 must be numeric.
-            Dim _SB As Integer = 0
-            If _Prev >= 0 Then _SB = CInt(ListViewPlaylist.Items.Item(_Prev).SubItems.Item(8).Text)
+            Dim previousTotalSeconds As Integer = 0
+            If previousIndex >= 0 Then previousTotalSeconds = CInt(ListViewPlaylist.Items.Item(previousIndex).SubItems.Item(8).Text)
             ' TimeCheck and TemperatureCheck are passed on as the special value as well as the
             ' file name. Every other favourite is inserted with no special value.
             If g_FavoriteFileName = "TimeCheck" Then
-                InsertListViewItem(ListViewPlaylist.FocusedItem.Index + 1, PublicMethods.g_FavoriteFileName, _SB, "TimeCheck")
+                InsertListViewItem(ListViewPlaylist.FocusedItem.Index + 1, PublicMethods.g_FavoriteFileName, previousTotalSeconds, "TimeCheck")
             ElseIf g_FavoriteFileName = "TemperatureCheck" Then
-                InsertListViewItem(ListViewPlaylist.FocusedItem.Index + 1, PublicMethods.g_FavoriteFileName, _SB, "TemperatureCheck")
+                InsertListViewItem(ListViewPlaylist.FocusedItem.Index + 1, PublicMethods.g_FavoriteFileName, previousTotalSeconds, "TemperatureCheck")
             Else
-                InsertListViewItem(ListViewPlaylist.FocusedItem.Index + 1, PublicMethods.g_FavoriteFileName, _SB)
+                InsertListViewItem(ListViewPlaylist.FocusedItem.Index + 1, PublicMethods.g_FavoriteFileName, previousTotalSeconds)
             End If
 
             ' Update the item start times.

@@ -77,12 +77,12 @@ Partial Friend Class OptionsDialog
 
     If CheckBoxDisplayTemp.CheckState = CheckState.Unchecked Then
 
-      _SetDisplayTemperatureToTrue = False
+      _SetDisplayTemperature = False
       ButtonApply.Enabled = True
 
     ElseIf CheckBoxDisplayTemp.CheckState = CheckState.Checked Then
 
-      _SetDisplayTemperatureToTrue = True
+      _SetDisplayTemperature = True
       ButtonApply.Enabled = True
 
     End If

@@ -26,7 +26,7 @@ Partial Friend Class OptionsDialog
             ' This branch sets the final LabelTemperature visibility and DisplayTemperature value,
             ' replacing what the lines above assigned. The label is only shown when g_WeatherValid
             ' is True, but it is hidden whether or not the weather is valid.
-            If CBool(_SetDisplayTemperatureToTrue) = True Then
+            If CBool(_SetDisplayTemperature) = True Then
                 If g_WeatherValid = True Then
                     MainForm.LabelTemperature.Visible = True
                 End If

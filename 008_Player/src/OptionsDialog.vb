@@ -109,7 +109,7 @@ Partial Friend Class OptionsDialog
     Private _SetDisplayDecimalDegree As Boolean
     Private _SetDisplayFahrenheit As Boolean
     Private _SetDisplaySlogan As Boolean
-    Private _SetDisplayTemperatureToTrue As Boolean
+    Private _SetDisplayTemperature As Boolean
     Private _SetDisplayTime As Boolean
     Private _SetEnableBalloonTips As Boolean
     Private _SetEnableProgramLog As Boolean
