@@ -675,7 +675,7 @@ Partial Public Class MainForm
         ' Seeks only when a file is open and the trackbar range does not exceed that file's
         ' duration.
         If (_MediaPlayer.Opened) AndAlso (_MediaPlayer.Duration >= ToolStripTrackBarPosition.Maximum) Then
-            _MediaPlayer.Seek(CLng(ToolStripTrackBarPosition.Value))
+            _MediaPlayer.Seek(ToolStripTrackBarPosition.Value)
         End If
         Me.TimerUpdate.Start()
 

@@ -724,7 +724,7 @@ Partial Friend Class CreatePlaylists
       ' leaves no file behind.
       If File.Exists(filePath) Then File.Delete(filePath)
 
-      If gc_Artist IsNot Nothing And CInt(gc_Artist.Count) > 0 Then
+      If gc_Artist IsNot Nothing And gc_Artist.Count > 0 Then
         SaveArtists(filePath, gc_Artist, gc_ArtistPlayDate)
       End If
 

@@ -507,21 +507,21 @@ Friend Class FormatMethods
 
             Dim size As Double = hertz / 1000000000
 
-            Return String.Format("{0:N2}", CDbl(size)) & " GHz"
+            Return String.Format("{0:N2}", size) & " GHz"
 
             ' Format to MHz
         ElseIf hertz >= 1000000 And hertz < 1000000000 Then
 
             Dim size As Double = hertz / 1000000
 
-            Return String.Format("{0:N2}", CDbl(size)) & " MHz"
+            Return String.Format("{0:N2}", size) & " MHz"
 
             ' Format to KHz
         ElseIf hertz >= 1000 And hertz < 1000000 Then
 
             Dim size As Double = hertz / 1000
 
-            Return String.Format("{0:N2}", CDbl(size)) & " KHz"
+            Return String.Format("{0:N2}", size) & " KHz"
 
             ' Format to Hz
         ElseIf hertz >= 0 And hertz <= 1023 Then
@@ -554,21 +554,21 @@ Friend Class FormatMethods
             Dim size As Double = bps / 1000000000
 
             ' Rounded to whole units with N0, unlike the two decimals used in FormatBytes.
-            Return String.Format("{0:N0}", CDbl(size)) & " Gbps"
+            Return String.Format("{0:N0}", size) & " Gbps"
 
             ' Format to Mbps
         ElseIf bps >= 1000000 And bps <= 999999999 Then
 
             Dim size As Double = bps / 1000000
 
-            Return String.Format("{0:N0}", CDbl(size)) & " Mbps"
+            Return String.Format("{0:N0}", size) & " Mbps"
 
             ' Format to Kbps
         ElseIf bps >= 1000 And bps <= 999999 Then
 
             Dim size As Double = bps / 1000
 
-            Return String.Format("{0:N0}", CDbl(size)) & " Kbps"
+            Return String.Format("{0:N0}", size) & " Kbps"
 
             ' Format to bps
         ElseIf bps >= 0 And bps <= 1023 Then

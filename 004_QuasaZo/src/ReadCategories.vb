@@ -195,7 +195,7 @@ Class ReadCategories
             Do While Iterator.MoveNext()
                 ' Option Compare Text makes these matches case-insensitive. Any unknown value
                 ' becomes None, so every element yields an entry.
-                Select Case Iterator.Current.Value.ToString()
+                Select Case Iterator.Current.Value
                     Case "None"
                         _SelectionMethod.Add(QuasaZo.SelectionMethod.None)
                     Case "Sequential"
@@ -234,7 +234,7 @@ Class ReadCategories
             Do While Iterator.MoveNext()
                 ' Same rules as SelectionMethod: matches are case-insensitive, and unknown values
                 ' become None.
-                Select Case Iterator.Current.Value.ToString()
+                Select Case Iterator.Current.Value
                     Case "None"
                         _ArtistSelectionMethod.Add(QuasaZo.ArtistSelectionMethod.None)
                     Case "MinimizeRepeats"

@@ -26,7 +26,7 @@ Partial Friend Class OptionsDialog
             ' This branch sets the final LabelTemperature visibility and DisplayTemperature value,
             ' replacing what the lines above assigned. The label is only shown when g_WeatherValid
             ' is True, but it is hidden whether or not the weather is valid.
-            If CBool(_SetDisplayTemperature) = True Then
+            If _SetDisplayTemperature = True Then
                 If g_WeatherValid = True Then
                     MainForm.LabelTemperature.Visible = True
                 End If
@@ -35,7 +35,7 @@ Partial Friend Class OptionsDialog
                 MainForm.LabelTemperature.Visible = False
                 g_SoundPlayer.DisplayTemperature = False
             End If
-            If CBool(_SetDisplayTime) = True Then
+            If _SetDisplayTime = True Then
                 MainForm.LabelTime.Visible = True
                 g_SoundPlayer.DisplayTime = True
             Else
@@ -45,106 +45,106 @@ Partial Friend Class OptionsDialog
             ' The first True flag wins, checked in the order mp3, wav, wma. If no flag is True,
             ' Time12HrExt keeps its previous value. The other extension chains below follow the
             ' same rule.
-            If CBool(_SetSystem12HrMp3) = True Then
+            If _SetSystem12HrMp3 = True Then
                 g_SoundPlayer.Time12HrExt = ".mp3"
-            ElseIf CBool(_SetSystem12HrWav) = True Then
+            ElseIf _SetSystem12HrWav = True Then
                 g_SoundPlayer.Time12HrExt = ".wav"
-            ElseIf CBool(_SetSystem12HrWma) = True Then
+            ElseIf _SetSystem12HrWma = True Then
                 g_SoundPlayer.Time12HrExt = ".wma"
             End If
-            If CBool(_SetSystem24HrMp3) = True Then
+            If _SetSystem24HrMp3 = True Then
                 g_SoundPlayer.Time24HrExt = ".mp3"
-            ElseIf CBool(_SetSystem24HrWav) = True Then
+            ElseIf _SetSystem24HrWav = True Then
                 g_SoundPlayer.Time24HrExt = ".wav"
-            ElseIf CBool(_SetSystem24HrWma) = True Then
+            ElseIf _SetSystem24HrWma = True Then
                 g_SoundPlayer.Time24HrExt = ".wma"
             End If
             ' AnnLocalTime and AnnUTCTime are copied from separate flags, so nothing here stops
             ' both from being True or both False.
-            If CBool(_SetAnnLocalTime) = True Then
+            If _SetAnnLocalTime = True Then
                 g_SoundPlayer.AnnLocalTime = True
             Else
                 g_SoundPlayer.AnnLocalTime = False
             End If
-            If CBool(_SetAnnUTCTime) = True Then
+            If _SetAnnUTCTime = True Then
                 g_SoundPlayer.AnnUTCTime = True
             Else
                 g_SoundPlayer.AnnUTCTime = False
             End If
-            If CBool(_SetEnableBalloonTips) = True Then
+            If _SetEnableBalloonTips = True Then
                 g_SoundPlayer.EnableBalloonTips = True
             Else
                 g_SoundPlayer.EnableBalloonTips = False
             End If
-            If CBool(_SetSystemCelsiusMp3) = True Then
+            If _SetSystemCelsiusMp3 = True Then
                 g_SoundPlayer.CelsiusExt = ".mp3"
-            ElseIf CBool(_SetSystemCelsiusWav) = True Then
+            ElseIf _SetSystemCelsiusWav = True Then
                 g_SoundPlayer.CelsiusExt = ".wav"
-            ElseIf CBool(_SetSystemCelsiusWma) = True Then
+            ElseIf _SetSystemCelsiusWma = True Then
                 g_SoundPlayer.CelsiusExt = ".wma"
             End If
-            If CBool(_SetCloseToNotifyArea) = True Then
+            If _SetCloseToNotifyArea = True Then
                 g_SoundPlayer.CloseToNotifyArea = True
             Else
                 g_SoundPlayer.CloseToNotifyArea = False
             End If
-            If CBool(_SetDisplayCelsius) = True Then
+            If _SetDisplayCelsius = True Then
                 g_SoundPlayer.DisplayCelsius = True
             Else
                 g_SoundPlayer.DisplayCelsius = False
             End If
-            If CBool(_SetDisplayDate) = True Then
+            If _SetDisplayDate = True Then
                 g_SoundPlayer.DisplayDate = True
             Else
                 g_SoundPlayer.DisplayDate = False
             End If
-            If CBool(_SetDisplayDecimalDegree) = True Then
+            If _SetDisplayDecimalDegree = True Then
                 g_SoundPlayer.DisplayDecimalDegree = True
             Else
                 g_SoundPlayer.DisplayDecimalDegree = False
             End If
-            If CBool(_SetDisplayFahrenheit) = True Then
+            If _SetDisplayFahrenheit = True Then
                 g_SoundPlayer.DisplayFahrenheit = True
             Else
                 g_SoundPlayer.DisplayFahrenheit = False
             End If
-            If CBool(_SetDisplaySlogan) = True Then
+            If _SetDisplaySlogan = True Then
                 MainForm.LabelSlogan.Visible = True
                 g_SoundPlayer.DisplaySlogan = True
             Else
                 MainForm.LabelSlogan.Visible = False
                 g_SoundPlayer.DisplaySlogan = False
             End If
-            If CBool(_SetEnableRDSSupport) = True Then
+            If _SetEnableRDSSupport = True Then
                 g_SoundPlayer.EnableRDSSupport = True
             Else
                 g_SoundPlayer.EnableRDSSupport = False
             End If
             ' The menu entry is disabled only when ClearErrorLog reports success, so a failed
             ' clear leaves the error log still reachable.
-            If CBool(_SetClearErrorLog) = True Then
+            If _SetClearErrorLog = True Then
                 If ErrorLog.ClearErrorLog() = True Then
                     MainForm.MenuErrorLog.Enabled = False
                 End If
             End If
-            If CBool(_SetSystemFahrenheitMp3) = True Then
+            If _SetSystemFahrenheitMp3 = True Then
                 g_SoundPlayer.FahrenheitExt = ".mp3"
-            ElseIf CBool(_SetSystemFahrenheitWav) = True Then
+            ElseIf _SetSystemFahrenheitWav = True Then
                 g_SoundPlayer.FahrenheitExt = ".wav"
-            ElseIf CBool(_SetSystemFahrenheitWma) = True Then
+            ElseIf _SetSystemFahrenheitWma = True Then
                 g_SoundPlayer.FahrenheitExt = ".wma"
             End If
-            If CBool(_SetSystemLocalTime) = True Then
+            If _SetSystemLocalTime = True Then
                 g_SoundPlayer.LocalTime = True
             Else
                 g_SoundPlayer.LocalTime = False
             End If
-            If CBool(_SetLoadNoStart) = True Then
+            If _SetLoadNoStart = True Then
                 g_SoundPlayer.LoadNoStart = True
             Else
                 g_SoundPlayer.LoadNoStart = False
             End If
-            If CBool(_SetMinToNotifyArea) = True Then
+            If _SetMinToNotifyArea = True Then
                 g_SoundPlayer.MinToNotifyArea = True
             Else
                 g_SoundPlayer.MinToNotifyArea = False
@@ -152,7 +152,7 @@ Partial Friend Class OptionsDialog
             ' Each message is written only when the setting actually changes. The enable message
             ' is logged after the flag becomes True, and the disable message before it becomes
             ' False, so both are written while EnableProgramLog reads True.
-            If CBool(_SetEnableProgramLog) = True Then
+            If _SetEnableProgramLog = True Then
                 If g_SoundPlayer.EnableProgramLog = False Then
                     g_SoundPlayer.EnableProgramLog = True
                     LogProgram("Program Logging Enabled")
@@ -163,39 +163,39 @@ Partial Friend Class OptionsDialog
                 End If
                 g_SoundPlayer.EnableProgramLog = False
             End If
-            If CBool(_SetQuickExit) = True Then
+            If _SetQuickExit = True Then
                 g_SoundPlayer.QuickExit = True
             Else
                 g_SoundPlayer.QuickExit = False
             End If
-            If CBool(_SetStartInTray) = True Then
+            If _SetStartInTray = True Then
                 g_SoundPlayer.StartInTray = True
             Else
                 g_SoundPlayer.StartInTray = False
             End If
             ' The startup registration is applied on every save, not only when this option
             ' changes.
-            If CBool(_SetStartWithWindows) = True Then
+            If _SetStartWithWindows = True Then
                 g_SoundPlayer.StartWithWindows = True
                 StartWindows()
             Else
                 g_SoundPlayer.StartWithWindows = False
                 NoStartWindows()
             End If
-            If CBool(_SetUseDefaultRDSTitle) = True Then
+            If _SetUseDefaultRDSTitle = True Then
                 g_SoundPlayer.UseDefaultRDSTitle = True
             Else
                 g_SoundPlayer.UseDefaultRDSTitle = False
             End If
             ' The first True flag wins, in the order Below Normal, Above Normal, High, Normal. If
             ' none is set, Priority keeps its old string, which SetPriority then reapplies below.
-            If CBool(_SetPriorityBelowNormal) = True Then
+            If _SetPriorityBelowNormal = True Then
                 g_SoundPlayer.Priority = "Below Normal"
-            ElseIf CBool(_SetPriorityAboveNormal) = True Then
+            ElseIf _SetPriorityAboveNormal = True Then
                 g_SoundPlayer.Priority = "Above Normal"
-            ElseIf CBool(_SetPriorityHigh) = True Then
+            ElseIf _SetPriorityHigh = True Then
                 g_SoundPlayer.Priority = "High"
-            ElseIf CBool(_SetPriorityNormal) = True Then
+            ElseIf _SetPriorityNormal = True Then
                 g_SoundPlayer.Priority = "Normal"
             End If
             g_SoundPlayer.Time12FileTime = _Temp12HourFileTime
@@ -322,62 +322,62 @@ Partial Friend Class OptionsDialog
             End If
             ' If both AnnLocalTime and AnnUTCTime are True, UTC ends up selected because it is
             ' applied second. If neither is True, neither button is checked.
-            If CBool(g_SoundPlayer.AnnLocalTime) = True Then
+            If g_SoundPlayer.AnnLocalTime = True Then
                 RadioButtonAnnLocalTime.Checked = True
                 RadioButtonAnnounceUTCTime.Checked = False
             End If
-            If CBool(g_SoundPlayer.AnnUTCTime) = True Then
+            If g_SoundPlayer.AnnUTCTime = True Then
                 RadioButtonAnnLocalTime.Checked = False
                 RadioButtonAnnounceUTCTime.Checked = True
             End If
-            If CBool(g_SoundPlayer.EnableBalloonTips) = True Then
+            If g_SoundPlayer.EnableBalloonTips = True Then
                 CheckBoxEnableBalloonTips.CheckState = CheckState.Checked
             End If
             ' The weather group is enabled on every load regardless of any stored setting.
             GroupBoxWeatherAndTemperature.Enabled = True
-            If CBool(g_SoundPlayer.CloseToNotifyArea) = True Then
+            If g_SoundPlayer.CloseToNotifyArea = True Then
                 CheckBoxCloseToNotifyArea.CheckState = CheckState.Checked
             End If
             ' If both DisplayCelsius and DisplayFahrenheit are True, the Fahrenheit block below
             ' runs later and its button ends up selected. Radio buttons in one container uncheck
             ' each other.
-            If CBool(g_SoundPlayer.DisplayCelsius) = True Then
+            If g_SoundPlayer.DisplayCelsius = True Then
                 RadioButtonCelsius.Checked = True
             End If
-            If CBool(g_SoundPlayer.DisplayDecimalDegree) = True Then
+            If g_SoundPlayer.DisplayDecimalDegree = True Then
                 CheckBoxDisplayDecimalDegree.CheckState = CheckState.Checked
             End If
-            If CBool(g_SoundPlayer.DisplayFahrenheit) = True Then
+            If g_SoundPlayer.DisplayFahrenheit = True Then
                 RadioButtonFahrenheit.Checked = True
             End If
-            If CBool(g_SoundPlayer.DisplaySlogan) = True Then
+            If g_SoundPlayer.DisplaySlogan = True Then
                 CheckBoxDisplaySlogan.CheckState = CheckState.Checked
             End If
-            If CBool(g_SoundPlayer.EnableRDSSupport) = True Then
+            If g_SoundPlayer.EnableRDSSupport = True Then
                 CheckBoxRDS.CheckState = CheckState.Checked
             End If
-            If CBool(g_SoundPlayer.LocalTime) = True Then
+            If g_SoundPlayer.LocalTime = True Then
                 CheckBoxLocalTime.CheckState = CheckState.Checked
             End If
-            If CBool(g_SoundPlayer.LoadNoStart) = True Then
+            If g_SoundPlayer.LoadNoStart = True Then
                 CheckBoxLoadNoStart.CheckState = CheckState.Checked
             End If
-            If CBool(g_SoundPlayer.MinToNotifyArea) = True Then
+            If g_SoundPlayer.MinToNotifyArea = True Then
                 CheckBoxMinNotifyArea.CheckState = CheckState.Checked
             End If
-            If CBool(g_SoundPlayer.EnableProgramLog) = True Then
+            If g_SoundPlayer.EnableProgramLog = True Then
                 CheckBoxEnableProgramLogging.CheckState = CheckState.Checked
             End If
-            If CBool(g_SoundPlayer.QuickExit) = True Then
+            If g_SoundPlayer.QuickExit = True Then
                 CheckBoxQuickExit.CheckState = CheckState.Checked
             End If
-            If CBool(g_SoundPlayer.StartInTray) = True Then
+            If g_SoundPlayer.StartInTray = True Then
                 CheckBoxStartInTray.CheckState = CheckState.Checked
             End If
-            If CBool(g_SoundPlayer.StartWithWindows) = True Then
+            If g_SoundPlayer.StartWithWindows = True Then
                 CheckBoxStartWindows.CheckState = CheckState.Checked
             End If
-            If CBool(g_SoundPlayer.UseDefaultRDSTitle) = True Then
+            If g_SoundPlayer.UseDefaultRDSTitle = True Then
                 CheckBoxUseDefaultRDSTitle.CheckState = CheckState.Checked
             End If
             ' Any priority string other than the four listed, including an empty one, shows Normal

@@ -118,7 +118,7 @@ Friend Module Program
         'Get number of processes.
         x = 0
         For Each p1 In p
-            If (p1.ProcessName.ToString.Equals(processName) = True) Then x += 1
+            If (p1.ProcessName.Equals(processName) = True) Then x += 1
         Next
         'Verify process exists only once.
         If (x > 1) Then Return True
