@@ -13,23 +13,23 @@ Module AudioGenieModule
     Public Sub ChangeAudioItem(ByVal item As ListViewItem)
 
         Dim id3v2 As String = ""
-        g_FileName = item.SubItems(17).Text
+        g_FileName = item.SubItems(PublicMethods.SubItems.FullName).Text
         g_AudioFormat = Genie.AUDIOAnalyzeFile(g_FileName)
 
-        item.SubItems(13).Text = g_FileFormat(g_AudioFormat)
-        item.SubItems(6).Text = Genie.AUDIOTitle
-        item.SubItems(5).Text = Genie.AUDIOArtist
-        item.SubItems(8).Text = Genie.AUDIOAlbum
-        item.SubItems(9).Text = Genie.AUDIOTrack
-        item.SubItems(10).Text = Genie.AUDIOYear
-        item.SubItems(11).Text = Genie.AUDIOGenre
-        item.SubItems(12).Text = Genie.AUDIOComment
+        item.SubItems(PublicMethods.SubItems.AudioFormat).Text = g_FileFormat(g_AudioFormat)
+        item.SubItems(PublicMethods.SubItems.Title).Text = Genie.AUDIOTitle
+        item.SubItems(PublicMethods.SubItems.Artist).Text = Genie.AUDIOArtist
+        item.SubItems(PublicMethods.SubItems.Album).Text = Genie.AUDIOAlbum
+        item.SubItems(PublicMethods.SubItems.Track).Text = Genie.AUDIOTrack
+        item.SubItems(PublicMethods.SubItems.Year).Text = Genie.AUDIOYear
+        item.SubItems(PublicMethods.SubItems.Genre).Text = Genie.AUDIOGenre
+        item.SubItems(PublicMethods.SubItems.Comment).Text = Genie.AUDIOComment
         ' Scaled by 1000 before formatting, e.g. 128 becomes 128000.
-        item.SubItems(14).Text = FormatBitsPerSecond(CInt(Genie.AUDIOGetBitrate * 1000))
-        item.SubItems(15).Text = FormatHertz(Genie.AUDIOGetSampleRate)
+        item.SubItems(PublicMethods.SubItems.BitRate).Text = FormatBitsPerSecond(CInt(Genie.AUDIOGetBitrate * 1000))
+        item.SubItems(PublicMethods.SubItems.Frequency).Text = FormatHertz(Genie.AUDIOGetSampleRate)
         ' CInt rounds to the nearest whole number, e.g. 215.6 becomes 216, with halves going to
         ' the even number.
-        item.SubItems(7).Text = FormatDuration(CInt(Genie.AUDIOGetDuration), True)
+        item.SubItems(PublicMethods.SubItems.Duration).Text = FormatDuration(CInt(Genie.AUDIOGetDuration), True)
 
 
         ' Each tag that is present adds "id3v", its version and ", ".
@@ -52,7 +52,7 @@ Module AudioGenieModule
             id3v2 = id3v2.Substring(0, id3v2.Length - 2)
         End If
 
-        item.SubItems(16).Text = id3v2
+        item.SubItems(PublicMethods.SubItems.Tags).Text = id3v2
 
     End Sub
 
@@ -67,7 +67,7 @@ Module AudioGenieModule
         Dim fileName As String
 
         title = g_ListViewItem.Text
-        fileName = g_ListViewItem.SubItems(17).Text
+        fileName = g_ListViewItem.SubItems(PublicMethods.SubItems.FullName).Text
 
         response = MessageBox.Show("Do you really want to remove the ID3v1-Tag for " & Chr(13) & title & "?", _
                                    "Tag Removal", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
@@ -97,7 +97,7 @@ Module AudioGenieModule
         Dim fileName As String
 
         title = g_ListViewItem.Text
-        fileName = g_ListViewItem.SubItems(17).Text
+        fileName = g_ListViewItem.SubItems(PublicMethods.SubItems.FullName).Text
 
         response = MessageBox.Show("Do you really want to remove the ID3v2-Tag for " & Chr(13) & title & "?", _
                                    "Tag Removal", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
@@ -120,7 +120,7 @@ Module AudioGenieModule
         Dim fileName As String
 
         title = g_ListViewItem.Text
-        fileName = g_ListViewItem.SubItems(17).Text
+        fileName = g_ListViewItem.SubItems(PublicMethods.SubItems.FullName).Text
 
         ' The file is analyzed before asking, so the tag and picture checks below read this file.
         g_AudioFormat = Genie.AUDIOAnalyzeFile(fileName)

@@ -157,8 +157,8 @@ Partial Public Class MainForm
             If File.Exists(fileName) Then
                 Dim info As Integer
                 info = Genie.AUDIOAnalyzeFile(fileName)
-                ' Only analysis results 1 and 2 are handled. Every other result returns False.
-                If info = 1 Or info = 2 Then
+                ' Only MPEG and WMA results are handled. Every other result returns False.
+                If info = AudioFormats.Mpeg Or info = AudioFormats.Wma Then
                     ' The ID3v2 tag takes priority. WMA pictures are checked only when no ID3v2
                     ' tag exists.
                     If Genie.ID3V2Exists() Then

@@ -27,8 +27,8 @@ Partial Public Class MainForm
                 ' SubItems(17) must hold the file's full path, so every row needs at least 18
                 ' subitems. A shorter row throws here and lands in the outer Catch, which disables
                 ' the whole editor.
-                g_FileName = e.Item.SubItems(17).Text
-                _CurrentFolder = Path.GetDirectoryName(e.Item.SubItems(17).Text)
+                g_FileName = e.Item.SubItems(_SubItem.FullName).Text
+                _CurrentFolder = Path.GetDirectoryName(e.Item.SubItems(_SubItem.FullName).Text)
 
                 g_AudioFormat = Genie.AUDIOAnalyzeFile(g_FileName)
 

@@ -34,7 +34,7 @@ Module PublicMethods
     End Enum
     ''' <summary>
     ''' Positions must line up with ColumnKey. Frequency here sits where SampleRate sits there, and
-    ''' FullName is 17, which ChangeItem reads as a literal.
+    ''' FullName is 17.
     ''' </summary>
     Public Enum SubItems 'used for ListViewItem.Subitems
         File
@@ -111,7 +111,7 @@ Module PublicMethods
 
         ' Index 17 is SubItems.FullName, the full path kept in the item but not shown as a column.
         ' The enum order must keep FullName at 17.
-        g_FileName = item.SubItems(17).Text
+        g_FileName = item.SubItems(SubItems.FullName).Text
         If g_FileNameChanged Then 'change the filename
             Try
                 errorMessage = ""
@@ -131,8 +131,8 @@ Module PublicMethods
                 ' exception the item keeps its old name and path.
                 ' The full path as a listed row holds it (File.FullName), not as the rename built it.
                 g_FileName = Path.GetFullPath(g_NewFileName)
-                item.SubItems(0).Text = Path.GetFileName(g_NewFileName)
-                item.SubItems(17).Text = g_FileName
+                item.SubItems(SubItems.File).Text = Path.GetFileName(g_NewFileName)
+                item.SubItems(SubItems.FullName).Text = g_FileName
             Catch ex As PathTooLongException
                 errorMessage = ex.Message
             Catch ex As UnauthorizedAccessException

@@ -117,7 +117,7 @@ Partial Class NewCategory
     Private Sub ButtonBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonBack.Click
         _Step -= 1
         ' Back never goes below step 1. Step 1 also disables Back itself.
-        If _Step < 1 Then _Step = 1
+        If _Step < CategoryStep.SelectFolder Then _Step = CategoryStep.SelectFolder
         PerformStep(_Step)
 
     End Sub
@@ -145,7 +145,7 @@ Partial Class NewCategory
                     ClearVariables()
                     ' Step 0 together with the "&Start" caption from ClearControls makes the next
                     ' press begin a fresh wizard at step 1.
-                    _Step = 0
+                    _Step = CategoryStep.None
                     GlobalMethods.AllowExit(True)
                 Else
                     LabelResults.Text = "An error occurred and the category was not saved."
@@ -161,7 +161,7 @@ Partial Class NewCategory
             ' _Step is kept within 1 to 9, the CategoryStep values. Zero means the wizard has not
             ' started, so the first press goes to step 1. Pressing Next on step 9 stays on step 9.
             _Step += 1
-            If _Step > 9 Then _Step = 9
+            If _Step > CategoryStep.ReviewAndSave Then _Step = CategoryStep.ReviewAndSave
             PerformStep(_Step)
         End If
     End Sub
@@ -207,7 +207,7 @@ Partial Class NewCategory
             ' fire handlers that write the fields, and ClearVariables then resets them.
             ClearControls()
             ClearVariables()
-            _Step = 0
+            _Step = CategoryStep.None
             GlobalMethods.AllowExit(True)
         End If
     End Sub

@@ -391,12 +391,12 @@ Public Class MainForm
             ' status does nothing. The track number comes from the first column.
             If _CDDevice.Status = Virtual.CDDrive.CDDevice.PlayStatus.Pause Or _CDDevice.Status = Virtual.CDDrive.CDDevice.PlayStatus.Resume Then
                 'Play
-                _CDDevice.CurrentTrack = Convert.ToInt32(Me.ListViewRipper.Items.Item(Me.ListViewRipper.SelectedIndices(0)).SubItems(0).Text)
+                _CDDevice.CurrentTrack = Convert.ToInt32(Me.ListViewRipper.Items.Item(Me.ListViewRipper.SelectedIndices(0)).SubItems(RipperColumn.Track).Text)
                 _CDDevice.Play()
             ElseIf _CDDevice.Status = Virtual.CDDrive.CDDevice.PlayStatus.Play Then
                 'Change tracks
                 _CDDevice.Stop()
-                _CDDevice.CurrentTrack = Convert.ToInt32(Me.ListViewRipper.Items.Item(Me.ListViewRipper.SelectedIndices(0)).SubItems(0).Text)
+                _CDDevice.CurrentTrack = Convert.ToInt32(Me.ListViewRipper.Items.Item(Me.ListViewRipper.SelectedIndices(0)).SubItems(RipperColumn.Track).Text)
                 _CDDevice.Play()
             End If
         End If
@@ -517,12 +517,12 @@ Public Class MainForm
         If Me.ListViewRipper.SelectedIndices.Count = 1 And Me.ToolStripButtonMode.Text.StartsWith("Rip") Then
             If _CDDevice.Status = Virtual.CDDrive.CDDevice.PlayStatus.Pause Or _CDDevice.Status = Virtual.CDDrive.CDDevice.PlayStatus.Resume Then
                 'Continue playing current track
-                _CDDevice.CurrentTrack = Convert.ToInt32(Me.ListViewRipper.Items.Item(Me.ListViewRipper.SelectedIndices(0)).SubItems(0).Text)
+                _CDDevice.CurrentTrack = Convert.ToInt32(Me.ListViewRipper.Items.Item(Me.ListViewRipper.SelectedIndices(0)).SubItems(RipperColumn.Track).Text)
                 _CDDevice.Play()
             ElseIf _CDDevice.Status = Virtual.CDDrive.CDDevice.PlayStatus.Play Then
                 'Play next track
                 _CDDevice.Stop()
-                _CDDevice.CurrentTrack = Convert.ToInt32(Me.ListViewRipper.Items.Item(Me.ListViewRipper.SelectedIndices(0)).SubItems(0).Text)
+                _CDDevice.CurrentTrack = Convert.ToInt32(Me.ListViewRipper.Items.Item(Me.ListViewRipper.SelectedIndices(0)).SubItems(RipperColumn.Track).Text)
                 _CDDevice.Play()
             End If
         End If
@@ -883,7 +883,7 @@ Public Class MainForm
                             ' Only the exact template "Artist - SongTitle" uses names, built as
                             ' artist & " - " & title & ".wav" and then cleaned. Example: "AC/DC",
                             ' "What?" becomes "AC-DC - What.wav".
-                            ripFileName = FixFileName(item.SubItems(1).Text & _Separator & item.SubItems(2).Text & _RipExtension)
+                            ripFileName = FixFileName(item.SubItems(RipperColumn.Artist).Text & _Separator & item.SubItems(RipperColumn.SongTitle).Text & _RipExtension)
                         Case Else
                             ' Any other template gives a two-digit numbered name. Example: track 3
                             ' becomes "track03.wav".
@@ -919,7 +919,7 @@ Public Class MainForm
                 'One can rip the track and then encode it into a Windows Media or MP3 audio file later.
                 Select Case _FileNameTemplate
                     Case "Artist - SongTitle"
-                        ripFileName = FixFileName(item.SubItems(1).Text & _Separator & item.SubItems(2).Text & _RipExtension)
+                        ripFileName = FixFileName(item.SubItems(RipperColumn.Artist).Text & _Separator & item.SubItems(RipperColumn.SongTitle).Text & _RipExtension)
                     Case Else
                         ripFileName = String.Format("track{0:00}.wav", trackNumber)
                 End Select
@@ -1371,18 +1371,18 @@ Public Class MainForm
     Private Sub ResizeListViewTracksColumns()
 
         'Resize Columns Heading
-        Me.ListViewRipper.Columns.Item(0).AutoResize(ColumnHeaderAutoResizeStyle.HeaderSize)
-        Me.ListViewRipper.Columns.Item(1).AutoResize(ColumnHeaderAutoResizeStyle.HeaderSize)
-        Me.ListViewRipper.Columns.Item(2).AutoResize(ColumnHeaderAutoResizeStyle.HeaderSize)
-        Me.ListViewRipper.Columns.Item(3).AutoResize(ColumnHeaderAutoResizeStyle.HeaderSize)
-        Me.ListViewRipper.Columns.Item(4).AutoResize(ColumnHeaderAutoResizeStyle.HeaderSize)
-        Me.ListViewRipper.Columns.Item(5).AutoResize(ColumnHeaderAutoResizeStyle.HeaderSize)
-        Me.ListViewRipper.Columns.Item(6).AutoResize(ColumnHeaderAutoResizeStyle.HeaderSize)
-        Me.ListViewRipper.Columns.Item(7).AutoResize(ColumnHeaderAutoResizeStyle.HeaderSize)
-        Me.ListViewRipper.Columns.Item(8).AutoResize(ColumnHeaderAutoResizeStyle.HeaderSize)
-        Me.ListViewRipper.Columns.Item(9).AutoResize(ColumnHeaderAutoResizeStyle.HeaderSize)
-        Me.ListViewRipper.Columns.Item(10).AutoResize(ColumnHeaderAutoResizeStyle.HeaderSize)
-        Me.ListViewRipper.Columns.Item(11).AutoResize(ColumnHeaderAutoResizeStyle.HeaderSize)
+        Me.ListViewRipper.Columns.Item(RipperColumn.Track).AutoResize(ColumnHeaderAutoResizeStyle.HeaderSize)
+        Me.ListViewRipper.Columns.Item(RipperColumn.Artist).AutoResize(ColumnHeaderAutoResizeStyle.HeaderSize)
+        Me.ListViewRipper.Columns.Item(RipperColumn.SongTitle).AutoResize(ColumnHeaderAutoResizeStyle.HeaderSize)
+        Me.ListViewRipper.Columns.Item(RipperColumn.Album).AutoResize(ColumnHeaderAutoResizeStyle.HeaderSize)
+        Me.ListViewRipper.Columns.Item(RipperColumn.Year).AutoResize(ColumnHeaderAutoResizeStyle.HeaderSize)
+        Me.ListViewRipper.Columns.Item(RipperColumn.Genre).AutoResize(ColumnHeaderAutoResizeStyle.HeaderSize)
+        Me.ListViewRipper.Columns.Item(RipperColumn.ExtendedData).AutoResize(ColumnHeaderAutoResizeStyle.HeaderSize)
+        Me.ListViewRipper.Columns.Item(RipperColumn.Duration).AutoResize(ColumnHeaderAutoResizeStyle.HeaderSize)
+        Me.ListViewRipper.Columns.Item(RipperColumn.DiskID).AutoResize(ColumnHeaderAutoResizeStyle.HeaderSize)
+        Me.ListViewRipper.Columns.Item(RipperColumn.FullPath).AutoResize(ColumnHeaderAutoResizeStyle.HeaderSize)
+        Me.ListViewRipper.Columns.Item(RipperColumn.TrackSize).AutoResize(ColumnHeaderAutoResizeStyle.HeaderSize)
+        Me.ListViewRipper.Columns.Item(RipperColumn.TrackType).AutoResize(ColumnHeaderAutoResizeStyle.HeaderSize)
     End Sub
 
     Private Sub SetListViewEncoderColumns()

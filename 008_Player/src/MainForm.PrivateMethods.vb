@@ -298,10 +298,10 @@ Partial Class MainForm
     Private Shared Function ReturnAlbumArtFile(ByVal fileName As String, ByVal tempImageFile As String) As Boolean
         Try
             If (System.IO.File.Exists(fileName)) Then
-                ' Only analysis codes 1 and 2 are inspected. Any other code, a missing file or any
+                ' Only MPEG and WMA results are inspected. Any other result, a missing file or any
                 ' exception gives False.
-                Select Case CInt(PublicMethods.g_Genie.AUDIOAnalyzeFile(fileName))
-                    Case 1, 2
+                Select Case PublicMethods.g_Genie.AUDIOAnalyzeFile(fileName)
+                    Case AudioGenieWrapper.AudioFormatID.afidMPEGLayer3, AudioGenieWrapper.AudioFormatID.afidWM8
                         If (PublicMethods.g_Genie.ID3V2Exists) Then
                             If (PublicMethods.g_Genie.ID3V2GetPictures <= 0) Then
                                 'No embedded art
@@ -350,11 +350,11 @@ Partial Class MainForm
             Dim imageMemStream As MemoryStream = Nothing
             Dim defaultCoverArtFile As String = IO.Path.GetDirectoryName(fileName) & "\CoverArt.jpg"
             Try
-                ' Code 1 is read through ID3V2 pictures and code 2 through WMA pictures. Only
-                ' these two fall back to CoverArt.jpg in the track's folder. Code 1 without ID3V2
-                ' tags returns Nothing and does not try the fallback.
+                ' MPEG is read through ID3V2 pictures and WMA through WMA pictures. Only these
+                ' two fall back to CoverArt.jpg in the track's folder. MPEG without ID3V2 tags
+                ' returns Nothing and does not try the fallback.
                 Select Case fileCode
-                    Case 1
+                    Case AudioGenieWrapper.AudioFormatID.afidMPEGLayer3
                         If (PublicMethods.g_Genie.ID3V2Exists()) Then
                             If (PublicMethods.g_Genie.ID3V2GetPictures > 0) Then
                                 imageMemStream = New IO.MemoryStream(PublicMethods.g_Genie.ID3V2GetPictureArray(1))
@@ -369,7 +369,7 @@ Partial Class MainForm
                         Else
                             'No ID3V2 tags
                         End If
-                    Case 2
+                    Case AudioGenieWrapper.AudioFormatID.afidWM8
                         If (PublicMethods.g_Genie.WMAGetPictures > 0) Then
                             imageMemStream = New IO.MemoryStream(PublicMethods.g_Genie.WMAGetPictureArray(1))
                             albumImage = Image.FromStream(imageMemStream, True)
