@@ -1,7 +1,5 @@
 Imports System.IO
 Imports System.Collections.Specialized
-Imports AudioGenieModule
-Imports AudioGenieModule.Genie
 
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form

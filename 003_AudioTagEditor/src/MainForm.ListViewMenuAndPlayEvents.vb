@@ -2,7 +2,6 @@ Imports System.ComponentModel
 Imports System.IO
 Imports DirectoryTreeview
 Imports AudioTagEditor.PublicMethods
-Imports MediaPlayer
 Imports System.Drawing
 Imports System.Management
 

@@ -3,10 +3,6 @@ Option Strict On
 Imports System.IO
 Imports System.Text
 
-Imports BELNOTEC.StringLibrary
-Imports BELNOTEC.Utilities
-Imports BELNOTEC.FileOps
-Imports BELNOTEC.Forms
 
 
 Partial Friend Class MainForm

@@ -1,5 +1,4 @@
 Imports Player.PlayerSettings
-Imports Player.PlayerSchedule
 Imports WMPLib
 Imports KA
 Imports CoreAudioApi

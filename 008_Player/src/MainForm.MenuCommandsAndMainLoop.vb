@@ -1,8 +1,6 @@
 Imports System.IO
 Imports System.ComponentModel
 Imports System.Threading
-Imports AudioLibrary
-Imports SlidingScale
 Imports System.Globalization
 
 Imports CoreAudioApi

@@ -1,4 +1,3 @@
-Imports AudioLibrary
 Imports System.Threading
 Imports System.Globalization
 Imports System.IO

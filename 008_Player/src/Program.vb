@@ -4,7 +4,6 @@ Imports System.Windows.Forms
 Imports System.Security.Permissions
 Imports Microsoft.Win32
 Imports System.Threading
-Imports Player.ReadTWCWeather
 Imports Player.InitializeApp
 Imports Player.ReadWeather
 Imports Player.RegistryModule

@@ -5,7 +5,6 @@ Imports Player.InitializeApp
 Imports System.Windows.Forms.MessageBox
 Imports Microsoft.Win32
 Imports System.IO
-Imports Player.ReadTWCWeather
 Imports Player.PublicStructures
 Imports Player.ErrorLog
 Imports Player.PlayerSettings
