@@ -95,6 +95,25 @@ Friend Class GlobalMethods
   End Function
 
   ''' <summary>
+  ''' GlobalCollections holds one parallel list per property. The same index is removed from every
+  ''' list so that entries stay aligned.
+  ''' </summary>
+  Friend Shared Sub RemoveCategoryAt(ByVal index As Integer)
+    GlobalCollections.ArtistMinimumRepeatInterval.RemoveAt(index)
+    GlobalCollections.ArtistSelectionMethod.RemoveAt(index)
+    GlobalCollections.AverageTime.RemoveAt(index)
+    GlobalCollections.CategoryName.RemoveAt(index)
+    GlobalCollections.Description.RemoveAt(index)
+    GlobalCollections.FileCount.RemoveAt(index)
+    GlobalCollections.Folder.RemoveAt(index)
+    GlobalCollections.IconIndex.RemoveAt(index)
+    GlobalCollections.LastSelectedIndex.RemoveAt(index)
+    GlobalCollections.MinimumRepeatInterval.RemoveAt(index)
+    GlobalCollections.SelectionMethod.RemoveAt(index)
+    GlobalCollections.TextColor.RemoveAt(index)
+  End Sub
+
+  ''' <summary>
   ''' This appends any missing time or temperature category, then saves only if something was added.
   ''' </summary>
   Friend Shared Function CheckTimeTemperatureCategories() As Boolean

@@ -684,10 +684,6 @@ Partial Friend Class ManageCategories
         End Try
     End Sub
 
-    ''' <summary>
-    ''' GlobalCollections holds one parallel list per property. The same index is removed from every
-    ''' list so that entries stay aligned.
-    ''' </summary>
     Private Shared Function RemoveCategory(ByVal categoryName As String) As Boolean
         'Removes the selected named category and retruns a boolean value.
 
@@ -696,18 +692,7 @@ Partial Friend Class ManageCategories
         Try
             Dim index As Integer = GetCategoryIndex(categoryName)
 
-            GlobalCollections.ArtistMinimumRepeatInterval.RemoveAt(index)
-            GlobalCollections.ArtistSelectionMethod.RemoveAt(index)
-            GlobalCollections.AverageTime.RemoveAt(index)
-            GlobalCollections.CategoryName.RemoveAt(index)
-            GlobalCollections.Description.RemoveAt(index)
-            GlobalCollections.FileCount.RemoveAt(index)
-            GlobalCollections.Folder.RemoveAt(index)
-            GlobalCollections.IconIndex.RemoveAt(index)
-            GlobalCollections.LastSelectedIndex.RemoveAt(index)
-            GlobalCollections.MinimumRepeatInterval.RemoveAt(index)
-            GlobalCollections.SelectionMethod.RemoveAt(index)
-            GlobalCollections.TextColor.RemoveAt(index)
+            RemoveCategoryAt(index)
 
             ' The in-memory lists are already changed when this runs. The result reports only
             ' whether StoreCategories succeeded.
@@ -747,18 +732,7 @@ Partial Friend Class ManageCategories
         GlobalCollections.TextColor.Add(_TextColor)
         If StoreCategories() Then Return True
         ' The new entries are taken back out of every list so the lists match the file.
-        GlobalCollections.ArtistMinimumRepeatInterval.RemoveAt(GlobalCollections.ArtistMinimumRepeatInterval.Count - 1)
-        GlobalCollections.ArtistSelectionMethod.RemoveAt(GlobalCollections.ArtistSelectionMethod.Count - 1)
-        GlobalCollections.AverageTime.RemoveAt(GlobalCollections.AverageTime.Count - 1)
-        GlobalCollections.CategoryName.RemoveAt(GlobalCollections.CategoryName.Count - 1)
-        GlobalCollections.Description.RemoveAt(GlobalCollections.Description.Count - 1)
-        GlobalCollections.FileCount.RemoveAt(GlobalCollections.FileCount.Count - 1)
-        GlobalCollections.Folder.RemoveAt(GlobalCollections.Folder.Count - 1)
-        GlobalCollections.IconIndex.RemoveAt(GlobalCollections.IconIndex.Count - 1)
-        GlobalCollections.LastSelectedIndex.RemoveAt(GlobalCollections.LastSelectedIndex.Count - 1)
-        GlobalCollections.MinimumRepeatInterval.RemoveAt(GlobalCollections.MinimumRepeatInterval.Count - 1)
-        GlobalCollections.SelectionMethod.RemoveAt(GlobalCollections.SelectionMethod.Count - 1)
-        GlobalCollections.TextColor.RemoveAt(GlobalCollections.TextColor.Count - 1)
+        RemoveCategoryAt(GlobalCollections.CategoryName.Count - 1)
         Return False
     End Function
 

@@ -666,18 +666,7 @@ Partial Class NewCategory
             Return True
         Else
             ' The new entries are taken back out of every list so the lists match the file.
-            ArtistMinimumRepeatInterval.RemoveAt(ArtistMinimumRepeatInterval.Count - 1)
-            GlobalCollections.ArtistSelectionMethod.RemoveAt(GlobalCollections.ArtistSelectionMethod.Count - 1)
-            GlobalCollections.AverageTime.RemoveAt(GlobalCollections.AverageTime.Count - 1)
-            CategoryName.RemoveAt(CategoryName.Count - 1)
-            Description.RemoveAt(Description.Count - 1)
-            FileCount.RemoveAt(FileCount.Count - 1)
-            Folder.RemoveAt(Folder.Count - 1)
-            IconIndex.RemoveAt(IconIndex.Count - 1)
-            LastSelectedIndex.RemoveAt(LastSelectedIndex.Count - 1)
-            MinimumRepeatInterval.RemoveAt(MinimumRepeatInterval.Count - 1)
-            GlobalCollections.SelectionMethod.RemoveAt(GlobalCollections.SelectionMethod.Count - 1)
-            TextColor.RemoveAt(TextColor.Count - 1)
+            RemoveCategoryAt(CategoryName.Count - 1)
             Return False
         End If
 
