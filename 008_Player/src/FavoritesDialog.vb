@@ -250,127 +250,34 @@ Public Class FavoritesDialog
         End If
     End Sub
     Private Sub LinkLabelFavorite01_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabelFavorite01.LinkClicked
-        HighlightLinkLabel(0)
-        ' When the index really changes, the combo box handler has already filled the list view.
-        ' This call also covers clicking the favourite that is already selected, where no change
-        ' event fires.
-        If ComboBoxFavorites.SelectedIndex <> 0 Then
-            ComboBoxFavorites.SelectedIndex = 0
-            Exit Sub
-        End If
-
-        'Fill listview with files in selected directory.
-        If String.IsNullOrEmpty(FillListView(g_FavoriteFolders(0))) Then
-            MessageBox.Show("This folder contains no .wav, .wma, or .mp3 files or cannot be found.", CompanyInfo.g_DisplayProductTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
-        End If
+        ShowFavorite(0)
     End Sub
     Private Sub LinkLabelFavorite02_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabelFavorite02.LinkClicked
-        HighlightLinkLabel(1)
-        If ComboBoxFavorites.SelectedIndex <> 1 Then
-            ComboBoxFavorites.SelectedIndex = 1
-            Exit Sub
-        End If
-
-        'Fill listview with files in selected directory.
-        If String.IsNullOrEmpty(FillListView(g_FavoriteFolders(1))) Then
-            MessageBox.Show("This folder contains no .wav, .wma, or .mp3 files or cannot be found.", CompanyInfo.g_DisplayProductTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
-        End If
+        ShowFavorite(1)
     End Sub
     Private Sub LinkLabelFavorite03_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabelFavorite03.LinkClicked
-        HighlightLinkLabel(2)
-        If ComboBoxFavorites.SelectedIndex <> 2 Then
-            ComboBoxFavorites.SelectedIndex = 2
-            Exit Sub
-        End If
-
-        'Fill listview with files in selected directory.
-        If String.IsNullOrEmpty(FillListView(g_FavoriteFolders(2))) Then
-            MessageBox.Show("This folder contains no .wav, .wma, or .mp3 files or cannot be found.", CompanyInfo.g_DisplayProductTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
-        End If
+        ShowFavorite(2)
     End Sub
     Private Sub LinkLabelFavorite04_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabelFavorite04.LinkClicked
-        HighlightLinkLabel(3)
-        If ComboBoxFavorites.SelectedIndex <> 3 Then
-            ComboBoxFavorites.SelectedIndex = 3
-            Exit Sub
-        End If
-
-        'Fill listview with files in selected directory.
-        If String.IsNullOrEmpty(FillListView(g_FavoriteFolders(3))) Then
-            MessageBox.Show("This folder contains no .wav, .wma, or .mp3 files or cannot be found.", CompanyInfo.g_DisplayProductTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
-        End If
+        ShowFavorite(3)
     End Sub
     Private Sub LinkLabelFavorite05_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabelFavorite05.LinkClicked
-        HighlightLinkLabel(4)
-        If ComboBoxFavorites.SelectedIndex <> 4 Then
-            ComboBoxFavorites.SelectedIndex = 4
-            Exit Sub
-        End If
-
-        'Fill listview with files in selected directory.
-        If String.IsNullOrEmpty(FillListView(g_FavoriteFolders(4))) Then
-            MessageBox.Show("This folder contains no .wav, .wma, or .mp3 files or cannot be found.", CompanyInfo.g_DisplayProductTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
-        End If
+        ShowFavorite(4)
     End Sub
     Private Sub LinkLabelFavorite06_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabelFavorite06.LinkClicked
-        HighlightLinkLabel(5)
-        If ComboBoxFavorites.SelectedIndex <> 5 Then
-            ComboBoxFavorites.SelectedIndex = 5
-            Exit Sub
-        End If
-
-        'Fill listview with files in selected directory.
-        If String.IsNullOrEmpty(FillListView(g_FavoriteFolders(5))) Then
-            MessageBox.Show("This folder contains no .wav, .wma, or .mp3 files or cannot be found.", CompanyInfo.g_DisplayProductTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
-        End If
+        ShowFavorite(5)
     End Sub
     Private Sub LinkLabelFavorite07_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabelFavorite07.LinkClicked
-        HighlightLinkLabel(6)
-        If ComboBoxFavorites.SelectedIndex <> 6 Then
-            ComboBoxFavorites.SelectedIndex = 6
-            Exit Sub
-        End If
-
-        'Fill listview with files in selected directory.
-        If String.IsNullOrEmpty(FillListView(g_FavoriteFolders(6))) Then
-            MessageBox.Show("This folder contains no .wav, .wma, or .mp3 files or cannot be found.", CompanyInfo.g_DisplayProductTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
-        End If
+        ShowFavorite(6)
     End Sub
     Private Sub LinkLabelFavorite08_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabelFavorite08.LinkClicked
-        HighlightLinkLabel(7)
-        If ComboBoxFavorites.SelectedIndex <> 7 Then
-            ComboBoxFavorites.SelectedIndex = 7
-            Exit Sub
-        End If
-
-        'Fill listview with files in selected directory.
-        If String.IsNullOrEmpty(FillListView(g_FavoriteFolders(7))) Then
-            MessageBox.Show("This folder contains no .wav, .wma, or .mp3 files or cannot be found.", CompanyInfo.g_DisplayProductTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
-        End If
+        ShowFavorite(7)
     End Sub
     Private Sub LinkLabelFavorite09_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabelFavorite09.LinkClicked
-        HighlightLinkLabel(8)
-        If ComboBoxFavorites.SelectedIndex <> 8 Then
-            ComboBoxFavorites.SelectedIndex = 8
-            Exit Sub
-        End If
-
-        'Fill listview with files in selected directory.
-        If String.IsNullOrEmpty(FillListView(g_FavoriteFolders(8))) Then
-            MessageBox.Show("This folder contains no .wav, .wma, or .mp3 files or cannot be found.", CompanyInfo.g_DisplayProductTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
-        End If
+        ShowFavorite(8)
     End Sub
     Private Sub LinkLabelFavorite10_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabelFavorite10.LinkClicked
-        HighlightLinkLabel(9)
-        If ComboBoxFavorites.SelectedIndex <> 9 Then
-            ComboBoxFavorites.SelectedIndex = 9
-            Exit Sub
-        End If
-
-        'Fill listview with files in selected directory.
-        If String.IsNullOrEmpty(FillListView(g_FavoriteFolders(9))) Then
-            MessageBox.Show("This folder contains no .wav, .wma, or .mp3 files or cannot be found.", CompanyInfo.g_DisplayProductTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
-        End If
+        ShowFavorite(9)
 
     End Sub
 
@@ -541,6 +448,19 @@ Public Class FavoritesDialog
         Next index
         If selectedIndex >= 0 Then
             ComboBoxFavorites.SelectedIndex = selectedIndex
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Selects the favourite in the combo box, whose handler highlights its link and fills the list
+    ''' view. A favourite that is already selected raises no change event, so the handler is run
+    ''' for it directly.
+    ''' </summary>
+    Private Sub ShowFavorite(ByVal index As Integer)
+        If ComboBoxFavorites.SelectedIndex <> index Then
+            ComboBoxFavorites.SelectedIndex = index
+        Else
+            ComboBoxFavorites_SelectedIndexChanged(ComboBoxFavorites, EventArgs.Empty)
         End If
     End Sub
 
