@@ -241,8 +241,13 @@ Friend Class Selection
                 If Me._LastSelectedIndex + 1 > Me._FileCount Then Me._LastSelectedIndex = -1
                 Me._LastSelectedIndex += 1
                 Dim fileExtension As String = ""
+                Dim attempts As Integer
                 Do Until (fileExtension = ".mp3" Or fileExtension = ".wma" Or fileExtension = ".wav")
                     Me._FileName = Me.GetSequentialSoundFile(Me._Folder, Me._FileCount, Me._Category)
+                    ' Once every position has been tried, an empty name means no file can be
+                    ' played, and the error below is raised.
+                    attempts += 1
+                    If String.IsNullOrEmpty(Me._FileName) AndAlso attempts >= Me._FileCount Then Exit Do
                     fileExtension = IO.Path.GetExtension(Me._FileName).ToLower
                 Loop
                 If String.IsNullOrEmpty(Me._FileName) And Me._SelectionSelectionError Then
@@ -361,14 +366,17 @@ Friend Class Selection
                 If Me._Cancel Then Exit For
             Next
 
-            If Me._Cancel Then Exit Do
+            If Me._Cancel Then
+                Me._Cancel = False
+                Exit Do
+            End If
 
             Me.GetSoundFileInformation(selectedFileName)
 
-            ' A pick whose artist equals the last selected artist fails before any history
-            ' check, whatever the artist method. Files with no artist tag all read as "", so
-            ' two untagged files in a row fail here.
-            If Me._LastArtist = Me._Artist Then
+            ' With MinimizeRepeats, a pick whose artist equals the last selected artist fails
+            ' before any history check. Files with no artist tag all read as "", so two
+            ' untagged files in a row fail here under that method.
+            If Me._ArtistSelectionMethod = ArtistSelectionMethod.MinimizeRepeats AndAlso Me._LastArtist = Me._Artist Then
                 selectionSuccess = False
             Else
                 selectionSuccess = Me.CheckSelectionHistory(selectedFileName, category, minimumRepeatInterval, artistSelectionMethod, artistMinimumRepeatInterval)
@@ -424,11 +432,14 @@ Friend Class Selection
                 If Me._Cancel Then Exit For
             Next
 
-            If Me._Cancel Then Exit Do
+            If Me._Cancel Then
+                Me._Cancel = False
+                Exit Do
+            End If
 
             Me.GetSoundFileInformation(selectedFileName)
 
-            If Me._LastArtist = Me._Artist Then
+            If Me._ArtistSelectionMethod = ArtistSelectionMethod.MinimizeRepeats AndAlso Me._LastArtist = Me._Artist Then
                 selectionSuccess = False
             Else
                 selectionSuccess = Me.CheckNoRepeatSelectionHistory(selectedFileName, category, artistSelectionMethod, artistMinimumRepeatInterval)
@@ -495,7 +506,7 @@ Friend Class Selection
                 fileNumber += 1
             End If
             Application.DoEvents()
-            ' Unlike the random pickers, this clears the cancel flag as soon as it acts on it.
+            ' This clears the cancel flag as soon as it acts on it, as the random pickers do.
             If Me._Cancel Then
                 Me._Cancel = False
                 Exit For

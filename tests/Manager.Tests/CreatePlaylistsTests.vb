@@ -113,21 +113,42 @@ Public Class CreatePlaylistsTests
     <Test>
     Public Sub ACategoryWithNoFilesStopsTheHourWithASelectionError()
         File.WriteAllLines(GlobalMembers.DefaultClockFile, {"Music", "Empty"})
-        Dim generator As New GeneratePlaylist
-        Dim code As PlaylistError = PlaylistError.None, category As String = Nothing
-        AddHandler generator.PlaylistGenerationError, Sub(s, e)
-                                                          code = e.ErrorCode
-                                                          category = e.Category
-                                                      End Sub
-        generator.Year = 2031 : generator.Month = 3 : generator.DayOfMonth = 4 : generator.Hour = 7
-        generator.Clock = "Default" : generator.PlaylistName = "E203103040700"
+        For Each method In {SelectionMethod.Random, SelectionMethod.Sequential}
+            GlobalCollections.SelectionMethod(2) = method
+            Dim generator As New GeneratePlaylist
+            Dim code As PlaylistError = PlaylistError.None, category As String = Nothing
+            AddHandler generator.PlaylistGenerationError, Sub(s, e)
+                                                              code = e.ErrorCode
+                                                              category = e.Category
+                                                          End Sub
+            generator.Year = 2031 : generator.Month = 3 : generator.DayOfMonth = 4 : generator.Hour = 7
+            generator.Clock = "Default" : generator.PlaylistName = "E203103040700"
 
-        generator.CreatePlaylist()
+            generator.CreatePlaylist()
 
-        Assert.That(code, [Is].EqualTo(CType(GeneratePlaylist.PlaylistEvent.CategorySelectionFailed, PlaylistError)))
-        Assert.That(category, [Is].EqualTo("Empty"))
-        Assert.That(generator.Complete, [Is].False)
-        Assert.That(Directory.GetFiles(GlobalMembers.PlaylistsFolder), [Is].Empty)
+            Assert.That(code, [Is].EqualTo(CType(GeneratePlaylist.PlaylistEvent.CategorySelectionFailed, PlaylistError)), method.ToString())
+            Assert.That(category, [Is].EqualTo("Empty"))
+            Assert.That(generator.Complete, [Is].False)
+            Assert.That(Directory.GetFiles(GlobalMembers.PlaylistsFolder), [Is].Empty)
+        Next
+    End Sub
+
+    <Test>
+    Public Sub ACategoryOfWavFilesWithNoArtistFillsItsRows()
+        Dim tones = Directory.CreateDirectory(Path.Combine(Path.GetDirectoryName(_music), "Tones")).FullName
+        For Each name In {"Tone A", "Tone B"}
+            Using sox = Process.Start("sox", "-n -r 8000 """ & Path.Combine(tones, name & ".wav") & """ synth 1 sine 440")
+                sox.WaitForExit()
+            End Using
+        Next
+        AddCategory("Tones", tones, 0, SelectionMethod.Random, 4)
+        File.WriteAllLines(GlobalMembers.DefaultClockFile, {"Tones", "Music", "Tones", "Tones"})
+        Dim day = New Date(2031, 3, 4)
+        For Each method In {SelectionMethod.Random, SelectionMethod.NoRepeat}
+            GlobalCollections.SelectionMethod(GlobalCollections.SelectionMethod.Count - 1) = method
+            CreateDays(day, day)
+            Assert.That(Rows(day.AddHours(5)).Select(Function(r) r.Element("Title").Value), Has.Exactly(3).StartsWith("Tone"), method.ToString())
+        Next
     End Sub
 
 End Class
