@@ -681,15 +681,15 @@ Partial Friend Class Clocks
 
     ''' <summary>
     ''' Loads DefaultClockFile into the editor, then reads it again to check every category line
-    ''' against CategoryName. Returns False when there are no categories, when a line names no known
-    ''' category, or when the file has no line to check.
+    ''' against CategoryName. Returns False when there are no categories, when the file is missing,
+    ''' when a line names no known category, or when the file has no line to check.
     ''' </summary>
     Friend Function LoadDefaultClockFile() As Boolean
         Dim fileLine As String
         Dim fileSelected As String
         Dim lineCount As Integer
         Dim ignoreIdx As Integer
-        Dim allClear As Boolean
+        Dim allClear As Boolean = True
 
         Dim xStreamReader As StreamReader = Nothing
 
@@ -794,8 +794,8 @@ Partial Friend Class Clocks
     End Function
 
     ''' <summary>
-    ''' Cancel keeps the current clock and still returns True. Yes and No both clear the editor and
-    ''' try to load the default clock.
+    ''' Cancel keeps the current clock and still returns True, as does Yes when the save is cancelled
+    ''' or fails. Otherwise Yes and No both clear the editor and try to load the default clock.
     ''' </summary>
     Friend Function OpenDefaultClock() As Boolean
         Dim result As DialogResult
@@ -812,8 +812,8 @@ Partial Friend Class Clocks
 
                 Case DialogResult.Yes
 
-                    ' -YES-        - Save the currently opened file
-                    SaveFileAs()
+                    ' -YES-        - Save the currently opened file; a cancelled or failed save keeps it
+                    If Not SaveFileAs() Then Return True
 
                     ' Clearing the text raises TextChanged, which marks the clock unsaved; a
                     ' successful LoadDefaultClockFile sets it saved again.
@@ -1194,8 +1194,8 @@ Partial Friend Class Clocks
             Select Case Me.QueryFileSaved()
                 Case DialogResult.Yes
 
-                    'Save current file before opening browsed file
-                    Me.SaveOpenedFile()
+                    'Save current file before opening browsed file; a failed save keeps it open
+                    If Not Me.SaveOpenedFile() Then Return False
                     ' Opened only after the save, since SaveOpenedFile writes the current text to
                     ' LastFileOpened, and this call replaces both.
                     Me.OpenHourlyFile(fileName)
@@ -1213,6 +1213,10 @@ Partial Friend Class Clocks
                     Call GlobalMethods.AllowExit(True)
                     LabelMustSave.Visible = False
                     _DefaultClockLoaded = False
+
+                Case DialogResult.Cancel
+                    'Keep the current clock open
+                    Return False
 
             End Select
             RichTextBoxEdit.ReadOnly = False

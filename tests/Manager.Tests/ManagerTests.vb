@@ -58,6 +58,36 @@ Public Class ManagerTests
 
         clock.ButtonNext.PerformClick()
         Assert.That(clock.TextBoxEditHeader.Text, [Is].EqualTo("Wednesday 09:00"))
+
+        ' Back over unsaved text: Yes with a save that fails (a folder holds the backup's name),
+        ' then Cancel, both keep this clock and its text; Save then writes it here.
+        clock.RichTextBoxEdit.Text = "Talk"
+        Dim backup = Directory.CreateDirectory(Path.Combine(GlobalMembers.ClocksFolder, "Wed0900.bak"))
+        For Each answer In {"Yes", "Cancel"}
+            Using press As New Timer With {.Interval = 300}
+                AddHandler press.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(f) f.Text = "File Not Saved").SelectMany(Function(f) f.Controls.OfType(Of Button)()).Where(Function(b) b.Text.Replace("&", "") = answer).ToList().ForEach(Sub(b) b.PerformClick())
+                press.Start()
+                clock.ButtonBack.PerformClick()
+            End Using
+            Assert.That(clock.TextBoxEditHeader.Text & " " & clock.RichTextBoxEdit.Text, [Is].EqualTo("Wednesday 09:00 Talk"), answer)
+        Next
+        backup.Delete()
+        Global.QuasaZo.My.MyProject.Forms.MainForm.ToolStripButtonSave.PerformClick()
+        Assert.That(File.ReadAllLines(Path.Combine(GlobalMembers.ClocksFolder, "Wed0900.clk")), [Is].EqualTo({"Talk"}))
+        Assert.That(File.ReadAllLines(Path.Combine(GlobalMembers.ClocksFolder, "Tue0800.clk")), [Is].EqualTo({"Jingles", "Music"}))
+    End Sub
+
+    <Test>
+    Public Sub WithoutADefaultClockTheEditorDoesNotClaimOne()
+        If File.Exists(GlobalMembers.DefaultClockFile) Then File.Delete(GlobalMembers.DefaultClockFile)
+        GlobalCollections.CategoryName.Add("ClockTestA")
+        Dim clock = Clocks.CreateInstance()
+        clock.RichTextBoxEdit.Text = ""
+
+        clock.OpenDefaultClock()
+
+        Assert.That(clock.TextBoxEditHeader.Text, [Is].EqualTo("No File is Loaded"))
+        Assert.That(clock.DefaultClockLoaded, [Is].False)
     End Sub
 
     <Test>
