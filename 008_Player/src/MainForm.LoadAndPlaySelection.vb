@@ -579,8 +579,8 @@ Partial Friend Class MainForm
     End Function
 
     ''' <summary>
-    ''' Starts the cued player, waits until it reports playing, logs the item and refreshes the list
-    ''' colours and times.
+    ''' Starts the cued player, waits until it reports playing (five seconds at most), logs the item
+    ''' and refreshes the list colours and times.
     ''' </summary>
     Private Function PlaySelection(ByVal playerNumber As PlayerNo) As Boolean
         Try
@@ -597,9 +597,12 @@ Partial Friend Class MainForm
                     End If
                     _MediaPlayer1.controls.play()
 
-                    ' Waits until the playing flag, set outside this method, turns True. DoEvents
-                    ' lets the player's events run meanwhile. The loop has no time limit.
-                    While Not _Player1Playing
+                    ' Waits until the playing flag, set outside this method, turns True, for five
+                    ' seconds at most. DoEvents lets the player's events run meanwhile. A file that
+                    ' never reports playing is then left to the main loop, which finds neither
+                    ' player playing and moves on to the next row.
+                    Dim startLimit As Date = Date.Now.AddSeconds(5)
+                    While Not _Player1Playing AndAlso Date.Now < startLimit
                         DoEvents()
                         Thread.Sleep(100)
                     End While
@@ -634,7 +637,8 @@ Partial Friend Class MainForm
                     End If
                     _MediaPlayer2.controls.play()
 
-                    While Not _Player2Playing
+                    Dim startLimit As Date = Date.Now.AddSeconds(5)
+                    While Not _Player2Playing AndAlso Date.Now < startLimit
                         DoEvents()
                         Thread.Sleep(100)
                     End While

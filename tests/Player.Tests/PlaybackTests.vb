@@ -75,6 +75,15 @@ Public Class PlaybackTests
     End Sub
 
     <Test>
+    Public Sub ARowThatNeverStartsPlayingIsPassedOver()
+        Station.Build(weatherValid:=False)
+        Station.Playlist(Song("One", 1), Song("Silent", 0), Song("Two", 1))
+        Using form As New MainForm()
+            Assert.That(Station.Run(form, 20, Function() Logged("Two") = 1), "the player stayed on the silent row")
+        End Using
+    End Sub
+
+    <Test>
     Public Sub CelsiusShowsAndAnnouncesTheStoredFahrenheitConverted()
         Station.Build(weatherValid:=True, temperature:="72")
         g_SoundPlayer.DisplayCelsius = True
