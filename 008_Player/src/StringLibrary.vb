@@ -268,9 +268,12 @@ Public NotInheritable Class StringLibrary
             'Convert to an integer
             intHour = CInt(strValue)
 
-            ' Hours outside 1 to 11 are left unchanged, so "12:00:00 PM" keeps 12.
+            ' Hours outside 1 to 11 are left unchanged, so "12:00:00 PM" keeps 12, except that
+            ' midnight, "12:00:00 AM", gives 00.
             If intHour >= 1 And intHour < 12 And PMTime = True Then
                 intHour = intHour + 12
+            ElseIf intHour = 12 And PMTime = False Then
+                intHour = 0
             End If
 
             strValue = CStr(intHour)
