@@ -8,6 +8,14 @@ Public Class ManagerTests
         InitApp.InitializeApp()
     End Sub
 
+    ' Every 300 ms, presses the button named answer in the open windows that asked picks.
+    Private Shared Function Answering(answer As String, asked As Func(Of Form, Boolean)) As Timer
+        Dim timer As New Timer With {.Interval = 300}
+        AddHandler timer.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(asked).SelectMany(Function(f) f.Controls.OfType(Of Button)()).Where(Function(b) b.Text.Replace("&", "") = answer).ToList().ForEach(Sub(b) b.PerformClick())
+        timer.Start()
+        Return timer
+    End Function
+
     <Test>
     Public Sub TheFourSpecialCategoriesAreAddedAndSavedIntoCategoriesXml()
         If File.Exists(GlobalMembers.CategoryFile) Then File.Delete(GlobalMembers.CategoryFile)
@@ -64,9 +72,7 @@ Public Class ManagerTests
         clock.RichTextBoxEdit.Text = "Talk"
         Dim backup = Directory.CreateDirectory(Path.Combine(GlobalMembers.ClocksFolder, "Wed0900.bak"))
         For Each answer In {"Yes", "Cancel"}
-            Using press As New Timer With {.Interval = 300}
-                AddHandler press.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(f) f.Text = "File Not Saved").SelectMany(Function(f) f.Controls.OfType(Of Button)()).Where(Function(b) b.Text.Replace("&", "") = answer).ToList().ForEach(Sub(b) b.PerformClick())
-                press.Start()
+            Using press = Answering(answer, Function(f) f.Text = "File Not Saved")
                 clock.ButtonBack.PerformClick()
             End Using
             Assert.That(clock.TextBoxEditHeader.Text & " " & clock.RichTextBoxEdit.Text, [Is].EqualTo("Wednesday 09:00 Talk"), answer)
@@ -120,9 +126,7 @@ Public Class ManagerTests
         GlobalMembers.BackupFolder = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "ManagerBackup" & Guid.NewGuid().ToString("N"))).FullName
         File.WriteAllText(Path.Combine(GlobalMembers.BackupFolder, "Default.clk"), "Music" & vbCrLf)
         File.Copy(GlobalMembers.CategoryFile, Path.Combine(GlobalMembers.BackupFolder, "Categories.xml"))
-        Using host As New Form, panel As New BackupRestore, yes As New Timer With {.Interval = 300}
-            AddHandler yes.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot host).SelectMany(Function(f) f.Controls.OfType(Of Button)()).Where(Function(b) b.Text.Replace("&", "") = "Yes").ToList().ForEach(Sub(b) b.PerformClick())
-            yes.Start()
+        Using host As New Form, panel As New BackupRestore, yes = Answering("Yes", Function(f) f IsNot host)
             host.Controls.Add(panel)
             host.Show()
             panel.RadioButtonRestore.Checked = True
